@@ -1,0 +1,2 @@
+Partial Class DSTorlevik
+End Class

@@ -1,0 +1,570 @@
+Imports System.Environment
+
+Partial Public Class frmMain
+    Inherits System.Windows.Forms.Form
+
+    ''' <summary>
+    ''' GUID of the TBKOMMCOLLI_SDG_LHM row currently being filled. It stays 0 until
+    ''' btnnewPallet_Click stores a new row's id.
+    ''' </summary>
+    Dim aktLHM_SDG_ID As Integer = 0
+    ''' <summary>
+    ''' Set to True only after a pallet or the whole consignment has been marked finished. Set to
+    ''' False when the pallet update fails.
+    ''' </summary>
+    Dim SDG_READY As Boolean = False
+
+
+    ''' <summary>
+    ''' Deletes the HUP consignment: positions, then load carriers, then notes, then the consignment
+    ''' row itself by GUID. Each delete is a separate call. The first one that returns False ends
+    ''' the chain with False, and later tables are not touched.
+    ''' </summary>
+    Private Function Delete_HUP()
+        Try
+
+            ' The tables below the consignment go first, keyed by SENDUNGNR. The consignment row
+            ' goes last, keyed by its own GUID.
+            Dim sql As String = String.Format("delete from TBKOMMCOLLI_SDGPOSITIONEN where SENDUNGNR = {0}", CURRENT_SENDUNG)
+
+            If ClassDatabase.Execute_non_Query(sql, False) = True Then
+                sql = String.Format("delete from TBKOMMCOLLI_SDG_LHM where SENDUNGNR = {0}", CURRENT_SENDUNG)
+
+                If ClassDatabase.Execute_non_Query(sql, False) = True Then
+                    sql = String.Format("delete from TBKOMMCOLLI_HINWEIS where SENDUNGNR = {0}", CURRENT_SENDUNG)
+
+                    If ClassDatabase.Execute_non_Query(sql, False) = True Then
+                        sql = String.Format("delete from TBKOMMCOLLI_SENDUNGEN where GUID = {0}", CURRENT_SENDUNG)
+
+                        If ClassDatabase.Execute_non_Query(sql, False) = True Then
+                            Return True
+                        Else
+                            Return False
+                        End If
+                    Else
+                        Return False
+                    End If
+                Else
+                    Return False
+                End If
+            Else
+                Return False
+            End If
+        Catch ex As Exception
+            ShowError("Fehler in Abbruch Sendung: " & vbNewLine & ex.Message)
+            Return False
+        End Try
+    End Function
+
+    ''' <summary>
+    ''' Cancels the open consignment. For HUP the rows are removed by SQL. For other clients the
+    ''' table adapters remove positions before the header. Both paths end by resetting the panel,
+    ''' the note list and the text fields.
+    ''' </summary>
+    Private Sub tsbtnabbruch_Click(sender As Object, e As EventArgs)
+        Try
+            Select Case aktMandant
+                Case "HUP"
+                    Try
+                        ' The HUP panel stays open when Delete_HUP returns False. The reset below
+                        ' still runs.
+                        If Delete_HUP() = True Then
+                            pnlHuP.Visible = False
+                            tsinfolabel.Visible = True
+                            tsinfolabel.Text = "Sendung erfolgreich gelöscht - " & Now.ToString
+                        End If
+                    Catch ex As Exception
+                        ShowError("Fehler in Abbruch Sendung: " & vbNewLine & ex.Message)
+                    End Try
+                Case Else
+                    Me.TBKOMMCOLLI_PAKET_POSTableAdapter.cmdDeleteKopfData(CURRENT_SENDUNG)
+                    Me.TBKOMMCOLLI_PAKET_KOPFTableAdapter.Delete(CURRENT_SENDUNG)
+                    pnlAddBarcodes.Visible = False
+                    pnlPaketadd.Visible = False
+            End Select
+            tsbtnabbruch.Visible = False
+            btnAddPaket.Enabled = True
+            tsinfolabel.Text = "Vorgang abgebrochen"
+            tsinfolabel.Visible = True
+            ' Unbinding here is why the note buttons rebind the list box when its DataSource is
+            ' Nothing.
+            ListBoxFortras.DataSource = Nothing
+            txtFreitext.Text = String.Empty
+            txtHinweistext.Text = String.Empty
+        Catch ex As Exception
+            ShowError("Fehler in Abbruch Paket: " & vbNewLine & ex.Message)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Closes a parcel only when a date type is chosen, the weight per parcel is above 0 and at
+    ''' most 40 kg, and at least one delivery note is scanned. The checks run in that order and stop
+    ''' at the first failure.
+    ''' </summary>
+    Private Sub btnAbschluss_Click(sender As Object, e As EventArgs)
+        If cmbTerminart.SelectedIndex = -1 Then
+            ShowError("Fehlende Eingabe: " & vbNewLine & "Bitte wählen Sie eine Terminart aus der Auswahlliste")
+        Else
+            Try
+                Dim Gewicht As Double
+                ' A non-numeric entry throws on conversion and ends in the error message from the
+                ' Catch.
+                Gewicht = GESAMTGEWICHTTextBox.Text
+
+                ' The limit applies per parcel. For example, 90 kg over 3 parcels gives 30 and
+                ' passes, while 90 kg over 2 parcels gives 45 and is rejected.
+                Gewicht = Gewicht / AnzPaket
+
+                If Gewicht > 40 Then
+                    MsgBox("Achtung: Das Gewicht des Packstücks überschreitet das Maximalgewicht von 40 kg!" & vbNewLine & "Bitte korrigieren Sie das Gewicht!", MsgBoxStyle.Critical, "Fehler")
+                    Return
+                ElseIf Gewicht = 0 Then
+                    MsgBox("Achtung: Bitte geben Sie ein Gewicht ein!", MsgBoxStyle.Critical, "Fehler")
+                    GESAMTGEWICHTTextBox.Focus()
+                    GESAMTGEWICHTTextBox.SelectAll()
+                    Return
+                ElseIf Me.MyDataset.TBKOMMCOLLI_PAKET_POS.Rows.Count = 0 Then
+                    MsgBox("Achtung: Bitte scannen Sie mindestens einen Lieferschein!!", MsgBoxStyle.Critical, "Fehler")
+                    Return
+                End If
+
+                Dim result As MsgBoxResult
+                result = MsgBox("Sind Sie sicher, dass sie das Paket abschliessen wollen?", MsgBoxStyle.YesNo, "Abschluss bestätigen")
+
+
+                If result = MsgBoxResult.Yes Then
+                    '   Update Kopfdata
+                    Me.TBKOMMCOLLI_PAKET_KOPFTableAdapter.cmdUpdate_Gewicht(UserName, CDbl(GESAMTGEWICHTTextBox.Text), PAKET_IDTextBox.Text)
+                    Me.TBKOMMCOLLI_PAKET_KOPFTableAdapter.CmdsetFertig(UserName, CStr(cmbTerminart.SelectedValue), CURRENT_SENDUNG)
+                    pnlAddBarcodes.Visible = False
+                    pnlPaketadd.Visible = False
+
+
+
+                    tsbtnabbruch.Visible = False
+                    btnAddPaket.Enabled = True
+                    tsinfolabel.Text = "Paket " & PAKET_IDTextBox.Text & " erfolgreich abgeschlossen"
+                    tsinfolabel.Visible = True
+
+                End If
+            Catch ex As Exception
+                ShowError("Fehler in Abschluss Paket: " & vbNewLine & ex.Message)
+            End Try
+        End If
+
+    End Sub
+
+    Private Sub BeendenToolStripMenuItem_Click(sender As Object, e As EventArgs)
+        Me.Close()
+    End Sub
+
+    Private Sub AbschlussPaketeToolStripMenuItem_Click(sender As Object, e As EventArgs)
+        frmAbschluss.ShowDialog()
+    End Sub
+
+    Private Sub cmbTerminart_SelectedIndexChanged(sender As Object, e As EventArgs)
+        If cmbTerminart.SelectedIndex <> -1 Then
+            deactivate_Error()
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Only acts while the add panel is hidden, so a second click cannot reset an entry in
+    ''' progress. FindStringExact gives -1 when the saved default client is not in the list, which
+    ''' leaves no client selected.
+    ''' </summary>
+    Private Sub btnAddPaket_Click(sender As Object, e As EventArgs)
+        If pnlPaketadd.Visible = False Then
+            Me.TBWH_MANDANTTableAdapter.Fill(Me.MyDataset.TBWH_MANDANT)
+            pnlPaketadd.Visible = True
+            pnlPaketadd.Dock = DockStyle.Fill
+            If My.Settings.Default_Mandant <> String.Empty Then
+                cmbAuswMandant.SelectedIndex = cmbAuswMandant.FindStringExact(My.Settings.Default_Mandant)
+            Else
+                cmbAuswMandant.SelectedIndex = -1
+            End If
+            txtPackstueck.Text = ""
+
+            btnAddPaket.Enabled = False
+            tsbtnabbruch.Visible = True
+            tsinfolabel.Visible = False
+        End If
+    End Sub
+
+    Private Sub btnAbschlussPakete_Click(sender As Object, e As EventArgs)
+
+        frmAbschluss.ShowDialog()
+    End Sub
+
+    ''' <summary>
+    ''' Highlights the focused field. DirectCast throws if this handler is attached to anything
+    ''' other than a TextBox.
+    ''' </summary>
+    Private Sub textbox_Focus(sender As Object, e As System.EventArgs)
+        Dim txttext As TextBox
+        txttext = DirectCast(sender, TextBox)
+        txttext.BackColor = Color.Lime
+    End Sub
+
+
+    Private Sub textbox_lostFocus(sender As Object, e As System.EventArgs)
+        Dim txttext As TextBox
+        txttext = DirectCast(sender, TextBox)
+        txttext.BackColor = Color.White
+    End Sub
+
+    ''' <summary>
+    ''' Enter on a non-empty field adds the item. An empty field is ignored.
+    ''' </summary>
+    Private Sub txtPackstueck_KeyUp(sender As Object, e As KeyEventArgs)
+        If e.KeyCode = Keys.Enter Then
+            If txtPackstueck.Text <> String.Empty Then
+                AddNew_Colli()
+            End If
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Positions are deleted before the header with the same package id.
+    ''' </summary>
+    Private Sub btndeletePaket_Click(sender As Object, e As EventArgs)
+        Try
+            If txtPaketID.Text <> String.Empty Then
+                Dim result As MsgBoxResult
+                result = MsgBox("Sind Sie sicher, dass sie das Paket '" & txtPaketID.Text & "' löschen wollen?", MsgBoxStyle.YesNo, "Löschen bestätigen")
+
+
+                If result = MsgBoxResult.Yes Then
+                    '   delete pos
+                    Me.TBKOMMCOLLI_PAKET_POSTableAdapter.cmdDelete_nachKopfID(txtPaketID.Text)
+                    'delete kopf
+                    Me.TBKOMMCOLLI_PAKET_KOPFTableAdapter.CMDDeletePaketnachID(txtPaketID.Text)
+                    MsgBox("Paket erfolgreich gelöscht", MsgBoxStyle.Information, "Erfolgsmeldung:")
+                    txtPaketID.Text = ""
+                End If
+            End If
+        Catch ex As Exception
+            ShowError("Fehler in Löschen von Paket: " & vbNewLine & ex.Message)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Index 0 starts a consignment without a parcel field, and index 1 starts a colli with one.
+    ''' This depends on the row order of TBWH_MANDANT. Any other index leaves the controls as they
+    ''' were.
+    ''' </summary>
+    Private Sub cmbAuswMandant_SelectedIndexChanged(sender As Object, e As EventArgs)
+        Select Case cmbAuswMandant.SelectedIndex
+            Case 0
+                lblpackstueck.Visible = False
+                txtPackstueck.Visible = False
+                btnAddNewColli.Text = "Neue Sendung"
+            Case 1
+                lblpackstueck.Visible = True
+                txtPackstueck.Visible = True
+                btnAddNewColli.Text = "Neuer Colli"
+        End Select
+    End Sub
+
+    Private Sub cmbLHM_SelectedIndexChanged(sender As Object, e As EventArgs)
+        If cmbLHM.SelectedIndex <> -1 Then
+            txtScanHUP.Focus()
+            Dim test As Object = cmbLHM.SelectedValue
+            ' If the selected value cannot be assigned, the exception is dropped and aktLHM_ID
+            ' keeps its previous value.
+            Try
+                aktLHM_ID = cmbLHM.SelectedValue
+            Catch ex As Exception
+
+            End Try
+
+
+        End If
+
+    End Sub
+
+    ''' <summary>
+    ''' aktLHM_ID = 0 means no load carrier is chosen, so the scan is discarded and the list is
+    ''' opened. The field is cleared on both paths so the next scan starts empty.
+    ''' </summary>
+    Private Sub txtScanHUP_KeyUp(sender As Object, e As KeyEventArgs)
+        If e.KeyCode = Keys.Enter Then
+            If txtScanHUP.Text <> String.Empty Then
+                If aktLHM_ID = 0 Then
+                    MsgBox("Bitte wählen Sie ein Ladehilfsmittel!", MsgBoxStyle.Information)
+                    cmbLHM.DroppedDown = True
+                    txtScanHUP.Text = ""
+                Else
+                    ' The print button is shown only when AddBarcodeHuP returns False.
+                    If AddBarcodeHuP(txtScanHUP.Text) = False Then
+                        btnPrintOptions.Visible = True
+                    End If
+
+                    txtScanHUP.Text = ""
+                End If
+            End If
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Edits are written straight to the database, keyed by the GUID of the focused row.
+    ''' </summary>
+    Private Sub grvwGridPos_CellValueChanged(sender As Object, e As DevExpress.XtraGrid.Views.Base.CellValueChangedEventArgs)
+        Try
+
+            Select Case e.Column.FieldName
+                Case "GEWICHT"
+                    Dim GUID As Object = grvwGridPos.GetFocusedRowCellValue(grvwGridPos.Columns("GUID"))
+                    Dim value As String = e.Value
+                    ' A decimal comma becomes a dot before the value is stored as text, for
+                    ' example "12,5" becomes "12.5".
+                    value = value.Replace(",", ".")
+                    Dim sql As String = String.Format("UPDATE TBKOMMCOLLI_SDGPOSITIONEN SET GEWICHT = '{0}', GEAENDERTWER = '{2}' WHERE GUID = {1}", Replace(value, "'", "''"), GUID, Replace(UserName, "'", "''"))
+                    If ClassDatabase.Execute_non_Query(sql, True) = False Then
+                    End If
+                Case "POSINHALT"
+                    Dim GUID As Object = grvwGridPos.GetFocusedRowCellValue(grvwGridPos.Columns("GUID"))
+                    Dim value As String = e.Value
+
+                    Dim sql As String = String.Format("UPDATE TBKOMMCOLLI_SDGPOSITIONEN SET POSINHALT = '{0}', GEAENDERTWER = '{2}' WHERE GUID = {1}", Replace(value, "'", "''"), GUID, Replace(UserName, "'", "''"))
+                    If ClassDatabase.Execute_non_Query(sql, True) = True Then
+                        ' The content is copied to the load carrier row the position belongs to,
+                        ' but only after the position update succeeded.
+                        sql = String.Format("UPDATE TBKOMMCOLLI_SDG_LHM SET POSINHALT = '{0}', GEAENDERTWER = '{1}' WHERE GUID = (SELECT SDG_LHM_ID FROM TBKOMMCOLLI_SDGPOSITIONEN WHERE GUID = {2})", Replace(value, "'", "''"), Replace(UserName, "'", "''"), GUID)
+                        ClassDatabase.Execute_non_Query(sql, True)
+                    End If
+            End Select
+
+        Catch ex As Exception
+            MsgBox("Error in grvwGridPos_CellValueChanged:" & vbNewLine & ex.Message, MsgBoxStyle.Critical)
+        End Try
+
+    End Sub
+
+    Private Sub btndeletePos_Click(sender As Object, e As EventArgs)
+        Try
+            Dim GUID As Object = grvwGridPos.GetFocusedRowCellValue(grvwGridPos.Columns("GUID"))
+            Dim Sql As String = String.Format("DELETE FROM TBKOMMCOLLI_SDGPOSITIONEN WHERE GUID = {0}", GUID)
+            If ClassDatabase.Execute_non_Query(Sql, False) = True Then
+                tsinfolabel.Visible = True
+                tsinfolabel.Text = "Position erfolgreich gelöscht - " & Now.ToString
+                Refresh_POS(CURRENT_SENDUNG)
+            End If
+
+        Catch ex As Exception
+            MsgBox("Error in btndeletePos_Click:" & vbNewLine & ex.Message, MsgBoxStyle.Critical)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Marks the current pallet finished, then its positions. If the pallet update fails, SDG_READY
+    ''' becomes False. If the position update fails, the method returns and leaves SDG_READY
+    ''' unchanged.
+    ''' </summary>
+    Private Sub btnPalfertig_Click(sender As Object, e As EventArgs)
+        Try
+
+            Dim SQL As String = String.Format("UPDATE TBKOMMCOLLI_SDG_LHM SET FERTIG = 1, FERTIGWER = '{1}', GEAENDERTWER = '{1}' WHERE GUID = {0}", aktLHM_SDG_ID, Replace(UserName, "'", "''"))
+            If ClassDatabase.Execute_non_Query(SQL, False) = True Then
+                SQL = String.Format("UPDATE TBKOMMCOLLI_SDGPOSITIONEN SET FERTIG = 1, FERTIGWER = '{1}', GEAENDERTWER = '{1}' WHERE SDG_LHM_ID = {0}", aktLHM_SDG_ID, Replace(UserName, "'", "''"))
+                If ClassDatabase.Execute_non_Query(SQL, False) = False Then
+                    Return
+                End If
+                SDG_READY = True
+                ' Tab 0 shows positions, which can be deleted. Tab 1 shows load carriers, where
+                ' the delete button is disabled.
+                If TabControl2.SelectedIndex = 0 Then
+                    Refresh_POS(CURRENT_SENDUNG)
+                    btndeletePosLHM.Text = "Lösche Position/Lieferschein"
+                    btndeletePosLHM.Enabled = True
+                ElseIf TabControl2.SelectedIndex = 1 Then
+                    Refresh_LHM(CURRENT_SENDUNG)
+                    btndeletePosLHM.Text = "Lösche LHM"
+                    btndeletePosLHM.Enabled = False
+                End If
+                tsinfolabel.Visible = True
+                tsinfolabel.Text = "Palette erfolgreich fertig gekennzeichnet - " & Now.ToString
+
+            Else
+                SDG_READY = False
+            End If
+
+        Catch ex As Exception
+            MsgBox("Error in btndeletePos_Click:" & vbNewLine & ex.Message, MsgBoxStyle.Critical)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Finishes the whole consignment: all of its load carriers first, then the consignment row.
+    ''' The screen is only reset when both updates succeed.
+    ''' </summary>
+    Private Sub Button1_Click(sender As Object, e As EventArgs)
+        Try
+
+            Dim SQL As String = String.Format("UPDATE TBKOMMCOLLI_SDG_LHM SET FERTIG = 1, FERTIGWER = '{1}', GEAENDERTWER = '{1}' WHERE SENDUNGNR = {0}", CURRENT_SENDUNG, Replace(UserName, "'", "''"))
+            If ClassDatabase.Execute_non_Query(SQL, False) = True Then
+                SQL = String.Format("UPDATE TBKOMMCOLLI_SENDUNGEN SET FERTIG = 1, FERTIGWER = '{1}', GEAENDERTWER = '{1}' WHERE GUID = {0}", CURRENT_SENDUNG, Replace(UserName, "'", "''"))
+                If ClassDatabase.Execute_non_Query(SQL, False) = True Then
+                    SDG_READY = True
+                    CURRENT_SENDUNG = CURRENT_SENDUNG
+                    pnlHuP.Visible = False
+                    tsbtnabbruch.Visible = False
+                    btnAddPaket.Enabled = True
+                    tsinfolabel.Text = "Vorgang abgebrochen"
+                    tsinfolabel.Visible = True
+                    ListBoxFortras.DataSource = Nothing
+                    ' ShowDialog blocks, so the carrier grid is cleared only after the print
+                    ' dialog closes.
+                    frmPrintOptions.ShowDialog()
+                    GridControlLHM.DataSource = Nothing
+                    GridViewLHM.Columns.Clear()
+                End If
+
+            End If
+
+        Catch ex As Exception
+            MsgBox("Error in Set Sendung fertig:" & vbNewLine & ex.Message, MsgBoxStyle.Critical)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Closes the current pallet's positions and pallet row, then inserts a new pallet for the same
+    ''' consignment with the load carrier selected in cmbLHM.
+    ''' </summary>
+    Private Sub btnnewPallet_Click(sender As Object, e As EventArgs)
+        Dim result As MsgBoxResult
+        result = MsgBox("Sind Sie sicher, dass Sie eine neue Palette mit dem ausgewählten LHM anlegen wollen?", MsgBoxStyle.YesNo, "Bitte bestätigen")
+
+
+        If result = MsgBoxResult.Yes Then
+            Try
+                Dim SQL As String = String.Format("UPDATE TBKOMMCOLLI_SDGPOSITIONEN SET FERTIG = 1, FERTIGWER = '{1}', GEAENDERTWER = '{1}' WHERE SDG_LHM_ID = {0}", aktLHM_SDG_ID, Replace(UserName, "'", "''"))
+                If ClassDatabase.Execute_non_Query(SQL, False) = False Then
+                    Return
+                End If
+                SQL = String.Format("UPDATE TBKOMMCOLLI_SDG_LHM SET FERTIG = 1, FERTIGWER = '{1}', GEAENDERTWER = '{1}' WHERE GUID = {0}", aktLHM_SDG_ID, Replace(UserName, "'", "''"))
+                If ClassDatabase.Execute_non_Query(SQL, False) = True Then
+                    Dim SQLInsert As String = String.Format("INSERT INTO TBKOMMCOLLI_SDG_LHM (SENDUNGNR,LHM_ID,ERSTELLTWER) VALUES ({0},{1},'{2}')", CURRENT_SENDUNG, cmbLHM.SelectedValue, Replace(UserName, "'", "''"))
+                    If ClassDatabase.Execute_non_Query(SQLInsert, True) = True Then
+                        ' The new pallet id is taken as the highest GUID in the whole table at
+                        ' this moment. The label and carrier list update only when it is above 0.
+                        aktLHM_SDG_ID = ClassDatabase.Execute_Scalar("SELECT MAX(GUID) FROM TBKOMMCOLLI_SDG_LHM", True)
+                        If aktLHM_SDG_ID > 0 Then
+                            btnPalfertig.Text = "Palette (" & aktLHM_SDG_ID.ToString & ", " & cmbLHM.Text & ") fertig"
+                            Refresh_LHM(CURRENT_SENDUNG)
+                        End If
+
+                    Else
+                        MsgBox("Konnte kein neues LHM anlegen...Log prüfen!", MsgBoxStyle.Exclamation)
+                    End If
+                    ' Positions are refreshed once the old pallet is closed, even if the insert
+                    ' failed.
+                    Refresh_POS(CURRENT_SENDUNG)
+                End If
+
+            Catch ex As Exception
+                MsgBox("Error in btnnewPallet_Click:" & vbNewLine & ex.Message, MsgBoxStyle.Critical)
+            End Try
+
+        End If
+    End Sub
+
+    Private Sub txtScanHUP_TextChanged(sender As Object, e As EventArgs)
+
+    End Sub
+
+    Private Sub Button1_Click_1(sender As Object, e As EventArgs)
+
+        ' CURR_IP_PRINTER is Nothing until a shipper type has been chosen.
+        If IsNothing(CURR_IP_PRINTER) Then
+            MsgBox("Bitte wählen Sie den Versendertyp aus! (HuP oder GLS)", MsgBoxStyle.Information)
+        Else
+            frmPrintOptions.ShowDialog()
+        End If
+    End Sub
+
+    Public Sub New()
+
+        ' The default font must be set before InitializeComponent so the DevExpress controls
+        ' created there use it.
+        DevExpress.XtraEditors.WindowsFormsSettings.DefaultFont = New System.Drawing.Font("Segoe UI", 12)
+        ' This call is required by the designer.
+        InitializeComponent()
+
+    End Sub
+
+    ''' <summary>
+    ''' Adds a coded note to the consignment. A key must be chosen, but the text may be empty. The
+    ''' text field is cleared only after the insert succeeds.
+    ''' </summary>
+    Private Sub btnAddTextschlüssel_Click(sender As Object, e As EventArgs)
+        Try
+            If cmbTextschlüssel.SelectedIndex <> -1 Then
+                Dim SQL As String = String.Format("INSERT INTO TBKOMMCOLLI_HINWEIS (SENDUNGNR,TEXTSCHLUSSEL_ID,TEXT,ERSTELLTWER) VALUES ({0},{1},'{2}','{3}')",
+                                                  CURRENT_SENDUNG,
+                                                  cmbTextschlüssel.SelectedValue,
+                                                  Replace(txtHinweistext.Text, "'", "''"),
+                                                  Replace(UserName, "'", "''"))
+
+                If ClassDatabase.Execute_non_Query(SQL, False) = True Then
+                    txtHinweistext.Text = ""
+                    ' The list is bound on first use because cancelling or finishing unbinds it.
+                    If IsNothing(ListBoxFortras.DataSource) Then
+                        ListBoxFortras.DataSource = Me.TBKOMMCOLLI_HINWEISBindingSource
+                        ListBoxFortras.DisplayMember = "BEZEICHNUNG"
+                        ListBoxFortras.ValueMember = "GUID"
+                    End If
+                    Me.TBKOMMCOLLI_HINWEISTableAdapter.Fill(Me.MyDataset.TBKOMMCOLLI_HINWEIS, CURRENT_SENDUNG)
+                    tsinfolabel.Visible = True
+                    tsinfolabel.Text = "Update Textschlüssel erfolgreich - " & Now.ToString
+                End If
+            End If
+
+        Catch ex As Exception
+            MsgBox("Error in Add Textschlüssel:" & vbNewLine & ex.Message, MsgBoxStyle.Critical)
+        End Try
+    End Sub
+
+    Private Sub btnPrintOptions_Click(sender As Object, e As EventArgs)
+        CURRENT_SENDUNG = CURRENT_SENDUNG
+
+        frmPrintOptions.ShowDialog()
+    End Sub
+
+    Private Sub btnFreitext_Click(sender As Object, e As EventArgs)
+        ' An empty text is never written, so an existing BEMERKUNG cannot be cleared from here.
+        If txtFreitext.Text <> "" Then     '   Update Freitext
+            Dim SQL As String = String.Format("UPDATE TBKOMMCOLLI_SENDUNGEN SET BEMERKUNG = '{0}' WHERE GUID = {1}",
+                                              Replace(txtFreitext.Text, "'", "''"),
+                                              CURRENT_SENDUNG)
+
+            If ClassDatabase.Execute_non_Query(SQL, True) = True Then
+                tsinfolabel.Visible = True
+                tsinfolabel.Text = "Update Freitext erfolgreich - " & Now.ToString
+            End If
+        End If
+    End Sub
+
+    Private Sub btnChangeAdress_Click(sender As Object, e As EventArgs)
+        frmAdressChange.ShowDialog()
+    End Sub
+
+    ''' <summary>
+    ''' Removes the consignment's most recent note, the one with the highest GUID. With no notes,
+    ''' the subquery yields NULL and no row matches.
+    ''' </summary>
+    Private Sub Button2_Click(sender As Object, e As EventArgs)
+        Dim SQL As String = String.Format("DELETE FROM TBKOMMCOLLI_HINWEIS WHERE GUID = (SELECT MAX(GUID) FROM TBKOMMCOLLI_HINWEIS WHERE SENDUNGNR = {0})", CURRENT_SENDUNG)
+
+        If ClassDatabase.Execute_non_Query(SQL, False) = True Then
+            If IsNothing(ListBoxFortras.DataSource) Then
+                ListBoxFortras.DataSource = Me.TBKOMMCOLLI_HINWEISBindingSource
+                ListBoxFortras.DisplayMember = "BEZEICHNUNG"
+                ListBoxFortras.ValueMember = "GUID"
+            End If
+            Me.TBKOMMCOLLI_HINWEISTableAdapter.Fill(Me.MyDataset.TBKOMMCOLLI_HINWEIS, CURRENT_SENDUNG)
+            tsinfolabel.Visible = True
+            tsinfolabel.Text = "Löschen Textschlüssel erfolgreich - " & Now.ToString
+        End If
+    End Sub
+End Class

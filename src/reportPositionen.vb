@@ -1,0 +1,6 @@
+''' <summary>
+''' Report rows are limited to those whose GUID equals the SendungNr parameter.
+''' </summary>
+Public Class reportPositionen
+
+End Class
