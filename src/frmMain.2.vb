@@ -61,7 +61,7 @@ Partial Public Class frmMain
     ''' table adapters remove positions before the header. Both paths end by resetting the panel,
     ''' the note list and the text fields.
     ''' </summary>
-    Private Sub tsbtnabbruch_Click(sender As Object, e As EventArgs)
+    Private Sub tsbtnabbruch_Click(sender As Object, e As EventArgs) Handles tsbtnabbruch.Click
         Try
             Select Case aktMandant
                 Case "HUP"
@@ -101,7 +101,7 @@ Partial Public Class frmMain
     ''' most 40 kg, and at least one delivery note is scanned. The checks run in that order and stop
     ''' at the first failure.
     ''' </summary>
-    Private Sub btnAbschluss_Click(sender As Object, e As EventArgs)
+    Private Sub btnAbschluss_Click(sender As Object, e As EventArgs) Handles btnAbschluss.Click
         If cmbTerminart.SelectedIndex = -1 Then
             ShowError("Fehlende Eingabe: " & vbNewLine & "Bitte wählen Sie eine Terminart aus der Auswahlliste")
         Else
@@ -154,15 +154,15 @@ Partial Public Class frmMain
 
     End Sub
 
-    Private Sub BeendenToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub BeendenToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles BeendenToolStripMenuItem.Click
         Me.Close()
     End Sub
 
-    Private Sub AbschlussPaketeToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub AbschlussPaketeToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles AbschlussPaketeToolStripMenuItem.Click
         frmAbschluss.ShowDialog()
     End Sub
 
-    Private Sub cmbTerminart_SelectedIndexChanged(sender As Object, e As EventArgs)
+    Private Sub cmbTerminart_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbTerminart.SelectedIndexChanged
         If cmbTerminart.SelectedIndex <> -1 Then
             deactivate_Error()
         End If
@@ -173,7 +173,7 @@ Partial Public Class frmMain
     ''' progress. FindStringExact gives -1 when the saved default client is not in the list, which
     ''' leaves no client selected.
     ''' </summary>
-    Private Sub btnAddPaket_Click(sender As Object, e As EventArgs)
+    Private Sub btnAddPaket_Click(sender As Object, e As EventArgs) Handles btnAddPaket.Click
         If pnlPaketadd.Visible = False Then
             Me.TBWH_MANDANTTableAdapter.Fill(Me.MyDataset.TBWH_MANDANT)
             pnlPaketadd.Visible = True
@@ -191,7 +191,7 @@ Partial Public Class frmMain
         End If
     End Sub
 
-    Private Sub btnAbschlussPakete_Click(sender As Object, e As EventArgs)
+    Private Sub btnAbschlussPakete_Click(sender As Object, e As EventArgs) Handles btnAbschlussPakete.Click
 
         frmAbschluss.ShowDialog()
     End Sub
@@ -200,14 +200,14 @@ Partial Public Class frmMain
     ''' Highlights the focused field. DirectCast throws if this handler is attached to anything
     ''' other than a TextBox.
     ''' </summary>
-    Private Sub textbox_Focus(sender As Object, e As System.EventArgs)
+    Private Sub textbox_Focus(sender As Object, e As System.EventArgs) Handles txtPackstueck.GotFocus, GESAMTGEWICHTTextBox.GotFocus, txtScan.GotFocus, txtPaketID.GotFocus, txtFreitext.GotFocus, txtHinweistext.GotFocus, txtScanHUP.GotFocus
         Dim txttext As TextBox
         txttext = DirectCast(sender, TextBox)
         txttext.BackColor = Color.Lime
     End Sub
 
 
-    Private Sub textbox_lostFocus(sender As Object, e As System.EventArgs)
+    Private Sub textbox_lostFocus(sender As Object, e As System.EventArgs) Handles txtPackstueck.LostFocus, GESAMTGEWICHTTextBox.LostFocus, txtScan.LostFocus, txtPaketID.LostFocus, txtFreitext.LostFocus, txtHinweistext.LostFocus, txtScanHUP.LostFocus
         Dim txttext As TextBox
         txttext = DirectCast(sender, TextBox)
         txttext.BackColor = Color.White
@@ -216,7 +216,7 @@ Partial Public Class frmMain
     ''' <summary>
     ''' Enter on a non-empty field adds the item. An empty field is ignored.
     ''' </summary>
-    Private Sub txtPackstueck_KeyUp(sender As Object, e As KeyEventArgs)
+    Private Sub txtPackstueck_KeyUp(sender As Object, e As KeyEventArgs) Handles txtPackstueck.KeyUp
         If e.KeyCode = Keys.Enter Then
             If txtPackstueck.Text <> String.Empty Then
                 AddNew_Colli()
@@ -227,7 +227,7 @@ Partial Public Class frmMain
     ''' <summary>
     ''' Positions are deleted before the header with the same package id.
     ''' </summary>
-    Private Sub btndeletePaket_Click(sender As Object, e As EventArgs)
+    Private Sub btndeletePaket_Click(sender As Object, e As EventArgs) Handles btndeletePaket.Click
         Try
             If txtPaketID.Text <> String.Empty Then
                 Dim result As MsgBoxResult
@@ -253,7 +253,7 @@ Partial Public Class frmMain
     ''' This depends on the row order of TBWH_MANDANT. Any other index leaves the controls as they
     ''' were.
     ''' </summary>
-    Private Sub cmbAuswMandant_SelectedIndexChanged(sender As Object, e As EventArgs)
+    Private Sub cmbAuswMandant_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbAuswMandant.SelectedIndexChanged
         Select Case cmbAuswMandant.SelectedIndex
             Case 0
                 lblpackstueck.Visible = False
@@ -266,7 +266,7 @@ Partial Public Class frmMain
         End Select
     End Sub
 
-    Private Sub cmbLHM_SelectedIndexChanged(sender As Object, e As EventArgs)
+    Private Sub cmbLHM_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbLHM.SelectedIndexChanged
         If cmbLHM.SelectedIndex <> -1 Then
             txtScanHUP.Focus()
             Dim test As Object = cmbLHM.SelectedValue
@@ -287,7 +287,7 @@ Partial Public Class frmMain
     ''' aktLHM_ID = 0 means no load carrier is chosen, so the scan is discarded and the list is
     ''' opened. The field is cleared on both paths so the next scan starts empty.
     ''' </summary>
-    Private Sub txtScanHUP_KeyUp(sender As Object, e As KeyEventArgs)
+    Private Sub txtScanHUP_KeyUp(sender As Object, e As KeyEventArgs) Handles txtScanHUP.KeyUp
         If e.KeyCode = Keys.Enter Then
             If txtScanHUP.Text <> String.Empty Then
                 If aktLHM_ID = 0 Then
@@ -309,7 +309,7 @@ Partial Public Class frmMain
     ''' <summary>
     ''' Edits are written straight to the database, keyed by the GUID of the focused row.
     ''' </summary>
-    Private Sub grvwGridPos_CellValueChanged(sender As Object, e As DevExpress.XtraGrid.Views.Base.CellValueChangedEventArgs)
+    Private Sub grvwGridPos_CellValueChanged(sender As Object, e As DevExpress.XtraGrid.Views.Base.CellValueChangedEventArgs) Handles grvwGridPos.CellValueChanged
         Try
 
             Select Case e.Column.FieldName
@@ -341,7 +341,7 @@ Partial Public Class frmMain
 
     End Sub
 
-    Private Sub btndeletePos_Click(sender As Object, e As EventArgs)
+    Private Sub btndeletePos_Click(sender As Object, e As EventArgs) Handles btndeletePosLHM.Click
         Try
             Dim GUID As Object = grvwGridPos.GetFocusedRowCellValue(grvwGridPos.Columns("GUID"))
             Dim Sql As String = String.Format("DELETE FROM TBKOMMCOLLI_SDGPOSITIONEN WHERE GUID = {0}", GUID)
@@ -361,7 +361,7 @@ Partial Public Class frmMain
     ''' becomes False. If the position update fails, the method returns and leaves SDG_READY
     ''' unchanged.
     ''' </summary>
-    Private Sub btnPalfertig_Click(sender As Object, e As EventArgs)
+    Private Sub btnPalfertig_Click(sender As Object, e As EventArgs) Handles btnPalfertig.Click
         Try
 
             Dim SQL As String = String.Format("UPDATE TBKOMMCOLLI_SDG_LHM SET FERTIG = 1, FERTIGWER = '{1}', GEAENDERTWER = '{1}' WHERE GUID = {0}", aktLHM_SDG_ID, Replace(UserName, "'", "''"))
@@ -398,7 +398,7 @@ Partial Public Class frmMain
     ''' Finishes the whole consignment: all of its load carriers first, then the consignment row.
     ''' The screen is only reset when both updates succeed.
     ''' </summary>
-    Private Sub Button1_Click(sender As Object, e As EventArgs)
+    Private Sub Button1_Click(sender As Object, e As EventArgs) Handles btnSendungFertig.Click
         Try
 
             Dim SQL As String = String.Format("UPDATE TBKOMMCOLLI_SDG_LHM SET FERTIG = 1, FERTIGWER = '{1}', GEAENDERTWER = '{1}' WHERE SENDUNGNR = {0}", CURRENT_SENDUNG, Replace(UserName, "'", "''"))
@@ -431,7 +431,7 @@ Partial Public Class frmMain
     ''' Closes the current pallet's positions and pallet row, then inserts a new pallet for the same
     ''' consignment with the load carrier selected in cmbLHM.
     ''' </summary>
-    Private Sub btnnewPallet_Click(sender As Object, e As EventArgs)
+    Private Sub btnnewPallet_Click(sender As Object, e As EventArgs) Handles btnnewPallet.Click
         Dim result As MsgBoxResult
         result = MsgBox("Sind Sie sicher, dass Sie eine neue Palette mit dem ausgewählten LHM anlegen wollen?", MsgBoxStyle.YesNo, "Bitte bestätigen")
 
@@ -469,11 +469,11 @@ Partial Public Class frmMain
         End If
     End Sub
 
-    Private Sub txtScanHUP_TextChanged(sender As Object, e As EventArgs)
+    Private Sub txtScanHUP_TextChanged(sender As Object, e As EventArgs) Handles txtScanHUP.TextChanged
 
     End Sub
 
-    Private Sub Button1_Click_1(sender As Object, e As EventArgs)
+    Private Sub Button1_Click_1(sender As Object, e As EventArgs) Handles Button1.Click
 
         ' CURR_IP_PRINTER is Nothing until a shipper type has been chosen.
         If IsNothing(CURR_IP_PRINTER) Then
@@ -497,7 +497,7 @@ Partial Public Class frmMain
     ''' Adds a coded note to the consignment. A key must be chosen, but the text may be empty. The
     ''' text field is cleared only after the insert succeeds.
     ''' </summary>
-    Private Sub btnAddTextschlüssel_Click(sender As Object, e As EventArgs)
+    Private Sub btnAddTextschlüssel_Click(sender As Object, e As EventArgs) Handles btnAddTextschlüssel.Click
         Try
             If cmbTextschlüssel.SelectedIndex <> -1 Then
                 Dim SQL As String = String.Format("INSERT INTO TBKOMMCOLLI_HINWEIS (SENDUNGNR,TEXTSCHLUSSEL_ID,TEXT,ERSTELLTWER) VALUES ({0},{1},'{2}','{3}')",
@@ -525,13 +525,13 @@ Partial Public Class frmMain
         End Try
     End Sub
 
-    Private Sub btnPrintOptions_Click(sender As Object, e As EventArgs)
+    Private Sub btnPrintOptions_Click(sender As Object, e As EventArgs) Handles btnPrintOptions.Click
         CURRENT_SENDUNG = CURRENT_SENDUNG
 
         frmPrintOptions.ShowDialog()
     End Sub
 
-    Private Sub btnFreitext_Click(sender As Object, e As EventArgs)
+    Private Sub btnFreitext_Click(sender As Object, e As EventArgs) Handles btnFreitext.Click
         ' An empty text is never written, so an existing BEMERKUNG cannot be cleared from here.
         If txtFreitext.Text <> "" Then     '   Update Freitext
             Dim SQL As String = String.Format("UPDATE TBKOMMCOLLI_SENDUNGEN SET BEMERKUNG = '{0}' WHERE GUID = {1}",
@@ -545,7 +545,7 @@ Partial Public Class frmMain
         End If
     End Sub
 
-    Private Sub btnChangeAdress_Click(sender As Object, e As EventArgs)
+    Private Sub btnChangeAdress_Click(sender As Object, e As EventArgs) Handles btnChangeAdress.Click
         frmAdressChange.ShowDialog()
     End Sub
 
@@ -553,7 +553,7 @@ Partial Public Class frmMain
     ''' Removes the consignment's most recent note, the one with the highest GUID. With no notes,
     ''' the subquery yields NULL and no row matches.
     ''' </summary>
-    Private Sub Button2_Click(sender As Object, e As EventArgs)
+    Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click
         Dim SQL As String = String.Format("DELETE FROM TBKOMMCOLLI_HINWEIS WHERE GUID = (SELECT MAX(GUID) FROM TBKOMMCOLLI_HINWEIS WHERE SENDUNGNR = {0})", CURRENT_SENDUNG)
 
         If ClassDatabase.Execute_non_Query(SQL, False) = True Then

@@ -110,6 +110,32 @@ Private Shared Sub AutoSaveSettings(sender As Global.System.Object, e As Global.
                 Return CType(Me("CP2DDConnectionString"), String)
             End Get
         End Property
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),
+         Global.System.Configuration.ApplicationScopedSettingAttribute(),
+         Global.System.Configuration.DefaultSettingValueAttribute("172.24.10.18")>
+        Public ReadOnly Property LabelPrinter_IP() As String
+            Get
+                Return CType(Me("LabelPrinter_IP"), String)
+            End Get
+        End Property
+
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),
+         Global.System.Configuration.ApplicationScopedSettingAttribute(),
+         Global.System.Configuration.DefaultSettingValueAttribute("Data Source=192.168.13.101;Initial Catalog=SCHAUM_IID;Persist Security Info=True;User ID=sa;Password=<password>")>
+        Public ReadOnly Property Abschluss_ConnectionString() As String
+            Get
+                Return CType(Me("Abschluss_ConnectionString"), String)
+            End Get
+        End Property
+
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),
+         Global.System.Configuration.ApplicationScopedSettingAttribute(),
+         Global.System.Configuration.DefaultSettingValueAttribute("Data Source=192.168.13.101;Initial Catalog=CP2DD;Persist Security Info=True;User ID=sa;Password=<password>")>
+        Public ReadOnly Property Abschluss_ConnStringTorlevik() As String
+            Get
+                Return CType(Me("Abschluss_ConnStringTorlevik"), String)
+            End Get
+        End Property
     End Class
 End Namespace
 
