@@ -6,6 +6,9 @@ cd "$(dirname "$0")/.."
 export LANG=de_DE.UTF-8 MONO_IOMAP=all
 bash stubs/standins.sh start test || exit 1
 trap 'bash stubs/standins.sh stop test' EXIT
+# The settings the tests save go to a fresh folder, so that no earlier run leaks into this one.
+export XDG_DATA_HOME=$PWD/run/test/userdata XDG_CONFIG_HOME=$PWD/run/test/userconfig
+rm -rf "$XDG_DATA_HOME" "$XDG_CONFIG_HOME"
 rm -rf tests/TestResults
 xvfb-run -a dotnet test tests/KommiCollo.Tests.vbproj --logger "trx;LogFileName=results.trx" --logger "console;verbosity=normal"
 rc=$?
