@@ -1,0 +1,315 @@
+-- KommiCollo: database SCHAUM_IID
+-- Tables, views and procedures the program uses, plus the reference rows without which it
+-- cannot be used (clients HuP and GLS, appointment types, load-carrier types, text keys).
+-- Run against an empty database named SCHAUM_IID. Batches are separated by GO.
+--
+-- Notes on names the program relies on:
+--  * The clients HuP (GUID 1) and GLS (GUID 2) must stay in this order: frmMain and
+--    frmAbschluss switch on list index 0 = HuP and 1 = GLS and on the texts of KURZNAME.
+--  * TBKOMMCOLLI_LHM is a view over the load carriers of the consignments
+--    (TBKOMMCOLLI_SDG_LHM) joined to the load-carrier types (TBKOMMCOLLI_LHM_TYP): the
+--    positions query joins TBKOMMCOLLI_SDGPOSITIONEN.SDG_LHM_ID (a TBKOMMCOLLI_SDG_LHM GUID)
+--    to TBKOMMCOLLI_LHM.GUID and reads LHM, the carrier type's text. The list of carrier types
+--    to choose from is TBKOMMCOLLI_LHM_TYP (GUID, LHM, LHM_KZ).
+--  * NVE: TBKOMMCOLLI_SDG_LHM.NVE holds the 18-digit SSCC of a carrier when one is stored;
+--    otherwise the views derive one from the carrier's GUID: extension digit 3, company prefix
+--    4260009476, the GUID as 6-digit serial and the GS1 check digit (modulo 10, weights 3/1).
+--  * TBKOMMCOLLI_PAKET_KOPF.EXPORTDATEI records the .ar export file of a closed package;
+--    VWKOMMCOLLI_ABSCHLUSS_PAKET lists finished packages that have none yet.
+
+-- ---------------------------------------------------------------------------------------
+-- Clients
+-- ---------------------------------------------------------------------------------------
+CREATE TABLE dbo.TBKOMMCOLLI_MANDANT (
+    GUID INT IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    NAME VARCHAR(50) NULL,
+    KURZNAME VARCHAR(10) NOT NULL,
+    SPEICHERORT VARCHAR(255) NULL,
+    PRAEFIX VARCHAR(10) NULL,
+    TRENNUNG_BC VARCHAR(5) NULL,
+    PRINTER_NAME VARCHAR(100) NULL,
+    ERFASSTWER VARCHAR(30) NULL,
+    ERFASSTWANN DATETIME NOT NULL DEFAULT (GETDATE()),
+    GEANDERTWER VARCHAR(30) NULL,
+    GEAENDERTWANN DATETIME NULL
+)
+GO
+
+-- Client list for the choice boxes (frmMain, frmStammdatenverwaltung).
+CREATE VIEW dbo.TBWH_MANDANT AS
+SELECT M.GUID, M.KURZNAME, M.NAME, M.PRAEFIX, M.TRENNUNG_BC, M.PRINTER_NAME, M.SPEICHERORT
+FROM dbo.TBKOMMCOLLI_MANDANT AS M
+GO
+
+-- Appointment types per client (TERMIN_KZ is written to the package and to the .ar export,
+-- three characters wide).
+CREATE TABLE dbo.TBKOMMCOLLI_TERMINART (
+    GUID INT IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    MANDANT_ID INT NOT NULL,
+    TERMIN_BEZEICHNUNG VARCHAR(50) NULL,
+    TERMIN_KZ VARCHAR(10) NULL,
+    ERFASSTWER VARCHAR(30) NULL,
+    ERFASSTWANN DATETIME NOT NULL DEFAULT (GETDATE()),
+    GEANDERTWER VARCHAR(30) NULL,
+    GEAENDERTWANN DATETIME NULL
+)
+GO
+
+-- ---------------------------------------------------------------------------------------
+-- GLS packages
+-- ---------------------------------------------------------------------------------------
+CREATE TABLE dbo.TBKOMMCOLLI_PAKET_KOPF (
+    GUID INT IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    MANDANT_ID INT NOT NULL,
+    PAKET_ID VARCHAR(30) NULL,
+    FERTIG BIT NOT NULL DEFAULT 0,
+    FERTIG_WANN DATETIME NULL,
+    ERFASSTWO VARCHAR(30) NOT NULL DEFAULT (''),
+    ERFASSTWER VARCHAR(30) NOT NULL DEFAULT (''),
+    ERFASSTWANN DATETIME NOT NULL DEFAULT (GETDATE()),
+    GEANDERTWER VARCHAR(30) NULL,
+    GEAENDERTWANN DATETIME NULL,
+    TERMIN_KZ VARCHAR(10) NULL,
+    ANZ_PACKSTUECK SMALLINT NULL,
+    GESAMTGEWICHT FLOAT NULL,
+    EXPORTDATEI VARCHAR(255) NULL,
+    EXPORTWANN DATETIME NULL
+)
+GO
+
+-- Delivery notes scanned into a package: barcode <bestellnr>|<eingang_nr> (or _ as separator).
+CREATE TABLE dbo.TBKOMMCOLLI_PAKET_POS (
+    GUID INT IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    KOPF_ID INT NOT NULL,
+    VKOPF_BESTELLNR BIGINT NULL,
+    VKOPF_EINGANGNR BIGINT NULL,
+    BARCODE VARCHAR(50) NULL,
+    ERFASSTWER VARCHAR(30) NULL,
+    ERFASSTWANN DATETIME NOT NULL DEFAULT (GETDATE())
+)
+GO
+
+-- Delivery-note numbers of a package; the first column is joined with commas into the
+-- .ar export line (frmAbschluss.Verarbeite_Paket).
+CREATE VIEW dbo.TBKOMMCOLLI_PAKET_POS_LS AS
+SELECT CAST(P.VKOPF_EINGANGNR AS VARCHAR(20)) AS LIEFERSCHEIN, P.KOPF_ID, P.GUID, P.VKOPF_BESTELLNR
+FROM dbo.TBKOMMCOLLI_PAKET_POS AS P
+GO
+
+-- Finished packages that are not yet exported, with the client's short name.
+CREATE VIEW dbo.VWKOMMCOLLI_ABSCHLUSS_PAKET AS
+SELECT K.GUID, K.MANDANT_ID, M.KURZNAME AS Mandant, K.PAKET_ID, K.TERMIN_KZ, K.ANZ_PACKSTUECK,
+       K.GESAMTGEWICHT, K.FERTIG, ISNULL(K.FERTIG_WANN, K.ERFASSTWANN) AS Gepackt, K.EXPORTDATEI
+FROM dbo.TBKOMMCOLLI_PAKET_KOPF AS K
+     INNER JOIN dbo.TBKOMMCOLLI_MANDANT AS M ON K.MANDANT_ID = M.GUID
+WHERE K.FERTIG = 1 AND K.EXPORTDATEI IS NULL
+GO
+
+-- ---------------------------------------------------------------------------------------
+-- HuP consignments
+-- ---------------------------------------------------------------------------------------
+CREATE TABLE dbo.TBKOMMCOLLI_SENDUNGEN (
+    GUID INT IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    MANDANT_ID INT NULL,
+    VKKOPF_BESTELLNR BIGINT NULL,
+    NAME1 VARCHAR(50) NULL,
+    NAME2 VARCHAR(50) NULL,
+    NAME3 VARCHAR(50) NULL,
+    STRASSE VARCHAR(50) NULL,
+    PLZ VARCHAR(10) NULL,
+    ORT VARCHAR(50) NULL,
+    LAND VARCHAR(10) NULL,
+    BEMERKUNG VARCHAR(255) NULL,
+    FERTIG BIT NOT NULL DEFAULT 0,
+    FERTIGWER VARCHAR(30) NULL,
+    FERTIGWANN DATETIME NULL,
+    UEBERTRAGEN BIT NOT NULL DEFAULT 0,
+    BORDERONR INT NULL,
+    ABHOLDATUM DATETIME NULL,
+    ERSTELLTWER VARCHAR(30) NULL,
+    ERSTELLTWANN DATETIME NOT NULL DEFAULT (GETDATE()),
+    GEAENDERTWER VARCHAR(30) NULL,
+    GEAENDERTWANN DATETIME NULL
+)
+GO
+
+-- Load-carrier types (Europalette, Gitterbox, ...): the list to choose from.
+CREATE TABLE dbo.TBKOMMCOLLI_LHM_TYP (
+    GUID INT IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    LHM VARCHAR(50) NOT NULL,
+    LHM_KZ VARCHAR(10) NULL,
+    ERFASSTWER VARCHAR(30) NULL,
+    ERFASSTWANN DATETIME NOT NULL DEFAULT (GETDATE())
+)
+GO
+
+-- Load carriers (pallets) of a consignment; LHM_ID is a TBKOMMCOLLI_LHM_TYP GUID.
+CREATE TABLE dbo.TBKOMMCOLLI_SDG_LHM (
+    GUID INT IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    SENDUNGNR INT NOT NULL,
+    LHM_ID INT NOT NULL,
+    NVE VARCHAR(18) NULL,
+    POSINHALT VARCHAR(100) NULL,
+    FERTIG BIT NOT NULL DEFAULT 0,
+    FERTIGWER VARCHAR(30) NULL,
+    FERTIGWANN DATETIME NULL,
+    ERSTELLTWER VARCHAR(30) NULL,
+    ERSTELLTWANN DATETIME NOT NULL DEFAULT (GETDATE()),
+    GEAENDERTWER VARCHAR(30) NULL,
+    GEAENDERTWANN DATETIME NULL
+)
+GO
+
+-- Positions (delivery notes) of a consignment on a load carrier.
+CREATE TABLE dbo.TBKOMMCOLLI_SDGPOSITIONEN (
+    GUID INT IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    SENDUNGNR INT NOT NULL,
+    SDG_LHM_ID INT NOT NULL,
+    PACKSTUECKANZAHL TINYINT NOT NULL DEFAULT 0,
+    POSINHALT VARCHAR(100) NOT NULL DEFAULT (''),
+    GEWICHT FLOAT NOT NULL DEFAULT 0,
+    FRACHTPFLICTGEWICHT FLOAT NOT NULL DEFAULT 0,
+    REFERENZ VARCHAR(50) NULL,
+    NVE VARCHAR(18) NULL,
+    FERTIG BIT NOT NULL DEFAULT 0,
+    FERTIGWER VARCHAR(30) NULL,
+    FERTIGWANN DATETIME NULL,
+    ERSTELLTWER VARCHAR(30) NOT NULL DEFAULT (''),
+    ERSTELLTWANN DATETIME NOT NULL DEFAULT (GETDATE()),
+    GEAENDERTWER VARCHAR(30) NULL,
+    GEAENDERTWANN DATETIME NULL
+)
+GO
+
+-- Load carriers with their type text (LHM) and NVE. GUID is the TBKOMMCOLLI_SDG_LHM GUID,
+-- which is what TBKOMMCOLLI_SDGPOSITIONEN.SDG_LHM_ID holds.
+CREATE VIEW dbo.TBKOMMCOLLI_LHM AS
+SELECT L.GUID, L.SENDUNGNR, L.LHM_ID, T.LHM, T.LHM_KZ,
+       ISNULL(L.NVE, CAST(CAST(342600094760000000 AS BIGINT) + CAST(L.GUID AS BIGINT) * 10
+           + (10 - (71 + 3 * (L.GUID % 10) + (L.GUID / 10) % 10 + 3 * ((L.GUID / 100) % 10)
+                    + (L.GUID / 1000) % 10 + 3 * ((L.GUID / 10000) % 10) + (L.GUID / 100000) % 10) % 10) % 10
+           AS VARCHAR(18))) AS NVE,
+       L.POSINHALT, L.FERTIG, L.FERTIGWER, L.FERTIGWANN, L.ERSTELLTWER, L.ERSTELLTWANN
+FROM dbo.TBKOMMCOLLI_SDG_LHM AS L
+     INNER JOIN dbo.TBKOMMCOLLI_LHM_TYP AS T ON L.LHM_ID = T.GUID
+GO
+
+-- Text keys for coded notes.
+CREATE TABLE dbo.TBKOMMCOLLI_TEXTSCHLUESSEL (
+    GUID INT IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    TEXTSCHLUESSEL VARCHAR(10) NOT NULL,
+    BEZEICHNUNG VARCHAR(100) NOT NULL,
+    ERFASSTWER VARCHAR(30) NULL,
+    ERFASSTWANN DATETIME NOT NULL DEFAULT (GETDATE())
+)
+GO
+
+-- Coded notes of a consignment; TEXTSCHLUSSEL_ID is a TBKOMMCOLLI_TEXTSCHLUESSEL GUID.
+CREATE TABLE dbo.TBKOMMCOLLI_HINWEIS (
+    GUID INT IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    SENDUNGNR INT NOT NULL,
+    TEXTSCHLUSSEL_ID INT NOT NULL,
+    TEXT VARCHAR(255) NULL,
+    ERSTELLTWER VARCHAR(30) NULL,
+    ERSTELLTWANN DATETIME NOT NULL DEFAULT (GETDATE())
+)
+GO
+
+-- Consignment overview (frmAbschluss, HuP).
+CREATE VIEW dbo.VWKOMMCOLLI_UEBERSICHT AS
+SELECT S.GUID, S.MANDANT_ID, S.UEBERTRAGEN, S.ABHOLDATUM, S.BORDERONR,
+       (SELECT ISNULL(SUM(P.GEWICHT), 0) FROM dbo.TBKOMMCOLLI_SDGPOSITIONEN AS P WHERE P.SENDUNGNR = S.GUID) AS SDG_GEWICHT,
+       S.NAME1 AS EMP, S.NAME2 AS EMP_ZUSATZ, S.PLZ AS EMP_PLZ_STR, S.ORT AS EMP_ORT,
+       S.STRASSE AS EMP_STRASSE, S.LAND AS EMP_LAND, S.FERTIG, S.ERSTELLTWANN
+FROM dbo.TBKOMMCOLLI_SENDUNGEN AS S
+GO
+
+-- Load carriers of a consignment for the delivery list and the NVE labels: GUID is the
+-- consignment's GUID, NVE the carrier's NVE, POSINHALT the carrier's content. Only carriers
+-- with at least one position are listed.
+CREATE VIEW dbo.VWHUP_REPORT1 AS
+SELECT S.GUID, L.GUID AS SDG_LHM_ID, L.NVE, L.POSINHALT, L.LHM,
+       (SELECT ISNULL(SUM(P.GEWICHT), 0) FROM dbo.TBKOMMCOLLI_SDGPOSITIONEN AS P WHERE P.SDG_LHM_ID = L.GUID) AS LHM_GEWICHT,
+       S.NAME1, S.NAME2, S.NAME3, S.STRASSE, S.PLZ, S.ORT, S.LAND, S.BEMERKUNG
+FROM dbo.TBKOMMCOLLI_SENDUNGEN AS S
+     INNER JOIN dbo.TBKOMMCOLLI_LHM AS L ON L.SENDUNGNR = S.GUID
+WHERE L.GUID IN (SELECT P2.SDG_LHM_ID FROM dbo.TBKOMMCOLLI_SDGPOSITIONEN AS P2)
+GO
+
+-- ---------------------------------------------------------------------------------------
+-- Procedures
+-- ---------------------------------------------------------------------------------------
+-- Deletes a consignment with its positions, load carriers and notes.
+CREATE PROCEDURE dbo.PRKOMMCOLLI_SDG_LOESCHEN @GUID INT
+AS
+BEGIN
+    SET NOCOUNT ON;
+    DELETE FROM dbo.TBKOMMCOLLI_SDGPOSITIONEN WHERE SENDUNGNR = @GUID;
+    DELETE FROM dbo.TBKOMMCOLLI_SDG_LHM WHERE SENDUNGNR = @GUID;
+    DELETE FROM dbo.TBKOMMCOLLI_HINWEIS WHERE SENDUNGNR = @GUID;
+    DELETE FROM dbo.TBKOMMCOLLI_SENDUNGEN WHERE GUID = @GUID;
+END
+GO
+
+-- Day closing (Tagesabschluss): all finished consignments not yet transferred get one new
+-- bordero number, the pick-up date and the transferred flag.
+CREATE PROCEDURE dbo.PRKOMMCOLLI_BORDERO_EXPORTIEREN
+AS
+BEGIN
+    SET NOCOUNT ON;
+    UPDATE dbo.TBKOMMCOLLI_SENDUNGEN
+    SET BORDERONR = (SELECT ISNULL(MAX(B.BORDERONR), 0) + 1 FROM dbo.TBKOMMCOLLI_SENDUNGEN AS B),
+        ABHOLDATUM = GETDATE(),
+        UEBERTRAGEN = 1
+    WHERE FERTIG = 1 AND UEBERTRAGEN = 0;
+END
+GO
+
+-- ---------------------------------------------------------------------------------------
+-- Reference rows
+-- ---------------------------------------------------------------------------------------
+-- Index 0 = HuP (GUID 1), index 1 = GLS (GUID 2). HuP prints NVE labels to the label printer
+-- at PRINTER_NAME (an address reached on port 9100); GLS prints to the named printer queue.
+INSERT INTO dbo.TBKOMMCOLLI_MANDANT (NAME, KURZNAME, SPEICHERORT, PRAEFIX, TRENNUNG_BC, PRINTER_NAME, ERFASSTWER)
+VALUES ('Spedition HuP', 'HuP', '/tmp/kommicollo/export', 'HUP', '|', '127.0.0.1', 'setup')
+GO
+INSERT INTO dbo.TBKOMMCOLLI_MANDANT (NAME, KURZNAME, SPEICHERORT, PRAEFIX, TRENNUNG_BC, PRINTER_NAME, ERFASSTWER)
+VALUES ('GLS Paketdienst', 'GLS', '/tmp/kommicollo/export', 'GLS', '|', 'Musterfrau-Drucker', 'setup')
+GO
+
+INSERT INTO dbo.TBKOMMCOLLI_TERMINART (MANDANT_ID, TERMIN_BEZEICHNUNG, TERMIN_KZ, ERFASSTWER) VALUES (1, 'Standard', 'STD', 'setup')
+GO
+INSERT INTO dbo.TBKOMMCOLLI_TERMINART (MANDANT_ID, TERMIN_BEZEICHNUNG, TERMIN_KZ, ERFASSTWER) VALUES (1, 'Fixtermin', 'FIX', 'setup')
+GO
+INSERT INTO dbo.TBKOMMCOLLI_TERMINART (MANDANT_ID, TERMIN_BEZEICHNUNG, TERMIN_KZ, ERFASSTWER) VALUES (2, 'Standard', 'STD', 'setup')
+GO
+INSERT INTO dbo.TBKOMMCOLLI_TERMINART (MANDANT_ID, TERMIN_BEZEICHNUNG, TERMIN_KZ, ERFASSTWER) VALUES (2, 'Express', 'EXP', 'setup')
+GO
+INSERT INTO dbo.TBKOMMCOLLI_TERMINART (MANDANT_ID, TERMIN_BEZEICHNUNG, TERMIN_KZ, ERFASSTWER) VALUES (2, 'Zustellung bis 10 Uhr', 'T10', 'setup')
+GO
+INSERT INTO dbo.TBKOMMCOLLI_TERMINART (MANDANT_ID, TERMIN_BEZEICHNUNG, TERMIN_KZ, ERFASSTWER) VALUES (2, 'Samstagszustellung', 'SAT', 'setup')
+GO
+
+INSERT INTO dbo.TBKOMMCOLLI_LHM_TYP (LHM, LHM_KZ, ERFASSTWER) VALUES ('Europalette', 'EP', 'setup')
+GO
+INSERT INTO dbo.TBKOMMCOLLI_LHM_TYP (LHM, LHM_KZ, ERFASSTWER) VALUES ('Einwegpalette', 'EW', 'setup')
+GO
+INSERT INTO dbo.TBKOMMCOLLI_LHM_TYP (LHM, LHM_KZ, ERFASSTWER) VALUES ('Gitterbox', 'GB', 'setup')
+GO
+INSERT INTO dbo.TBKOMMCOLLI_LHM_TYP (LHM, LHM_KZ, ERFASSTWER) VALUES ('Halbpalette', 'HP', 'setup')
+GO
+INSERT INTO dbo.TBKOMMCOLLI_LHM_TYP (LHM, LHM_KZ, ERFASSTWER) VALUES ('Karton', 'KT', 'setup')
+GO
+
+INSERT INTO dbo.TBKOMMCOLLI_TEXTSCHLUESSEL (TEXTSCHLUESSEL, BEZEICHNUNG, ERFASSTWER) VALUES ('AVI', 'Telefonische Avisierung', 'setup')
+GO
+INSERT INTO dbo.TBKOMMCOLLI_TEXTSCHLUESSEL (TEXTSCHLUESSEL, BEZEICHNUNG, ERFASSTWER) VALUES ('FIX', 'Fixtermin', 'setup')
+GO
+INSERT INTO dbo.TBKOMMCOLLI_TEXTSCHLUESSEL (TEXTSCHLUESSEL, BEZEICHNUNG, ERFASSTWER) VALUES ('HEB', 'Zustellung mit Hebebühne', 'setup')
+GO
+INSERT INTO dbo.TBKOMMCOLLI_TEXTSCHLUESSEL (TEXTSCHLUESSEL, BEZEICHNUNG, ERFASSTWER) VALUES ('PAL', 'Palettentausch', 'setup')
+GO
+INSERT INTO dbo.TBKOMMCOLLI_TEXTSCHLUESSEL (TEXTSCHLUESSEL, BEZEICHNUNG, ERFASSTWER) VALUES ('SAM', 'Samstagszustellung', 'setup')
+GO
+INSERT INTO dbo.TBKOMMCOLLI_TEXTSCHLUESSEL (TEXTSCHLUESSEL, BEZEICHNUNG, ERFASSTWER) VALUES ('VOR', 'Vorsicht zerbrechlich', 'setup')
+GO
