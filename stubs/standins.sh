@@ -58,6 +58,9 @@ start_printers() {
 case "$ACTION" in
   start)
     mkdir -p "$RUN"
+    if [ -f "$RUN/sqlserver.pid" ] && kill -0 "$(cat "$RUN/sqlserver.pid")" 2>/dev/null; then
+      echo "stand-ins ($MODE) already running"; exit 0
+    fi
     stop
     start_sql && start_printers ;;
   stop) stop ;;

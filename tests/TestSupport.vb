@@ -72,3 +72,38 @@ Public NotInheritable Class DialogWatcher
         _thread.Join()
     End Sub
 End Class
+
+''' <summary>
+''' The test database (the SQL Server stand-in the tests run against), for setting up rows and
+''' reading back what the program wrote. Values go in as parameters @p0, @p1, ...
+''' </summary>
+Public Module Db
+    Public ReadOnly Property ConnectionString As String
+        Get
+            Return Global.KommiCollo.My.MySettings.Default.ConfigConnectionString
+        End Get
+    End Property
+
+    Private Function Command(con As SqlClient.SqlConnection, sql As String, values() As Object) As SqlClient.SqlCommand
+        Dim com As New SqlClient.SqlCommand(sql, con)
+        For i As Integer = 0 To values.Length - 1
+            com.Parameters.AddWithValue("@p" & i.ToString, If(values(i), DBNull.Value))
+        Next
+        Return com
+    End Function
+
+    Public Function Scalar(sql As String, ParamArray values() As Object) As Object
+        Using con As New SqlClient.SqlConnection(ConnectionString)
+            con.Open()
+            Return Command(con, sql, values).ExecuteScalar()
+        End Using
+    End Function
+
+    Public Function Table(sql As String, ParamArray values() As Object) As DataTable
+        Using con As New SqlClient.SqlConnection(ConnectionString)
+            Dim dt As New DataTable
+            Call New SqlClient.SqlDataAdapter(Command(con, sql, values)).Fill(dt)
+            Return dt
+        End Using
+    End Function
+End Module

@@ -4,8 +4,10 @@
 set -u
 cd "$(dirname "$0")/.."
 export LANG=de_DE.UTF-8 MONO_IOMAP=all
-bash stubs/standins.sh start test || exit 1
-trap 'bash stubs/standins.sh stop test' EXIT
+started=$(bash stubs/standins.sh start test) || { echo "$started"; exit 1; }
+echo "$started"
+# Stand-ins that were already running (another run of the tests) are left to it.
+case "$started" in *"already running"*) ;; *) trap 'bash stubs/standins.sh stop test' EXIT ;; esac
 # The settings the tests save go to a fresh folder, so that no earlier run leaks into this one.
 export XDG_DATA_HOME=$PWD/run/test/userdata XDG_CONFIG_HOME=$PWD/run/test/userconfig
 rm -rf "$XDG_DATA_HOME" "$XDG_CONFIG_HOME"
