@@ -12,9 +12,9 @@ Public Class frmAbschluss
             ' before any adapter reads them. Under a debugger the stored values are used
             ' unchanged.
             If Not System.Diagnostics.Debugger.IsAttached Then
-                My.Settings.ConfigConnectionString = "Data Source=192.168.13.101;Initial Catalog=SCHAUM_IID;Persist Security Info=True;User ID=sa;Password=<password>"
+                My.Settings.ConfigConnectionString = My.Settings.Abschluss_ConnectionString
 
-                My.Settings.ConfigConnStringTorlevik = "Data Source=192.168.13.101;Initial Catalog=CP2DD;Persist Security Info=True;User ID=sa;Password=<password>"
+                My.Settings.ConfigConnStringTorlevik = My.Settings.Abschluss_ConnStringTorlevik
                 My.Settings.Save()
             End If
             VWAbschlussTableAdapter.Connection.ConnectionString = My.Settings.ConfigConnectionString

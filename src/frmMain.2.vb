@@ -567,4 +567,265 @@ Partial Public Class frmMain
             tsinfolabel.Text = "Löschen Textschlüssel erfolgreich - " & Now.ToString
         End If
     End Sub
+
+    Private Sub frmMain_Load(sender As Object, e As EventArgs) Handles Me.Load
+        Try
+            ClassDatabase.Init()
+            Dim cs As String = My.Settings.ConfigConnectionString
+            Me.TBWH_MANDANTTableAdapter.Connection.ConnectionString = cs
+            Me.TBKOMMCOLLI_PAKET_KOPFTableAdapter.Connection.ConnectionString = cs
+            Me.TBKOMMCOLLI_PAKET_POSTableAdapter.Connection.ConnectionString = cs
+            Me.TBKOMMCOLLI_TERMINARTTableAdapter.Connection.ConnectionString = cs
+            Me.TBKOMMCOLLI_SDGPOSITIONENTableAdapter.Connection.ConnectionString = cs
+            Me.TBKOMMCOLLI_TEXTSCHLUESSELTableAdapter.Connection.ConnectionString = cs
+            Me.TBKOMMCOLLI_HINWEISTableAdapter.Connection.ConnectionString = cs
+            tslblConString.Text = cs
+            ToolStripStatusLabelVersion.Text = "Version " & My.Application.Info.Version.ToString
+
+            Me.TBWH_MANDANTTableAdapter.Fill(Me.MyDataset.TBWH_MANDANT)
+            cmbAuswMandant.SelectedIndex = -1
+            Me.TBKOMMCOLLI_TEXTSCHLUESSELTableAdapter.Fill(Me.MyDataset.TBKOMMCOLLI_TEXTSCHLUESSEL)
+            ' The load-carrier types: the chosen type's GUID is what cmbLHM_SelectedIndexChanged
+            ' keeps in aktLHM_ID and what a new pallet is created with.
+            cmbLHM.DisplayMember = "LHM"
+            cmbLHM.ValueMember = "GUID"
+            cmbLHM.DataSource = ClassDatabase.Return_Datatable("SELECT GUID, LHM FROM TBKOMMCOLLI_LHM_TYP ORDER BY GUID")
+        Catch ex As Exception
+            ShowError("Fehler beim Laden: " & vbNewLine & ex.Message)
+        End Try
+    End Sub
+
+    Private Sub MandanteneinstellungenToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles MandanteneinstellungenToolStripMenuItem.Click
+        frmStammdatenverwaltung.ShowDialog()
+    End Sub
+
+    Private Sub GrundeinstellungenToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles GrundeinstellungenToolStripMenuItem.Click
+        frmConnection.ShowDialog()
+    End Sub
+
+    ''' <summary>
+    ''' Shows a message in the error panel until deactivate_Error hides it.
+    ''' </summary>
+    Public Sub ShowError(message As String)
+        txtError.Text = message
+        txtError.Visible = True
+        picbxError.Visible = True
+        pnlError.Visible = True
+    End Sub
+
+    Public Sub deactivate_Error()
+        txtError.Text = String.Empty
+        txtError.Visible = False
+        picbxError.Visible = False
+        pnlError.Visible = False
+    End Sub
+
+    Private Sub btnAddNewColli_Click(sender As Object, e As EventArgs) Handles btnAddNewColli.Click
+        AddNew_Colli()
+    End Sub
+
+    ''' <summary>
+    ''' Starts the unit of the chosen client: index 0 (HuP) a consignment with its first load
+    ''' carrier, index 1 (GLS) a package with the number of pieces in txtPackstueck.
+    ''' </summary>
+    Private Sub AddNew_Colli()
+        Try
+            If cmbAuswMandant.SelectedIndex = -1 Then
+                ShowError("Fehlende Eingabe: " & vbNewLine & "Bitte wählen Sie einen Mandanten aus der Auswahlliste")
+                Return
+            End If
+            Dim mandant As DataRow = DirectCast(cmbAuswMandant.SelectedItem, DataRowView).Row
+            Select Case cmbAuswMandant.SelectedIndex
+                Case 0
+                    CURRENT_SENDUNG = Scalar("INSERT INTO TBKOMMCOLLI_SENDUNGEN (MANDANT_ID, ERSTELLTWER) VALUES (@p0, @p1); SELECT SCOPE_IDENTITY()", mandant("GUID"), UserName)
+                    aktLHM_ID = cmbLHM.SelectedValue
+                    aktLHM_SDG_ID = Scalar("INSERT INTO TBKOMMCOLLI_SDG_LHM (SENDUNGNR, LHM_ID, ERSTELLTWER) VALUES (@p0, @p1, @p2); SELECT SCOPE_IDENTITY()", CURRENT_SENDUNG, aktLHM_ID, UserName)
+                    btnPalfertig.Text = "Palette (" & aktLHM_SDG_ID.ToString & ", " & cmbLHM.Text & ") fertig"
+                    aktMandant = "HUP"
+                    CURR_IP_PRINTER = mandant("PRINTER_NAME").ToString
+                    SDG_READY = False
+                    Me.TBKOMMCOLLI_HINWEISTableAdapter.Fill(Me.MyDataset.TBKOMMCOLLI_HINWEIS, CURRENT_SENDUNG)
+                    ListBoxFortras.DataSource = Me.TBKOMMCOLLI_HINWEISBindingSource
+                    ListBoxFortras.DisplayMember = "BEZEICHNUNG"
+                    ListBoxFortras.ValueMember = "GUID"
+                    TabControl2.SelectedIndex = 0
+                    Refresh_POS(CURRENT_SENDUNG)
+                    Refresh_LHM(CURRENT_SENDUNG)
+                    pnlPaketadd.Visible = False
+                    pnlHuP.Dock = DockStyle.Fill
+                    pnlHuP.Visible = True
+                    txtScanHUP.Focus()
+                Case 1
+                    Dim anzahl As Short
+                    If Not Short.TryParse(txtPackstueck.Text, anzahl) OrElse anzahl < 1 Then
+                        ShowError("Fehlende Eingabe: " & vbNewLine & "Bitte geben Sie die Anzahl der Packstücke ein")
+                        Return
+                    End If
+                    Me.TBKOMMCOLLI_PAKET_KOPFTableAdapter.Insert(mandant("GUID"), Environment.MachineName, UserName, anzahl, Nothing)
+                    CURRENT_SENDUNG = Me.TBKOMMCOLLI_PAKET_KOPFTableAdapter.cmdGetMaxGUID()
+                    Me.TBKOMMCOLLI_PAKET_KOPFTableAdapter.Fill(Me.MyDataset.TBKOMMCOLLI_PAKET_KOPF, CURRENT_SENDUNG)
+                    Me.MyDataset.TBKOMMCOLLI_PAKET_KOPF(0)("PAKET_ID") = mandant("PRAEFIX").ToString & CURRENT_SENDUNG.ToString
+                    Me.TBKOMMCOLLI_PAKET_KOPFTableAdapter.Update(Me.MyDataset.TBKOMMCOLLI_PAKET_KOPF)
+                    AnzPaket = anzahl
+                    aktMandant = mandant("KURZNAME").ToString.ToUpper
+                    CURR_IP_PRINTER = mandant("PRINTER_NAME").ToString
+                    Me.TBKOMMCOLLI_TERMINARTTableAdapter.Fill(Me.MyDataset.TBKOMMCOLLI_TERMINART, mandant("GUID"))
+                    cmbTerminart.SelectedIndex = cmbTerminart.FindStringExact(My.Settings.Default_Terminart)
+                    Refresh_Barcodes()
+                    pnlPaketadd.Visible = False
+                    pnlAddBarcodes.Dock = DockStyle.Fill
+                    pnlAddBarcodes.Visible = True
+                    txtScan.Focus()
+            End Select
+            deactivate_Error()
+        Catch ex As Exception
+            ShowError("Fehler in Neuer Colli: " & vbNewLine & ex.Message)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Splits a delivery-note barcode [EDV-Nummer][| or _][Lieferschein-Nr] into its two numbers;
+    ''' False when the text has no separator or a part is not a number.
+    ''' </summary>
+    Private Shared Function SplitBarcode(barcode As String, ByRef edvNo As Long, ByRef lsNo As Long) As Boolean
+        Dim teile() As String = barcode.Trim.Split("|"c, "_"c)
+        Return teile.Length = 2 AndAlso Long.TryParse(teile(0), edvNo) AndAlso Long.TryParse(teile(1), lsNo)
+    End Function
+
+    Private Const BarcodeHint As String = "Barcode: <EDV-Nummer>|<Lieferschein-Nr> oder <EDV-Nummer>_<Lieferschein-Nr>"
+
+    ''' <summary>
+    ''' Enter adds the scanned delivery note to the open package.
+    ''' </summary>
+    Private Sub txtScan_KeyUp(sender As Object, e As KeyEventArgs) Handles txtScan.KeyUp
+        If e.KeyCode = Keys.Enter AndAlso txtScan.Text.Trim <> String.Empty Then
+            Try
+                Dim edvNo, lsNo As Long
+                If SplitBarcode(txtScan.Text, edvNo, lsNo) Then
+                    Me.TBKOMMCOLLI_PAKET_POSTableAdapter.Insert(CURRENT_SENDUNG, edvNo, lsNo, txtScan.Text.Trim, UserName)
+                    Refresh_Barcodes()
+                    deactivate_Error()
+                Else
+                    ShowError("Ungültiger Barcode '" & txtScan.Text.Trim & "'" & vbNewLine & BarcodeHint)
+                End If
+            Catch ex As Exception
+                ShowError("Fehler beim Scannen: " & vbNewLine & ex.Message)
+            End Try
+            txtScan.Text = ""
+        End If
+    End Sub
+
+    Private Sub btndeleteBarcode_Click(sender As Object, e As EventArgs) Handles btndeleteBarcode.Click
+        Try
+            If ListViewBarcodes.SelectedItems.Count > 0 Then
+                Me.TBKOMMCOLLI_PAKET_POSTableAdapter.Delete(ListViewBarcodes.SelectedItems(0).Tag)
+                Refresh_Barcodes()
+            End If
+        Catch ex As Exception
+            ShowError("Fehler beim Löschen des Barcodes: " & vbNewLine & ex.Message)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Reads the delivery notes of the open package and lists them in ListViewBarcodes.
+    ''' </summary>
+    Private Sub Refresh_Barcodes()
+        Me.TBKOMMCOLLI_PAKET_POSTableAdapter.Fill(Me.MyDataset.TBKOMMCOLLI_PAKET_POS, CURRENT_SENDUNG)
+        ListViewBarcodes.Items.Clear()
+        For Each row As DataRow In Me.MyDataset.TBKOMMCOLLI_PAKET_POS.Rows
+            Dim item As New ListViewItem(row("VKOPF_BESTELLNR").ToString)
+            item.SubItems.Add(row("VKOPF_EINGANGNR").ToString)
+            item.Tag = row("GUID")
+            ListViewBarcodes.Items.Add(item)
+        Next
+        lblInfoBarcodes.Text = ListViewBarcodes.Items.Count.ToString & " Lieferschein(e)"
+    End Sub
+
+    ''' <summary>
+    ''' Adds a scanned delivery note to the current load carrier: the order must exist in the
+    ''' ERP, whose delivery address becomes the consignment's address and whose net weight the
+    ''' position's weight. False when nothing was added.
+    ''' </summary>
+    Public Function AddBarcodeHuP(barcode As String) As Boolean
+        Try
+            Dim edvNo, lsNo As Long
+            If Not SplitBarcode(barcode, edvNo, lsNo) Then
+                ShowError("Ungültiger Barcode '" & barcode.Trim & "'" & vbNewLine & BarcodeHint)
+                Return False
+            End If
+            _EDV_no = edvNo.ToString
+            _LS_no = lsNo.ToString
+            Dim vkkopf As New DSTorlevikTableAdapters.VKKOPFTableAdapter
+            vkkopf.Connection.ConnectionString = My.Settings.ConfigConnStringTorlevik
+            If vkkopf.cmdCheckBestellNrExists(edvNo).GetValueOrDefault = 0 Then
+                ShowError("Auftrag " & _EDV_no & " wurde nicht gefunden")
+                Return False
+            End If
+            CURR_LIEFADR = vkkopf.cmdBestellNrGetLieferFirma(edvNo)
+            CURR_Str = vkkopf.cmdGetLieferStrasse(edvNo)
+            CURR_PLZ = vkkopf.cmdGetLieferPLZ(edvNo)
+            CURR_Ort = vkkopf.cmdBestellNrGetLieferOrt(edvNo)
+            Scalar("UPDATE TBKOMMCOLLI_SENDUNGEN SET NAME1 = @p0, NAME2 = @p1, STRASSE = @p2, PLZ = @p3, ORT = @p4, GEAENDERTWER = @p5 WHERE GUID = @p6",
+                   CURR_LIEFADR, vkkopf.cmdBestellNrLieferFirma2(edvNo), CURR_Str, CURR_PLZ, CURR_Ort, UserName, CURRENT_SENDUNG)
+            Dim gewicht As Object = vkkopf.cmdBestellNrGetGewichtNetto(edvNo)
+            Dim kg As Double = If(gewicht Is Nothing OrElse IsDBNull(gewicht), 0, CDbl(gewicht))
+            Me.TBKOMMCOLLI_SDGPOSITIONENTableAdapter.Insert(CURRENT_SENDUNG, aktLHM_SDG_ID, 1, "", kg, kg, _LS_no, Nothing, False, Nothing, Nothing, UserName, Now, Nothing, Nothing)
+            Refresh_POS(CURRENT_SENDUNG)
+            deactivate_Error()
+            Return True
+        Catch ex As Exception
+            ShowError("Fehler beim Scannen: " & vbNewLine & ex.Message)
+            Return False
+        End Try
+    End Function
+
+    ''' <summary>
+    ''' The positions of the consignment's current load carrier into GridControlPos.
+    ''' </summary>
+    Public Sub Refresh_POS(sendung As Integer)
+        Me.TBKOMMCOLLI_SDGPOSITIONENTableAdapter.Fill(Me.MyDataset.TBKOMMCOLLI_SDGPOSITIONEN, sendung, aktLHM_SDG_ID)
+    End Sub
+
+    ''' <summary>
+    ''' The load carriers of the consignment into GridControlLHM.
+    ''' </summary>
+    Public Sub Refresh_LHM(sendung As Integer)
+        Using con As New SqlClient.SqlConnection(My.Settings.ConfigConnectionString)
+            Dim com As New SqlClient.SqlCommand("SELECT GUID, LHM, NVE, POSINHALT, FERTIG FROM TBKOMMCOLLI_LHM WHERE SENDUNGNR = @SENDUNGNR ORDER BY GUID", con)
+            com.Parameters.AddWithValue("@SENDUNGNR", sendung)
+            Dim dt As New DataTable
+            Call New SqlClient.SqlDataAdapter(com).Fill(dt)
+            GridControlLHM.DataSource = dt
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' Tab 0 shows the positions, which can be deleted; tab 1 the load carriers.
+    ''' </summary>
+    Private Sub TabControl2_SelectedIndexChanged(sender As Object, e As EventArgs) Handles TabControl2.SelectedIndexChanged
+        If TabControl2.SelectedIndex = 0 Then
+            Refresh_POS(CURRENT_SENDUNG)
+            btndeletePosLHM.Text = "Lösche Position/Lieferschein"
+            btndeletePosLHM.Enabled = True
+        Else
+            Refresh_LHM(CURRENT_SENDUNG)
+            btndeletePosLHM.Text = "Lösche LHM"
+            btndeletePosLHM.Enabled = False
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Runs a statement with the values as parameters @p0, @p1, ... on the program's database
+    ''' and gives back the first column of the first row.
+    ''' </summary>
+    Private Function Scalar(sql As String, ParamArray values() As Object) As Object
+        Using con As New SqlClient.SqlConnection(My.Settings.ConfigConnectionString)
+            Dim com As New SqlClient.SqlCommand(sql, con)
+            For i As Integer = 0 To values.Length - 1
+                com.Parameters.AddWithValue("@p" & i.ToString, If(values(i), DBNull.Value))
+            Next
+            con.Open()
+            Return com.ExecuteScalar()
+        End Using
+    End Function
 End Class

@@ -11,6 +11,7 @@ trap 'bash stubs/standins.sh stop app' EXIT
 rm -rf run/app/program && cp -r src/bin/Debug/net48 run/app/program
 sed -i -e 's/172\.24\.12\.41\\schaum/127.0.0.1/g; s/192\.168\.13\.101/127.0.0.1/g; s/172\.24\.10\.18/127.0.0.1/g' \
   -e 's/&lt;password&gt;/Kommi-Test-1/g' run/app/program/KommiCollo.exe.config
+mkdir -p /tmp/kommicollo/export
 export LANG=de_DE.UTF-8 MONO_IOMAP=all
 if [ -n "${DISPLAY:-}" ]; then
   mono run/app/program/KommiCollo.exe

@@ -1,6 +1,10 @@
 Imports KommiCollo
 
 Public Class ClassDatabaseTests
+    Public Sub New()
+        TestSettings.Use()
+    End Sub
+
     <Fact>
     Public Sub Init_ShowsTheErrorAndFails_WhenTheServerCannotBeReached()
         Dim saved = Global.KommiCollo.My.MySettings.Default.ConfigConnectionString

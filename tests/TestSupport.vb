@@ -1,3 +1,4 @@
+Imports System.Configuration
 Imports System.Reflection
 Imports System.Threading
 
@@ -11,6 +12,10 @@ Public NotInheritable Class DialogWatcher
     Implements IDisposable
 
     Public ReadOnly Texts As New List(Of String)
+    ''' <summary>Type names of modal forms the watcher closes when they open (e.g. frmPrintOptions).</summary>
+    Public ReadOnly CloseForms As New List(Of String)
+    ''' <summary>Type names of the forms the watcher closed.</summary>
+    Public ReadOnly Closed As New List(Of String)
     Private ReadOnly _answers As New Queue(Of DialogResult)
     Private ReadOnly _default As DialogResult
     Private ReadOnly _seen As New HashSet(Of Form)
@@ -34,7 +39,14 @@ Public NotInheritable Class DialogWatcher
             Catch ex As InvalidOperationException
             End Try
             For Each f In forms
-                If f.GetType().Name.Contains("MessageBox") AndAlso f.IsHandleCreated AndAlso f.Visible AndAlso Not _seen.Contains(f) Then
+                If CloseForms.Contains(f.GetType().Name) AndAlso f.Visible AndAlso Not _seen.Contains(f) Then
+                    _seen.Add(f)
+                    Dim modalForm = f
+                    f.BeginInvoke(New MethodInvoker(Sub()
+                                                        Closed.Add(modalForm.GetType().Name)
+                                                        modalForm.Close()
+                                                    End Sub))
+                ElseIf f.GetType().Name.Contains("MessageBox") AndAlso f.IsHandleCreated AndAlso f.Visible AndAlso Not _seen.Contains(f) Then
                     _seen.Add(f)
                     Dim answer As DialogResult
                     SyncLock _answers
@@ -106,4 +118,53 @@ Public Module Db
             Return dt
         End Using
     End Function
+End Module
+
+''' <summary>
+''' Runs a form's own handlers and reads its private fields, as the program's events would.
+''' </summary>
+Public Module FormCode
+    Private Const Flags As Reflection.BindingFlags = Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public
+
+    ''' <summary>Calls the handler or method; a handler without arguments gets (Nothing, EventArgs.Empty).</summary>
+    Public Function Run(target As Object, name As String, ParamArray args() As Object) As Object
+        Dim method = target.GetType().GetMethod(name, Flags)
+        If args.Length = 0 AndAlso method.GetParameters().Length = 2 Then args = {Nothing, EventArgs.Empty}
+        Try
+            Return method.Invoke(target, args)
+        Catch ex As Reflection.TargetInvocationException
+            Throw ex.InnerException
+        End Try
+    End Function
+
+    ''' <summary>Types the text into the box and presses Enter, through the form's KeyUp handler.</summary>
+    Public Sub Scan(target As Object, box As TextBox, handler As String, text As String)
+        box.Text = text
+        Run(target, handler, box, New KeyEventArgs(Keys.Enter))
+    End Sub
+
+    Public Function Field(target As Object, name As String) As Object
+        Return target.GetType().GetField(name, Flags).GetValue(target)
+    End Function
+End Module
+
+Public Module TestSettings
+    ''' <summary>
+    ''' Gives My.Settings the values of the tests' App.config. Under Mono the settings provider
+    ''' reads the entry assembly's config file, and the test domain has no entry assembly, so
+    ''' My.Settings would keep the built-in defaults (the production servers).
+    ''' </summary>
+    Public Sub Use()
+        For Each group In {"userSettings", "applicationSettings"}
+            Dim section = TryCast(ConfigurationManager.GetSection(group & "/KommiCollo.My.MySettings"), ClientSettingsSection)
+            If section Is Nothing Then Continue For
+            For Each element As SettingElement In section.Settings
+                Global.KommiCollo.My.MySettings.Default(element.Name) = element.Value.ValueXml.InnerText
+            Next
+        Next
+        Const prefix As String = "KommiCollo.My.MySettings."
+        For Each cs As ConnectionStringSettings In ConfigurationManager.ConnectionStrings
+            If cs.Name.StartsWith(prefix) Then Global.KommiCollo.My.MySettings.Default(cs.Name.Substring(prefix.Length)) = cs.ConnectionString
+        Next
+    End Sub
 End Module
