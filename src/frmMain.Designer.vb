@@ -755,7 +755,7 @@ Partial Class frmMain
         Me.colPOSINHALT.Caption = "Positionsinhalt"
         Me.colPOSINHALT.FieldName = "POSINHALT"
         Me.colPOSINHALT.Name = "colPOSINHALT"
-        Me.colPOSINHALT.OptionsColumn.AllowEdit = False
+        Me.colPOSINHALT.OptionsColumn.AllowEdit = True
         Me.colPOSINHALT.Visible = True
         Me.colPOSINHALT.VisibleIndex = 1
         Me.colPOSINHALT.Width = 504
