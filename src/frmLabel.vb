@@ -138,7 +138,7 @@ Public Class frmLabel
 
 
     Private Sub ToolStripButton3_Click(sender As Object, e As EventArgs) Handles ToolStripButton3.Click
-        PrintViaIP("172.24.10.18", "Max Mustermann", "Musterstraße 2", "12346", "Beispielstadt", "426000947600963763")
+        PrintViaIP(My.Settings.LabelPrinter_IP, "Max Mustermann", "Musterstraße 2", "12346", "Beispielstadt", "426000947600963763")
     End Sub
 
 End Class

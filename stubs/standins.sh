@@ -48,6 +48,10 @@ start_printers() {
   fi
   for q in Schaum-Drucker Musterfrau-Drucker Lieferliste; do
     lpadmin -p "$q" -E -v "file://$RUN/printers/$q.prn" -m drv:///sample.drv/generic.ppd || return 1
+    # A file: queue writes nothing for raw jobs (lp -o raw) unless a filter runs: give raw jobs a
+    # pass-through filter (gziptoany copies them unchanged), PostScript stays as it was.
+    sed '/^\*PCFileName/a *cupsFilter2: "application/vnd.cups-postscript application/postscript 0 -"\n*cupsFilter2: "application/vnd.cups-raw application/octet-stream -1 gziptoany"' \
+      "/etc/cups/ppd/$q.ppd" >"$RUN/$q.ppd" && lpadmin -p "$q" -P "$RUN/$q.ppd" || return 1
   done
   lpadmin -d Lieferliste
   nohup socat -u TCP-LISTEN:9100,bind=127.0.0.1,fork,reuseaddr \

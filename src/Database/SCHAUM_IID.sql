@@ -11,9 +11,9 @@
 --    positions query joins TBKOMMCOLLI_SDGPOSITIONEN.SDG_LHM_ID (a TBKOMMCOLLI_SDG_LHM GUID)
 --    to TBKOMMCOLLI_LHM.GUID and reads LHM, the carrier type's text. The list of carrier types
 --    to choose from is TBKOMMCOLLI_LHM_TYP (GUID, LHM, LHM_KZ).
---  * NVE: TBKOMMCOLLI_SDG_LHM.NVE holds the 18-digit SSCC of a carrier when one is stored;
---    otherwise the views derive one from the carrier's GUID: extension digit 3, company prefix
---    4260009476, the GUID as 6-digit serial and the GS1 check digit (modulo 10, weights 3/1).
+--  * NVE: TBKOMMCOLLI_SDG_LHM.NVE holds the 18-digit SSCC of a carrier, assigned by the program
+--    (frmPrintOptions) when labels or the delivery list are printed: extension digit 3, company
+--    prefix 4260009476, the carrier's GUID as 6-digit serial and the GS1 check digit.
 --  * TBKOMMCOLLI_PAKET_KOPF.EXPORTDATEI records the .ar export file of a closed package;
 --    VWKOMMCOLLI_ABSCHLUSS_PAKET lists finished packages that have none yet.
 
@@ -185,10 +185,7 @@ GO
 -- which is what TBKOMMCOLLI_SDGPOSITIONEN.SDG_LHM_ID holds.
 CREATE VIEW dbo.TBKOMMCOLLI_LHM AS
 SELECT L.GUID, L.SENDUNGNR, L.LHM_ID, T.LHM, T.LHM_KZ,
-       ISNULL(L.NVE, CAST(CAST(342600094760000000 AS BIGINT) + CAST(L.GUID AS BIGINT) * 10
-           + (10 - (71 + 3 * (L.GUID % 10) + (L.GUID / 10) % 10 + 3 * ((L.GUID / 100) % 10)
-                    + (L.GUID / 1000) % 10 + 3 * ((L.GUID / 10000) % 10) + (L.GUID / 100000) % 10) % 10) % 10
-           AS VARCHAR(18))) AS NVE,
+       L.NVE,
        L.POSINHALT, L.FERTIG, L.FERTIGWER, L.FERTIGWANN, L.ERSTELLTWER, L.ERSTELLTWANN
 FROM dbo.TBKOMMCOLLI_SDG_LHM AS L
      INNER JOIN dbo.TBKOMMCOLLI_LHM_TYP AS T ON L.LHM_ID = T.GUID
