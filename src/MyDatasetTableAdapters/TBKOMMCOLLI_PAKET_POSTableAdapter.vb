@@ -11,65 +11,7 @@ Namespace MyDatasetTableAdapters
     ''' </summary>
     <Global.System.ComponentModel.DesignerCategoryAttribute("code"), Global.System.ComponentModel.ToolboxItem(True)>
     Public Class TBKOMMCOLLI_PAKET_POSTableAdapter
-        Inherits Global.System.ComponentModel.Component
-
-        Private _connection As SqlConnection
-
-        Private _clearBeforeFill As Boolean
-
-        Public Sub New()
-            MyBase.New()
-            Me.ClearBeforeFill = True
-        End Sub
-
-        ''' <summary>Connection to SCHAUM_IID; the forms set its ConnectionString.</summary>
-        Friend Property Connection() As SqlConnection
-            Get
-                If (Me._connection Is Nothing) Then
-                    Me._connection = New SqlConnection(My.MySettings.Default.SCHAUM_IIDConnectionString)
-                End If
-                Return Me._connection
-            End Get
-            Set(value As SqlConnection)
-                Me._connection = value
-            End Set
-        End Property
-
-        Public Property ClearBeforeFill() As Boolean
-            Get
-                Return Me._clearBeforeFill
-            End Get
-            Set(value As Boolean)
-                Me._clearBeforeFill = value
-            End Set
-        End Property
-
-        Private Function NewCommand(sql As String) As SqlCommand
-            Return New SqlCommand(sql, Me.Connection)
-        End Function
-
-        Private Function FillTable(dataTable As DataTable, command As SqlCommand) As Integer
-            Using adapter As New SqlDataAdapter(command)
-                If (Me.ClearBeforeFill = True) Then
-                    dataTable.Clear()
-                End If
-                Return adapter.Fill(dataTable)
-            End Using
-        End Function
-
-        Private Function RunNonQuery(command As SqlCommand) As Integer
-            Dim previousConnectionState As ConnectionState = command.Connection.State
-            If ((command.Connection.State And ConnectionState.Open) <> ConnectionState.Open) Then
-                command.Connection.Open()
-            End If
-            Try
-                Return command.ExecuteNonQuery()
-            Finally
-                If (previousConnectionState = ConnectionState.Closed) Then
-                    command.Connection.Close()
-                End If
-            End Try
-        End Function
+        Inherits KommiTableAdapter
 
         ''' <summary>The delivery notes scanned into a package.</summary>
         Public Overridable Function Fill(ByVal dataTable As MyDataset.TBKOMMCOLLI_PAKET_POSDataTable, ByVal KOPF_ID As Integer) As Integer
