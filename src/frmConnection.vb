@@ -13,6 +13,7 @@ Public Class frmConnection
 
             Me.Cursor = Cursors.WaitCursor
             connection.Open()
+            connection.Close()
             Me.Cursor = Cursors.Default
 
             ' MessageBox.Show returns a DialogResult; comparing it with MsgBoxResult.Yes works
@@ -27,8 +28,10 @@ Public Class frmConnection
                 cs = "Server=" & txtServer.Text & ";Database=" & cmbTorlevikDB.Text & ";User Id=" & txtUser.Text & ";Password=" & txtPasswort.Text & ";"
 
                 My.Settings.ConfigConnStringTorlevik = cs
-                ' The read-only boxes bound to these settings show the new strings; Save keeps
-                ' them for the user.
+                ' The read-only boxes bound to these settings re-read them (Mono's binding does not
+                ' follow a setting's change) and show the new strings; Save keeps them for the user.
+                txtActualConnection.DataBindings("Text").ReadValue()
+                TextBox1.DataBindings("Text").ReadValue()
                 My.Settings.Save()
 
                 Me.Close()
@@ -69,6 +72,7 @@ Public Class frmConnection
 
             ' Step 4. Check to see if anything was returned. If so, read the data.
             If dbReader.HasRows Then
+                Me.cmbDatenbank.Items.Clear()
                 Do While dbReader.Read
                     Me.cmbDatenbank.Items.Add(dbReader("Database_Name"))
                 Loop
@@ -110,6 +114,7 @@ Public Class frmConnection
 
             ' Step 4. Check to see if anything was returned. If so, read the data.
             If dbReader.HasRows Then
+                Me.cmbTorlevikDB.Items.Clear()
                 Do While dbReader.Read
                     Me.cmbTorlevikDB.Items.Add(dbReader("Database_Name"))
                 Loop

@@ -327,6 +327,7 @@ Partial Class frmStammdatenverwaltung
         '
         'TBKOMMCOLLI_TERMINARTDataGridView
         '
+        Me.TBKOMMCOLLI_TERMINARTDataGridView.AllowUserToAddRows = False
         Me.TBKOMMCOLLI_TERMINARTDataGridView.AutoGenerateColumns = False
         Me.TBKOMMCOLLI_TERMINARTDataGridView.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
         Me.TBKOMMCOLLI_TERMINARTDataGridView.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.DataGridViewTextBoxColumn1, Me.DataGridViewTextBoxColumn2, Me.DataGridViewTextBoxColumn3, Me.DataGridViewTextBoxColumn4, Me.DataGridViewTextBoxColumn5, Me.DataGridViewTextBoxColumn6, Me.DataGridViewTextBoxColumn7, Me.DataGridViewTextBoxColumn8})

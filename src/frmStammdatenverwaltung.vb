@@ -48,14 +48,15 @@ Public Class frmStammdatenverwaltung
             'ConnectionString für TableAdapter aktualisieren
             TBKOMMCOLLI_MANDANTTableAdapter.Connection.ConnectionString = My.Settings.ConfigConnectionString
             TBWH_MANDANTTableAdapter.Connection.ConnectionString = My.Settings.ConfigConnectionString
+            TBKOMMCOLLI_TERMINARTTableAdapter.Connection.ConnectionString = My.Settings.ConfigConnectionString
         Catch ex As Exception
             MsgBox("Fehler bei Load ConnectionString: " & vbCrLf & ex.Message, MsgBoxStyle.Exclamation)
             Exit Sub
         End Try
 
         Try
-            ' Refresh_Terminarten reads the client ID from GUIDTextBox, so it must run after this
-            ' Fill has bound a row.
+            ' Refresh_Terminarten reads the client ID from the current client row, so it must run
+            ' after this Fill.
             Me.TBKOMMCOLLI_MANDANTTableAdapter.Fill(Me.MyDataset.TBKOMMCOLLI_MANDANT)
 
             'Mandanten Detailinfos laden
@@ -73,6 +74,8 @@ Public Class frmStammdatenverwaltung
         If folderBrowserDialog.ShowDialog = Windows.Forms.DialogResult.OK Then
             provideFolder = folderBrowserDialog.SelectedPath
             SPEICHERORTTextBox.Text = provideFolder
+            ' The binding writes on validation only, so the chosen path goes to the row here.
+            SPEICHERORTTextBox.DataBindings("Text").WriteValue()
         End If
 
     End Sub
@@ -81,22 +84,38 @@ Public Class frmStammdatenverwaltung
         ' A column DefaultValue applies to every later new row of the table, so it is set again on
         ' each add.
         MyDataset.TBKOMMCOLLI_MANDANT.ERFASSTWERColumn.DefaultValue = Environment.UserName
+        ' Mono's AddNew leaves the position where it was: the bound boxes move to the new row
+        ' once it is added.
+        BeginInvoke(New MethodInvoker(AddressOf TBKOMMCOLLI_MANDANTBindingSource.MoveLast))
     End Sub
 
     Public Sub Save_Mandant()
         Try
-            ' Validate commits the focused control's text to the binding before EndEdit.
-            Me.Validate()
+            ' Commits the focused control's edited text to the row before EndEdit (Mono's Validate
+            ' does nothing); unedited text is not written, so an unchanged row stays unchanged.
+            If Me.ActiveControl IsNot Nothing Then
+                For Each focusedBinding As Binding In Me.ActiveControl.DataBindings
+                    If Me.ActiveControl.Text <> TBKOMMCOLLI_MANDANTBindingSource.Current(focusedBinding.BindingMemberInfo.BindingField).ToString Then focusedBinding.WriteValue()
+                Next
+            End If
             Me.TBKOMMCOLLI_MANDANTBindingSource.EndEdit()
             ' GetChanges returns Nothing when no row is added, modified or deleted, so nothing is
             ' sent and no message appears.
             If MyDataset.TBKOMMCOLLI_MANDANT.GetChanges IsNot Nothing Then
 
-                ' Written through the bound text box, so the second EndEdit is needed to push the
-                ' user name into the current row before Update.
-                GEANDERTWERTextBox.Text = Environment.UserName
+                ' Written through the bound text box, so WriteValue and the second EndEdit are
+                ' needed to push the user name into the current row before Update. An unchanged
+                ' current row (e.g. the one shown after a delete) is left as it is.
+                If TBKOMMCOLLI_MANDANTBindingSource.Position > -1 AndAlso TBKOMMCOLLI_MANDANTBindingSource.Current.Row.RowState <> DataRowState.Unchanged Then
+                    GEANDERTWERTextBox.Text = Environment.UserName
+                    GEANDERTWERTextBox.DataBindings("Text").WriteValue()
+                End If
                 Me.TBKOMMCOLLI_MANDANTBindingSource.EndEdit()
                 Me.TBKOMMCOLLI_MANDANTTableAdapter.Update(Me.MyDataset.TBKOMMCOLLI_MANDANT)
+                ' The bound boxes show the values read back, e.g. a new client's ID.
+                For Each clientBinding As Binding In Me.TBKOMMCOLLI_MANDANTBindingSource.CurrencyManager.Bindings
+                    clientBinding.ReadValue()
+                Next
 
                 MsgBox("Änderungen wurden erfolgreich gespeichert!", MsgBoxStyle.Information, "Erfolgsmeldung:")
             End If
@@ -116,13 +135,13 @@ Public Class frmStammdatenverwaltung
 
     Private Sub Refresh_Terminarten()
         Try
-            ' In VB, comparing a String to Nothing treats Nothing as an empty string, so an empty
-            ' ID field skips the reload.
-            If GUIDTextBox.Text <> Nothing Then
+            ' The ID comes from the current row: under Mono PositionChanged is raised before the
+            ' bound boxes show the new client. No current row skips the reload.
+            If TBKOMMCOLLI_MANDANTBindingSource.Position > -1 Then
                 ' TBWH_MANDANT supplies the Mandant combo column's lookup (GUID shown as
                 ' KURZNAME), so it is reloaded before the appointment types that refer to it.
                 Me.TBWH_MANDANTTableAdapter.Fill(Me.MyDataset.TBWH_MANDANT)
-                Me.TBKOMMCOLLI_TERMINARTTableAdapter.Fill(Me.MyDataset.TBKOMMCOLLI_TERMINART, CInt(GUIDTextBox.Text))
+                Me.TBKOMMCOLLI_TERMINARTTableAdapter.Fill(Me.MyDataset.TBKOMMCOLLI_TERMINART, CInt(TBKOMMCOLLI_MANDANTBindingSource.Current("GUID")))
             End If
         Catch ex As Exception
             MsgBox("Fehler bei Refresh_Terminarten: " & vbCrLf & ex.Message, MsgBoxStyle.Exclamation)
@@ -138,6 +157,8 @@ Public Class frmStammdatenverwaltung
 
     Private Sub TBKOMMCOLLI_TERMINARTBindingSource_AddingNew(ByVal sender As System.Object, ByVal e As System.ComponentModel.AddingNewEventArgs) Handles TBKOMMCOLLI_TERMINARTBindingSource.AddingNew
         MyDataset.TBKOMMCOLLI_TERMINART.ERFASSTWERColumn.DefaultValue = Environment.UserName
+        ' No relation links the grid to the clients: a new appointment type belongs to the selected one.
+        If TBKOMMCOLLI_MANDANTBindingSource.Position > -1 Then MyDataset.TBKOMMCOLLI_TERMINART.Columns("MANDANT_ID").DefaultValue = TBKOMMCOLLI_MANDANTBindingSource.Current("GUID")
     End Sub
 
     Private Sub tsbtnStandardTerminart_Click(sender As Object, e As EventArgs) Handles tsbtnStandardTerminart.Click

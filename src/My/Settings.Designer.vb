@@ -43,7 +43,6 @@ Private Shared Sub AutoSaveSettings(sender As Global.System.Object, e As Global.
 
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),
          Global.System.Configuration.UserScopedSettingAttribute(),
-         Global.System.Configuration.SettingsManageabilityAttribute(Global.System.Configuration.SettingsManageability.Roaming),
          Global.System.Configuration.DefaultSettingValueAttribute("Data Source=172.24.12.41\schaum;Initial Catalog=SCHAUM_IID;Persist Security Info=True;" &
             "User ID=sa;Password=<password>")>
         Public Property ConfigConnectionString() As String
@@ -64,7 +63,6 @@ Private Shared Sub AutoSaveSettings(sender As Global.System.Object, e As Global.
 
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),
  Global.System.Configuration.UserScopedSettingAttribute(),
- Global.System.Configuration.SettingsManageabilityAttribute(Global.System.Configuration.SettingsManageability.Roaming),
  Global.System.Configuration.DefaultSettingValueAttribute("")>
         Public Property Default_Mandant() As String
             Get
@@ -77,7 +75,6 @@ Private Shared Sub AutoSaveSettings(sender As Global.System.Object, e As Global.
 
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),
  Global.System.Configuration.UserScopedSettingAttribute(),
- Global.System.Configuration.SettingsManageabilityAttribute(Global.System.Configuration.SettingsManageability.Roaming),
  Global.System.Configuration.DefaultSettingValueAttribute("Standard")>
         Public Property Default_Terminart() As String
             Get
