@@ -14,7 +14,8 @@ sed -i -e 's/172\.24\.12\.41\\schaum/127.0.0.1/g; s/192\.168\.13\.101/127.0.0.1/
 mkdir -p /tmp/kommicollo/export
 export LANG=de_DE.UTF-8 MONO_IOMAP=all
 # Mono keeps the user-scoped settings in user.config under XDG_DATA_HOME, in a folder named after
-# the program's path; a first run gets the connection strings pointed at the stand-ins.
+# the program's path; a first run gets the connection strings pointed at the stand-ins, and all
+# four settings, since Mono saves a setting that no config file holds as empty.
 export XDG_DATA_HOME=$PWD/run/app/userdata XDG_CONFIG_HOME=$PWD/run/app/userconfig
 exe=$PWD/run/app/program/KommiCollo.exe
 settings=$XDG_DATA_HOME/KommiCollo/KommiCollo.exe_Url_$(echo -n "file://$exe" | sha1sum | cut -c1-40)
@@ -26,6 +27,8 @@ if [ ! -f "$settings/user.config" ]; then
   <userSettings><KommiCollo.My.MySettings>
     <setting name="ConfigConnectionString" serializeAs="String"><value>Data Source=127.0.0.1;Initial Catalog=SCHAUM_IID;User ID=sa;Password=Kommi-Test-1</value></setting>
     <setting name="ConfigConnStringTorlevik" serializeAs="String"><value>Data Source=127.0.0.1;Initial Catalog=CP2DD;User ID=sa;Password=Kommi-Test-1</value></setting>
+    <setting name="Default_Mandant" serializeAs="String"><value /></setting>
+    <setting name="Default_Terminart" serializeAs="String"><value>Standard</value></setting>
   </KommiCollo.My.MySettings></userSettings>
 </configuration>
 EOF
