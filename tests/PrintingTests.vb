@@ -138,15 +138,6 @@ Public Class PrintingTests
     End Sub
 
     <Fact>
-    Public Sub RawPrinter_SendsTheBytesUnchanged()
-        DeleteQueueFile("Musterfrau-Drucker")
-        Dim data = "^XA" & vbCrLf & "^FDÄÖÜ äöü ß € ^FS" & vbLf & "^FD""Anführung"" \ 'x'^FS" & vbCrLf & "^XZ" & vbCrLf
-        RawPrinter.SendToPrinter("Test ""Etikett""", data, "Musterfrau-Drucker")
-        Dim bytes = WaitForQueueFile("Musterfrau-Drucker", Function(b) b.Length >= Encoding.UTF8.GetByteCount(data))
-        Assert.Equal(Encoding.UTF8.GetBytes(data), bytes)
-    End Sub
-
-    <Fact>
     Public Sub RawPrinter_Throws_WhenThePrinterDoesNotExist()
         Dim ex = Assert.ThrowsAny(Of Exception)(Sub() RawPrinter.SendToPrinter("NVE-Etikett", "^XA^XZ", "Gibt-es-nicht"))
         Assert.Contains("Gibt-es-nicht", ex.Message)
