@@ -35,4 +35,17 @@ Public Class MainFormTests
             Assert.Equal("", f.txtError.Text)
         End Using
     End Sub
+    <Fact>
+    Public Sub MenuItems_OpenTheirForms_AndBeendenCloses()
+        Using f As New frmMain, dialogs As New DialogWatcher(DialogResult.OK)
+            dialogs.CloseForms.AddRange({"frmStammdatenverwaltung", "frmConnection", "frmAbschluss"})
+            f.Show()
+            f.MandanteneinstellungenToolStripMenuItem.PerformClick()
+            f.GrundeinstellungenToolStripMenuItem.PerformClick()
+            f.AbschlussPaketeToolStripMenuItem.PerformClick()
+            Assert.Equal({"frmStammdatenverwaltung", "frmConnection", "frmAbschluss"}, dialogs.Closed.ToArray())
+            f.BeendenToolStripMenuItem.PerformClick()
+            Assert.False(f.Visible)
+        End Using
+    End Sub
 End Class
