@@ -33,9 +33,13 @@ Public Class RawPrinter
         Using lp As Process = Process.Start(info)
             Dim errorText = lp.StandardError.ReadToEndAsync()
             Dim outputText = lp.StandardOutput.ReadToEndAsync()
-            Using input As Stream = lp.StandardInput.BaseStream
-                input.Write(bytes, 0, bytes.Length)
-            End Using
+            Try
+                Using input As Stream = lp.StandardInput.BaseStream
+                    input.Write(bytes, 0, bytes.Length)
+                End Using
+            Catch ex As IOException
+                ' lp may end before it reads (e.g. an unknown printer): its exit code tells why.
+            End Try
             If Not lp.WaitForExit(LpTimeoutMs) Then
                 lp.Kill()
                 Throw New IOException("Der Druckauftrag an " & printerName & " wurde nicht rechtzeitig angenommen.")

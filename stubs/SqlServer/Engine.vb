@@ -44,7 +44,6 @@ Friend Class Engine
     Public ReadOnly MainDb As String
     Public ReadOnly DataDir As String
     Private ReadOnly _decimalTypes As New Dictionary(Of String, String)(StringComparer.OrdinalIgnoreCase)
-    Public InTransaction As Boolean
 
     Private Const RO As RegexOptions = RegexOptions.IgnoreCase Or RegexOptions.Singleline
     Private Shared ReadOnly Inv As CultureInfo = CultureInfo.InvariantCulture
@@ -68,17 +67,10 @@ Friend Class Engine
                 cmd.ExecuteNonQuery()
             End Using
         Next
-        CreateTempViews()
     End Sub
 
     Public Shared Function DatabaseNames(dataDir As String) As List(Of String)
         Return Directory.GetFiles(dataDir, "*.db").Select(Function(f) Path.GetFileNameWithoutExtension(f)).OrderBy(Function(n) n, StringComparer.OrdinalIgnoreCase).ToList()
-    End Function
-
-    Public Function AllSchemas() As List(Of String)
-        Dim list As New List(Of String) From {"main"}
-        list.AddRange(DatabaseNames(DataDir).Where(Function(n) Not n.Equals(MainDb, StringComparison.OrdinalIgnoreCase)))
-        Return list
     End Function
 
     Private Sub Exec(sql As String)
@@ -88,36 +80,13 @@ Friend Class Engine
         End Using
     End Sub
 
-    Private Function HasTable(schema As String, table As String) As Boolean
+    Private Function HasTable(table As String) As Boolean
         Using cmd = Conn.CreateCommand()
-            cmd.CommandText = "SELECT COUNT(*) FROM """ & schema & """.sqlite_master WHERE type='table' AND name=@n"
+            cmd.CommandText = "SELECT COUNT(*) FROM main.sqlite_master WHERE type='table' AND name=@n"
             cmd.Parameters.AddWithValue("@n", table)
             Return CLng(cmd.ExecuteScalar()) > 0
         End Using
     End Function
-
-    ''' <summary>Views that reference another database cannot live in a SQLite file: they are kept in __views and made TEMP views per connection.</summary>
-    Private Sub CreateTempViews()
-        For Each schema In AllSchemas()
-            If Not HasTable(schema, "__views") Then Continue For
-            Dim defs As New List(Of String)
-            Using cmd = Conn.CreateCommand()
-                cmd.CommandText = "SELECT sql FROM """ & schema & """.__views"
-                Using r = cmd.ExecuteReader()
-                    While r.Read()
-                        defs.Add(r.GetString(0))
-                    End While
-                End Using
-            End Using
-            For Each d In defs
-                Try
-                    Exec(d)
-                Catch ex As Exception
-                    Console.Error.WriteLine("temp view failed: " & ex.Message)
-                End Try
-            Next
-        Next
-    End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
         Conn.Dispose()
@@ -128,7 +97,7 @@ Friend Class Engine
     ''' <summary>Runs a T-SQL batch with the given variables (names with @).</summary>
     Public Sub ExecuteBatch(sql As String, vars As Dictionary(Of String, Object), sink As IResultSink)
         Dim p = MaskedSql.Make(sql)
-        If Regex.IsMatch(p.Text, "^\s*(CREATE|ALTER|CREATE\s+OR\s+ALTER)\s+PROC(EDURE)?\b", RO) Then
+        If Regex.IsMatch(p.Text, "^\s*CREATE\s+PROC(EDURE)?\b", RO) Then
             CreateProcedure(p)
             sink.StatementDone(Nothing, False)
             Return
@@ -139,58 +108,23 @@ Friend Class Engine
     End Sub
 
     Private Sub ExecuteStatement(stmt As String, p As MaskedSql, vars As Dictionary(Of String, Object), sink As IResultSink)
-        Dim m As Match
-        ' statements handled here rather than by SQLite
-        If Regex.IsMatch(stmt, "^SET\s+(NOCOUNT|ANSI_\w+|QUOTED_IDENTIFIER|ARITHABORT|XACT_ABORT|CONCAT_NULL_YIELDS_NULL|NUMERIC_ROUNDABORT|DATEFORMAT|LANGUAGE|DATEFIRST|TEXTSIZE|LOCK_TIMEOUT|IMPLICIT_TRANSACTIONS|FMTONLY|TRANSACTION\s+ISOLATION)\b", RO) OrElse
-           Regex.IsMatch(stmt, "^(PRINT|USE)\b", RO) Then
+        If Regex.IsMatch(stmt, "^SET\s+NOCOUNT\b", RO) Then
             sink.StatementDone(Nothing, False)
             Return
         End If
-        m = Regex.Match(stmt, "^DECLARE\s+(.*)$", RO)
-        If m.Success Then
-            For Each part In SplitTopLevel(m.Groups(1).Value, ","c)
-                Dim dm = Regex.Match(part, "^\s*(@\w+)\s+(AS\s+)?[\w\s]+?(\([^)]*\))?\s*(=\s*(?<v>.*))?$", RO)
-                If Not dm.Success Then Throw New SqlStubException("Incorrect syntax near 'DECLARE'.")
-                vars(dm.Groups(1).Value) = If(dm.Groups("v").Success, Evaluate(dm.Groups("v").Value, p, vars), DBNull.Value)
-            Next
-            sink.StatementDone(Nothing, False)
-            Return
-        End If
-        m = Regex.Match(stmt, "^SET\s+(@\w+)\s*=\s*(.*)$", RO)
-        If m.Success Then
-            vars(m.Groups(1).Value) = Evaluate(m.Groups(2).Value, p, vars)
-            sink.StatementDone(Nothing, False)
-            Return
-        End If
-        m = Regex.Match(stmt, "^SELECT\s+(@\w+\s*=(?!=).*)$", RO)
-        If m.Success Then
-            AssignSelect(m.Groups(1).Value, p, vars)
-            sink.StatementDone(Nothing, False)
-            Return
-        End If
-        m = Regex.Match(stmt, "^EXEC(UTE)?\s+(@\w+\s*=\s*)?(?<name>(\[[^\]]+\]|[\w#]+)(\s*\.\s*(\[[^\]]*\]|\w*))*)\s*(?<args>.*)$", RO)
+        Dim m = Regex.Match(stmt, "^EXEC(UTE)?\s+(?<name>[\w.\[\]]+)\s*(?<args>.*)$", RO)
         If m.Success Then
             Dim args As New List(Of KeyValuePair(Of String, Object))
             If m.Groups("args").Value.Trim().Length > 0 Then
                 For Each a In SplitTopLevel(m.Groups("args").Value, ","c)
-                    Dim am = Regex.Match(a, "^\s*((?<n>@\w+)\s*=)?\s*(?<v>.*?)\s*(\b(OUTPUT|OUT)\b)?\s*$", RO)
+                    Dim am = Regex.Match(a, "^\s*((?<n>@\w+)\s*=)?\s*(?<v>.*?)\s*$", RO)
                     args.Add(New KeyValuePair(Of String, Object)(am.Groups("n").Value, Evaluate(am.Groups("v").Value, p, vars)))
                 Next
             End If
             CallProcedure(m.Groups("name").Value, args, sink)
             Return
         End If
-        If Regex.IsMatch(stmt, "^(CREATE|ALTER)\s+PROC(EDURE)?\b", RO) Then
-            Throw New SqlStubException("'CREATE PROCEDURE' must be the first statement in a query batch.")
-        End If
-        If Regex.IsMatch(stmt, "^(BEGIN|END)$", RO) Then Return
-
-        Dim sqlite = p.Restore(Translate(stmt, MainDb))
-        If Regex.IsMatch(sqlite, "^\s*CREATE\s+VIEW\b", RO) Then
-            CreateView(sqlite, sink)
-            Return
-        End If
-        Run(sqlite, vars, sink)
+        Run(p.Restore(Translate(stmt, MainDb)), vars, sink)
     End Sub
 
     ''' <summary>Runs one SQLite statement and reports its result set or change count.</summary>
@@ -238,96 +172,21 @@ Friend Class Engine
         End Using
     End Function
 
-    ''' <summary>SELECT @a = expr, @b = expr FROM ... : the last row's values go into the variables.</summary>
-    Private Sub AssignSelect(body As String, p As MaskedSql, vars As Dictionary(Of String, Object))
-        Dim fromM = Regex.Match(body, "\bFROM\b", RO)
-        Dim listPart = If(fromM.Success, body.Substring(0, fromM.Index), body)
-        Dim restPart = If(fromM.Success, body.Substring(fromM.Index), "")
-        Dim names As New List(Of String)
-        Dim exprs As New List(Of String)
-        For Each item In SplitTopLevel(listPart, ","c)
-            Dim im = Regex.Match(item, "^\s*(@\w+)\s*=\s*(.*)$", RO)
-            If Not im.Success Then Throw New SqlStubException("A SELECT statement that assigns a value to a variable must not be combined with data-retrieval operations.")
-            names.Add(im.Groups(1).Value)
-            exprs.Add(im.Groups(2).Value)
-        Next
-        Dim sqlite = p.Restore(Translate("SELECT " & String.Join(", ", exprs) & " " & restPart, MainDb))
-        Using cmd = Conn.CreateCommand()
-            cmd.CommandText = sqlite
-            BindVariables(cmd, sqlite, vars)
-            Using r = cmd.ExecuteReader()
-                While r.Read()
-                    For i = 0 To names.Count - 1
-                        vars(names(i)) = r.GetValue(i)
-                    Next
-                End While
-            End Using
-        End Using
-    End Sub
-
-    Private Sub CreateView(sqlite As String, sink As IResultSink)
-        Try
-            Exec(sqlite)
-        Catch ex As SqliteException When ex.Message.Contains("cannot reference objects in database")
-            ' keep it and create it as a TEMP view on every connection
-            Dim temp = Regex.Replace(sqlite, "^\s*CREATE\s+VIEW\b", "CREATE TEMP VIEW", RO)
-            Exec(temp)
-            Exec("CREATE TABLE IF NOT EXISTS main.__views(name TEXT, sql TEXT)")
-            Using cmd = Conn.CreateCommand()
-                cmd.CommandText = "INSERT INTO main.__views(name, sql) VALUES(@n, @s)"
-                cmd.Parameters.AddWithValue("@n", Regex.Match(sqlite, "VIEW\s+(\S+)", RO).Groups(1).Value)
-                cmd.Parameters.AddWithValue("@s", temp)
-                cmd.ExecuteNonQuery()
-            End Using
-        End Try
-        sink.StatementDone(Nothing, False)
-    End Sub
-
     ' ======================== procedures ========================
 
-    Private Class ProcParam
-        Public Name As String
-        Public DefaultExpr As String
-    End Class
-
-    ''' <summary>CREATE PROCEDURE name @a INT, @b NVARCHAR(50) = NULL AS [BEGIN] ... [END] -> row in __procedures.</summary>
+    ''' <summary>CREATE PROCEDURE name @a INT, @b NVARCHAR(50) AS [BEGIN] ... [END] -> row in __procedures.</summary>
     Private Sub CreateProcedure(p As MaskedSql)
-        Dim m = Regex.Match(p.Text, "^\s*(CREATE\s+OR\s+ALTER|CREATE|ALTER)\s+PROC(EDURE)?\s+(?<name>(\[[^\]]+\]|[\w#]+)(\s*\.\s*(\[[^\]]+\]|\w+))*)\s*(?<rest>.*)$", RO)
+        Dim m = Regex.Match(p.Text, "^\s*CREATE\s+PROC(EDURE)?\s+(?<name>[\w.\[\]]+)\s*(?<params>.*?)\bAS\b(?<body>.*)$", RO)
         If Not m.Success Then Throw New SqlStubException("Incorrect syntax near 'PROCEDURE'.")
-        Dim name = ProcName(m.Groups("name").Value)
-        Dim rest = m.Groups("rest").Value
-        ' parameters end at the first AS outside parentheses
-        Dim depth = 0
-        Dim asPos = -1
-        For Each am As Match In Regex.Matches(rest, "\bAS\b|\(|\)", RO)
-            If am.Value = "(" Then
-                depth += 1
-            ElseIf am.Value = ")" Then
-                depth -= 1
-            ElseIf depth = 0 Then
-                asPos = am.Index : Exit For
-            End If
-        Next
-        If asPos < 0 Then Throw New SqlStubException("Incorrect syntax near the procedure body: AS expected.")
-        Dim paramText = rest.Substring(0, asPos).Trim()
-        paramText = Regex.Replace(paramText, "\bWITH\s+\w+(\s*,\s*\w+)*\s*$", "", RO).Trim()
-        If paramText.StartsWith("(") AndAlso paramText.EndsWith(")") Then paramText = paramText.Substring(1, paramText.Length - 2)
-        Dim body = rest.Substring(asPos + 2).Trim()
-        Dim bm = Regex.Match(body, "^BEGIN\b(?!\s+TRAN)(?<inner>.*)\bEND\s*;?\s*$", RO)
+        Dim body = m.Groups("body").Value.Trim()
+        Dim bm = Regex.Match(body, "^BEGIN\b(?<inner>.*)\bEND\s*;?\s*$", RO)
         If bm.Success Then body = bm.Groups("inner").Value.Trim()
-        Dim paramLines As New List(Of String)
-        If paramText.Length > 0 Then
-            For Each part In SplitTopLevel(paramText, ","c)
-                Dim pm = Regex.Match(part, "^\s*(@\w+)\s+[^=]*?(=\s*(?<d>.*?))?\s*(\b(OUTPUT|OUT|READONLY)\b\s*)*$", RO)
-                If Not pm.Success Then Throw New SqlStubException("Incorrect syntax near '" & p.Restore(part.Trim()) & "'.")
-                paramLines.Add(pm.Groups(1).Value & vbTab & p.Restore(pm.Groups("d").Value.Trim()))
-            Next
-        End If
+        Dim names = Regex.Matches(m.Groups("params").Value, "@\w+").Select(Function(x) x.Value)
         Exec("CREATE TABLE IF NOT EXISTS main.__procedures(name TEXT PRIMARY KEY COLLATE NOCASE, params TEXT, body TEXT)")
         Using cmd = Conn.CreateCommand()
             cmd.CommandText = "INSERT OR REPLACE INTO main.__procedures(name, params, body) VALUES(@n, @p, @b)"
-            cmd.Parameters.AddWithValue("@n", name)
-            cmd.Parameters.AddWithValue("@p", String.Join(vbLf, paramLines))
+            cmd.Parameters.AddWithValue("@n", ProcName(m.Groups("name").Value))
+            cmd.Parameters.AddWithValue("@p", String.Join(vbLf, names))
             cmd.Parameters.AddWithValue("@b", p.Restore(body))
             cmd.ExecuteNonQuery()
         End Using
@@ -348,17 +207,11 @@ Friend Class Engine
             sink.ProcExit()
             Return
         End If
-        Dim parts = fullName.Split("."c).Select(Function(x) Unquote(x.Trim())).Where(Function(x) x.Length > 0).ToList()
-        Dim schemas = AllSchemas()
-        If parts.Count >= 2 AndAlso Not parts(0).Equals("dbo", StringComparison.OrdinalIgnoreCase) Then
-            schemas = {If(parts(0).Equals(MainDb, StringComparison.OrdinalIgnoreCase), "main", parts(0))}.ToList()
-        End If
         Dim paramText As String = Nothing
         Dim body As String = Nothing
-        For Each schema In schemas
-            If Not HasTable(schema, "__procedures") Then Continue For
+        If HasTable("__procedures") Then
             Using cmd = Conn.CreateCommand()
-                cmd.CommandText = "SELECT params, body FROM """ & schema & """.__procedures WHERE name = @n COLLATE NOCASE"
+                cmd.CommandText = "SELECT params, body FROM main.__procedures WHERE name = @n COLLATE NOCASE"
                 cmd.Parameters.AddWithValue("@n", name)
                 Using r = cmd.ExecuteReader()
                     If r.Read() Then
@@ -367,37 +220,29 @@ Friend Class Engine
                     End If
                 End Using
             End Using
-            If body IsNot Nothing Then Exit For
-        Next
+        End If
         If body Is Nothing Then Throw New SqlStubException("Could not find stored procedure '" & name & "'.", 2812)
 
-        Dim declared As New List(Of ProcParam)
-        For Each line In paramText.Split(ControlChars.Lf)
-            If line.Trim().Length = 0 Then Continue For
-            Dim f = line.Split(ControlChars.Tab)
-            declared.Add(New ProcParam With {.Name = f(0), .DefaultExpr = If(f.Length > 1, f(1), "")})
-        Next
+        Dim declared = paramText.Split(ControlChars.Lf).Where(Function(x) x.Length > 0).ToList()
         Dim vars As New Dictionary(Of String, Object)(StringComparer.OrdinalIgnoreCase)
         Dim position = 0
         For Each a In args
             If String.IsNullOrEmpty(a.Key) Then
                 If position >= declared.Count Then Throw New SqlStubException("Procedure or function " & name & " has too many arguments specified.", 8144)
-                vars(declared(position).Name) = a.Value
+                vars(declared(position)) = a.Value
                 position += 1
             Else
                 Dim key = If(a.Key.StartsWith("@"), a.Key, "@" & a.Key)
-                If Not declared.Any(Function(d) d.Name.Equals(key, StringComparison.OrdinalIgnoreCase)) Then
+                If Not declared.Contains(key, StringComparer.OrdinalIgnoreCase) Then
                     Throw New SqlStubException(key & " is not a parameter for procedure " & name & ".", 8145)
                 End If
                 vars(key) = a.Value
             End If
         Next
         For Each d In declared
-            If vars.ContainsKey(d.Name) Then Continue For
-            If d.DefaultExpr.Length = 0 Then
-                Throw New SqlStubException("Procedure or function '" & name & "' expects parameter '" & d.Name & "', which was not supplied.", 201)
+            If Not vars.ContainsKey(d) Then
+                Throw New SqlStubException("Procedure or function '" & name & "' expects parameter '" & d & "', which was not supplied.", 201)
             End If
-            vars(d.Name) = Evaluate(d.DefaultExpr, MaskedSql.Make(""), Nothing)
         Next
         sink.ProcEnter()
         Try
@@ -465,22 +310,19 @@ Friend Class Engine
             Dim d = decl(i)
             Dim idx = i
             Select Case d
-                Case "INT", "INT4", "MEDIUMINT"
+                Case "INT"
                     c.Kind = ColKind.Int
                     If raw.Any(Function(v) TypeOf v(idx) Is Long AndAlso (CLng(v(idx)) > Integer.MaxValue OrElse CLng(v(idx)) < Integer.MinValue)) Then c.Kind = ColKind.BigInt
                 Case "SMALLINT" : c.Kind = ColKind.SmallInt
                 Case "TINYINT" : c.Kind = ColKind.TinyInt
-                Case "BIGINT", "INT8" : c.Kind = ColKind.BigInt
-                Case "BIT", "BOOLEAN" : c.Kind = ColKind.Bit
-                Case "FLOAT", "DOUBLE", "DOUBLE PRECISION" : c.Kind = ColKind.Float
+                Case "BIGINT" : c.Kind = ColKind.BigInt
+                Case "BIT" : c.Kind = ColKind.Bit
+                Case "FLOAT" : c.Kind = ColKind.Float
                 Case "DECIMAL", "NUMERIC"
                     c.Kind = ColKind.Dec
                     SetDecimalSize(c, baseCols(i), raw, i)
-                Case "MONEY" : c.Kind = ColKind.Dec : c.Precision = 19 : c.Scale = 4
-                Case "SMALLMONEY" : c.Kind = ColKind.Dec : c.Precision = 10 : c.Scale = 4
-                Case "DATETIME", "DATE", "DATETIME2", "SMALLDATETIME" : c.Kind = ColKind.DateTime
-                Case "VARCHAR", "NVARCHAR", "CHAR", "NCHAR", "NTEXT", "UNIQUEIDENTIFIER", "XML", "SYSNAME", "CLOB"
-                    c.Kind = ColKind.Str
+                Case "DATETIME" : c.Kind = ColKind.DateTime
+                Case "VARCHAR", "NVARCHAR" : c.Kind = ColKind.Str
                 Case Else
                     ' INTEGER / REAL / TEXT / BLOB are what SQLite also reports for expressions: look at the values
                     InferKind(c, d, raw, i)
@@ -495,7 +337,7 @@ Friend Class Engine
         Next
         For i = 0 To n - 1
             Dim idx = i
-            If rs.Columns(i).Kind = ColKind.Str AndAlso (decl(i) = "TEXT" OrElse decl(i) = "NTEXT" OrElse
+            If rs.Columns(i).Kind = ColKind.Str AndAlso (decl(i) = "TEXT" OrElse
                 rs.Rows.Any(Function(v) TypeOf v(idx) Is String AndAlso CStr(v(idx)).Length > 4000)) Then
                 rs.Columns(i).Plp = True
             End If
@@ -513,7 +355,7 @@ Friend Class Engine
                 If l > Integer.MaxValue OrElse l < Integer.MinValue Then big = True
             ElseIf TypeOf x Is Double Then
                 hasReal = True
-            ElseIf TypeOf x Is String OrElse TypeOf x Is Byte() Then
+            ElseIf TypeOf x Is String Then
                 hasText = True
             End If
         Next
@@ -607,15 +449,10 @@ Friend Class Engine
                         If Date.TryParse(s, Inv, DateTimeStyles.AllowWhiteSpaces, d) Then Return d
                         Return DBNull.Value
                     End If
-                    If TypeOf v Is Double OrElse TypeOf v Is Long Then
-                        ' Julian day number
-                        Return New Date(2000, 1, 1, 12, 0, 0).AddDays(CDbl(v) - 2451545.0)
-                    End If
                 Case Else
                     If TypeOf v Is String Then Return v
                     If TypeOf v Is Long Then Return CLng(v).ToString(Inv)
                     If TypeOf v Is Double Then Return CDbl(v).ToString("R", Inv)
-                    If TypeOf v Is Byte() Then Return "0x" & System.Convert.ToHexString(CType(v, Byte()))
             End Select
         Catch ex As Exception
             Throw New SqlStubException("Conversion failed when converting the value '" & v.ToString() & "' of column '" & c.Name & "' to " & c.Kind.ToString().ToLowerInvariant() & ".", 245)

@@ -1,4 +1,4 @@
-' Stand-in for Microsoft SQL Server used for runs and tests: one client connection (PRELOGIN, LOGIN7, SQL batch, RPC, attention, transactions).
+' Stand-in for Microsoft SQL Server used for runs and tests: one client connection (PRELOGIN, LOGIN7, SQL batch, RPC, attention).
 Imports System.IO
 Imports System.Net.Sockets
 Imports System.Text
@@ -48,13 +48,11 @@ Friend Class Session
     Private ReadOnly _opts As Options
     Private _tds As TdsStream
     Private _engine As Engine
-    Private _tranId As Long
 
     Private Const MSG_BATCH As Byte = 1
     Private Const MSG_RPC As Byte = 3
     Private Const MSG_REPLY As Byte = 4
     Private Const MSG_ATTENTION As Byte = 6
-    Private Const MSG_TM As Byte = &HE
     Private Const MSG_LOGIN7 As Byte = &H10
     Private Const MSG_PRELOGIN As Byte = &H12
 
@@ -68,17 +66,15 @@ Friend Class Session
             _client.NoDelay = True
             _tds = New TdsStream(_client.GetStream())
             Do
-                Dim msgType As Byte, status As Byte
-                Dim data = _tds.ReadMessage(msgType, status)
+                Dim msgType As Byte
+                Dim data = _tds.ReadMessage(msgType)
                 If data Is Nothing Then Exit Do
-                If (status And &H18) <> 0 Then ResetConnection()
                 Select Case msgType
                     Case MSG_PRELOGIN : PreLogin()
                     Case MSG_LOGIN7
                         If Not Login(data) Then Exit Do
                     Case MSG_BATCH : SqlBatch(data)
                     Case MSG_RPC : Rpc(data)
-                    Case MSG_TM : TransactionRequest(data)
                     Case MSG_ATTENTION
                         Dim w As New TokenWriter()
                         w.Done(TokenWriter.DONE_TOKEN, TokenWriter.ST_ATTN, 0, 0)
@@ -184,19 +180,6 @@ Friend Class Session
         Return True
     End Function
 
-    Private Sub ResetConnection()
-        If _engine IsNot Nothing AndAlso _engine.InTransaction Then
-            Try
-                Using cmd = _engine.Conn.CreateCommand()
-                    cmd.CommandText = "ROLLBACK"
-                    cmd.ExecuteNonQuery()
-                End Using
-            Catch
-            End Try
-            _engine.InTransaction = False
-        End If
-    End Sub
-
     Private Shared Sub WriteError(w As TokenWriter, ex As Exception)
         Dim number = 50000
         Dim msg = ex.Message
@@ -243,105 +226,41 @@ Friend Class Session
         If _engine Is Nothing Then NotLoggedIn(w) : Return
         Dim r As New PayloadReader(data)
         r.SkipAllHeaders()
-        Do
-            Dim failed = False
-            Try
-                Dim nameLen = r.U16()
-                Dim name As String
-                If nameLen = &HFFFF Then
-                    Dim id = r.U16()
-                    name = If(id = 10, "sp_executesql", "procid " & id)
-                Else
-                    name = r.Unicode(nameLen)
-                End If
-                r.U16() ' option flags
-                Dim pars As New List(Of KeyValuePair(Of String, Object))
-                While r.Remaining > 0 AndAlso r.Data(r.Pos) <> &HFF AndAlso r.Data(r.Pos) <> &H80 AndAlso r.Data(r.Pos) <> &HFE
-                    Dim pname = r.BVarchar()
-                    r.B() ' status flags
-                    pars.Add(New KeyValuePair(Of String, Object)(pname, r.TypedValue()))
-                End While
-                Dim sink As New TdsSink(w, True)
-                If name.Equals("sp_executesql", StringComparison.OrdinalIgnoreCase) Then
-                    Dim stmt As String = Nothing
-                    Dim vars As New Dictionary(Of String, Object)(StringComparer.OrdinalIgnoreCase)
-                    Dim unnamed = 0
-                    For Each p In pars
-                        If p.Key.Length = 0 OrElse p.Key.Equals("@stmt", StringComparison.OrdinalIgnoreCase) OrElse p.Key.Equals("@params", StringComparison.OrdinalIgnoreCase) Then
-                            If unnamed = 0 Then stmt = TryCast(p.Value, String)
-                            unnamed += 1
-                        Else
-                            vars(If(p.Key.StartsWith("@"), p.Key, "@" & p.Key)) = p.Value
-                        End If
-                    Next
-                    If stmt Is Nothing Then Throw New SqlStubException("Procedure expects parameter '@statement' of type 'ntext/nchar/nvarchar'.", 214)
-                    _engine.ExecuteBatch(stmt, vars, sink)
-                Else
-                    _engine.CallProcedure(name, pars, sink)
-                End If
-                w.ReturnStatus(0)
-                w.Done(TokenWriter.DONEPROC_TOKEN, TokenWriter.ST_MORE, 0, 0)
-            Catch ex As Exception
-                WriteError(w, ex)
-                w.Done(TokenWriter.DONEPROC_TOKEN, TokenWriter.ST_ERROR Or TokenWriter.ST_MORE, 0, 0)
-                failed = True
-            End Try
-            ' several RPCs in one request are separated by 0xFF (0x80 before TDS 7.2)
-            If failed OrElse r.Remaining = 0 OrElse (r.Data(r.Pos) <> &HFF AndAlso r.Data(r.Pos) <> &H80) Then Exit Do
-            r.B()
-        Loop
-        w.ClearLastMore()
-        _tds.SendMessage(MSG_REPLY, w.ToArray())
-    End Sub
-
-    Private Sub TransactionRequest(data As Byte())
-        Dim w As New TokenWriter()
-        If _engine Is Nothing Then NotLoggedIn(w) : Return
-        Dim r As New PayloadReader(data)
-        r.SkipAllHeaders()
         Try
-            Dim kind = r.U16()
-            Select Case kind
-                Case 5 ' begin
-                    r.B()
-                    If r.Remaining > 0 Then r.BVarchar()
-                    RunSql("BEGIN TRANSACTION")
-                    _engine.InTransaction = True
-                    _tranId += 1
-                    w.EnvChangeBytes(8, BitConverter.GetBytes(_tranId), New Byte() {})
-                Case 7, 8 ' commit, rollback
-                    Dim name = If(r.Remaining > 0, r.BVarchar(), "")
-                    Dim flags = If(r.Remaining > 0, r.B(), CByte(0))
-                    If kind = 8 AndAlso name.Length > 0 Then
-                        RunSql("ROLLBACK TO """ & name & """")
+            Dim nameLen = r.U16()
+            ' a procedure id instead of a name: 10 is sp_executesql
+            Dim name = If(nameLen = &HFFFF, If(r.U16() = 10, "sp_executesql", "?"), r.Unicode(nameLen))
+            r.U16() ' option flags
+            Dim pars As New List(Of KeyValuePair(Of String, Object))
+            While r.Remaining > 0
+                Dim pname = r.BVarchar()
+                r.B() ' status flags
+                pars.Add(New KeyValuePair(Of String, Object)(pname, r.TypedValue()))
+            End While
+            Dim sink As New TdsSink(w, True)
+            If name.Equals("sp_executesql", StringComparison.OrdinalIgnoreCase) Then
+                Dim stmt As String = Nothing
+                Dim vars As New Dictionary(Of String, Object)(StringComparer.OrdinalIgnoreCase)
+                Dim unnamed = 0
+                For Each p In pars
+                    If p.Key.Length = 0 OrElse p.Key.Equals("@stmt", StringComparison.OrdinalIgnoreCase) OrElse p.Key.Equals("@params", StringComparison.OrdinalIgnoreCase) Then
+                        If unnamed = 0 Then stmt = TryCast(p.Value, String)
+                        unnamed += 1
                     Else
-                        RunSql(If(kind = 7, "COMMIT", "ROLLBACK"))
-                        _engine.InTransaction = False
-                        w.EnvChangeBytes(CByte(If(kind = 7, 9, 10)), New Byte() {}, BitConverter.GetBytes(_tranId))
-                        If (flags And 1) <> 0 Then
-                            RunSql("BEGIN TRANSACTION")
-                            _engine.InTransaction = True
-                            _tranId += 1
-                            w.EnvChangeBytes(8, BitConverter.GetBytes(_tranId), New Byte() {})
-                        End If
+                        vars(If(p.Key.StartsWith("@"), p.Key, "@" & p.Key)) = p.Value
                     End If
-                Case 9 ' save
-                    RunSql("SAVEPOINT """ & r.BVarchar() & """")
-                Case Else
-                    Throw New SqlStubException("Transaction manager request " & kind & " is not supported.")
-            End Select
-            w.Done(TokenWriter.DONE_TOKEN, 0, 0, 0)
+                Next
+                If stmt Is Nothing Then Throw New SqlStubException("Procedure expects parameter '@statement' of type 'ntext/nchar/nvarchar'.", 214)
+                _engine.ExecuteBatch(stmt, vars, sink)
+            Else
+                _engine.CallProcedure(name, pars, sink)
+            End If
+            w.ReturnStatus(0)
+            w.Done(TokenWriter.DONEPROC_TOKEN, 0, 0, 0)
         Catch ex As Exception
             WriteError(w, ex)
-            w.Done(TokenWriter.DONE_TOKEN, TokenWriter.ST_ERROR, 0, 0)
+            w.Done(TokenWriter.DONEPROC_TOKEN, TokenWriter.ST_ERROR, 0, 0)
         End Try
         _tds.SendMessage(MSG_REPLY, w.ToArray())
-    End Sub
-
-    Private Sub RunSql(sql As String)
-        Using cmd = _engine.Conn.CreateCommand()
-            cmd.CommandText = sql
-            cmd.ExecuteNonQuery()
-        End Using
     End Sub
 End Class

@@ -15,14 +15,6 @@ Friend Class MaskedSql
         Return Regex.Replace(s, Mark1 & "(\d+)" & Mark2, Function(m) Literals(Integer.Parse(m.Groups(1).Value)))
     End Function
 
-    ''' <summary>Value of a placeholder (the literal without quotes), or Nothing if s is no placeholder.</summary>
-    Public Function LiteralValue(s As String) As String
-        Dim m = Regex.Match(s.Trim(), "^" & Mark1 & "(\d+)" & Mark2 & "$")
-        If Not m.Success Then Return Nothing
-        Dim lit = Literals(Integer.Parse(m.Groups(1).Value))
-        Return lit.Substring(1, lit.Length - 2).Replace("''", "'")
-    End Function
-
     Public Shared Function Make(sql As String) As MaskedSql
         Dim p As New MaskedSql()
         Dim sb As New StringBuilder()
@@ -104,79 +96,28 @@ Friend Module SqlText
         Return batches.Where(Function(b) b.Trim().Length > 0).ToList()
     End Function
 
-    Private ReadOnly StartWords As New HashSet(Of String)(StringComparer.OrdinalIgnoreCase) From {
-        "INSERT", "UPDATE", "DELETE", "EXEC", "EXECUTE", "CREATE", "DROP", "ALTER", "DECLARE", "SELECT", "SET",
-        "PRINT", "COMMIT", "ROLLBACK", "TRUNCATE"}
-
-    ''' <summary>
-    ''' Splits protected text into statements: at ';' outside brackets and parentheses, and at a line
-    ''' that starts with a statement keyword (T-SQL needs no ';').
-    ''' </summary>
+    ''' <summary>Splits protected text into statements at ';' outside brackets and parentheses.</summary>
     Public Function SplitStatements(text As String) As List(Of String)
         Dim result As New List(Of String)
         Dim sb As New StringBuilder()
         Dim depth = 0
-        Dim lineStart = True
         Dim i = 0
         While i < text.Length
             Dim c = text(i)
             If c = "["c OrElse c = """"c Then
-                Dim close = If(c = "["c, "]"c, """"c)
-                Dim j = text.IndexOf(close, i + 1)
+                Dim j = text.IndexOf(If(c = "["c, "]"c, """"c), i + 1)
                 If j < 0 Then j = text.Length - 1
                 sb.Append(text, i, j - i + 1)
                 i = j + 1
-                lineStart = False
                 Continue While
             End If
             If c = "("c Then depth += 1
             If c = ")"c Then depth = Math.Max(0, depth - 1)
-            If c = ";"c AndAlso depth = 0 Then
-                AddStatement(result, sb)
-                i += 1
-                lineStart = False
-                Continue While
-            End If
-            If c = ControlChars.Lf Then
-                lineStart = True
-                sb.Append(c)
-                i += 1
-                Continue While
-            End If
-            If lineStart AndAlso Not Char.IsWhiteSpace(c) Then
-                lineStart = False
-                If depth = 0 AndAlso Char.IsLetter(c) Then
-                    Dim m = Regex.Match(text.Substring(i), "^[A-Za-z]+")
-                    If StartWords.Contains(m.Value) AndAlso StartsNewStatement(sb.ToString(), m.Value, text.Substring(i)) Then
-                        AddStatement(result, sb)
-                    End If
-                End If
-            End If
-            sb.Append(c)
+            If c = ";"c AndAlso depth = 0 Then AddStatement(result, sb) Else sb.Append(c)
             i += 1
         End While
         AddStatement(result, sb)
         Return result
-    End Function
-
-    Private Function StartsNewStatement(current As String, word As String, rest As String) As Boolean
-        Dim cur = current.Trim()
-        If cur.Length = 0 Then Return False
-        If Regex.IsMatch(cur, "^(CREATE|ALTER)\s+(PROC|PROCEDURE|TRIGGER|FUNCTION)\b", RO) Then Return False
-        If Regex.IsMatch(cur, "^WITH\b", RO) AndAlso cur.EndsWith(")") Then Return False
-        Dim lastWord = Regex.Match(cur, "(\w+)\s*$").Groups(1).Value.ToUpperInvariant()
-        If lastWord = "AS" OrElse lastWord = "UNION" OrElse lastWord = "ALL" OrElse lastWord = "EXCEPT" OrElse
-           lastWord = "INTERSECT" OrElse lastWord = "THEN" OrElse lastWord = "ELSE" OrElse lastWord = "BEGIN" Then Return False
-        Select Case word.ToUpperInvariant()
-            Case "SELECT"
-                If Regex.IsMatch(cur, "^(INSERT|WITH)\b", RO) AndAlso Not Regex.IsMatch(cur, "\bVALUES\b", RO) AndAlso
-                   Not Regex.IsMatch(cur, "\bSELECT\b", RO) Then Return False
-            Case "SET"
-                If Regex.IsMatch(cur, "^UPDATE\b", RO) AndAlso Not Regex.IsMatch(cur, "\bSET\b", RO) Then Return False
-            Case "DELETE", "UPDATE", "INSERT"
-                If Regex.IsMatch(cur, "\bON\s*$", RO) Then Return False
-        End Select
-        Return True
     End Function
 
     Private Sub AddStatement(list As List(Of String), sb As StringBuilder)
@@ -196,19 +137,14 @@ Friend Module SqlText
                           End Function, RO)
         s = Regex.Replace(s, "\[dbo\]\s*\.\s*", "", RO)
         s = Regex.Replace(s, "\bdbo\s*\.\s*", "", RO)
-        s = Regex.Replace(s, "\bSCOPE_IDENTITY\s*\(\s*\)|@@IDENTITY\b", "last_insert_rowid()", RO)
-        s = Regex.Replace(s, "\bDEFAULT\s+GETDATE\s*\(\s*\)", "DEFAULT (GETDATE())", RO)
-        s = Regex.Replace(s, "\b(GETDATE|SYSDATETIME)\s*\(\s*\)", "strftime('%Y-%m-%d %H:%M:%S.000','now','localtime')", RO)
-        s = Regex.Replace(s, "\b(N?VARCHAR|VARBINARY|N?CHAR)(\]?)\s*\(\s*MAX\s*\)", "$1$2(2147483647)", RO)
+        s = Regex.Replace(s, "\bSCOPE_IDENTITY\s*\(\s*\)", "last_insert_rowid()", RO)
+        s = Regex.Replace(s, "\bGETDATE\s*\(\s*\)", "strftime('%Y-%m-%d %H:%M:%S.000','now','localtime')", RO)
+        s = Regex.Replace(s, "\b(N?VARCHAR)\s*\(\s*MAX\s*\)", "$1(2147483647)", RO)
         s = Regex.Replace(s, "\bISNULL\s*\(", "IFNULL(", RO)
         s = Regex.Replace(s, "\bLEN\s*\(", "LENGTH(", RO)
-        s = Regex.Replace(s, "\b(NON)?CLUSTERED\b", "", RO)
-        s = Regex.Replace(s, "\b(TEXTIMAGE_)?ON\s+\[PRIMARY\]", "", RO)
-        s = Regex.Replace(s, "^\s*BEGIN\s+TRAN(SACTION)?\b\s*\w*\s*$", "BEGIN TRANSACTION", RO)
-        s = Regex.Replace(s, "^\s*(COMMIT|ROLLBACK)\s+(TRAN|TRANSACTION|WORK)\b\s*\w*\s*$", "$1", RO)
-        s = Regex.Replace(s, "\bTOP\s*\(?\s*100\s*\)?\s*PERCENT\b", "", RO)
         s = TranslateTop(s)
-        If Regex.IsMatch(s, "^\s*CREATE\s+TABLE\b", RO) Then s = TranslateCreateTable(s)
+        ' an IDENTITY primary key column becomes SQLite's INTEGER PRIMARY KEY AUTOINCREMENT
+        s = Regex.Replace(s, "\b\w+\s+IDENTITY\s*(\(\s*\d+\s*,\s*\d+\s*\))?(\s+NOT\s+NULL)?\s+PRIMARY\s+KEY\b", "INTEGER PRIMARY KEY AUTOINCREMENT", RO)
         Return s
     End Function
 
@@ -233,61 +169,6 @@ Friend Module SqlText
             Next
             s = head & tail.Substring(0, endPos).TrimEnd() & " LIMIT " & n & tail.Substring(endPos)
         Loop
-    End Function
-
-    ''' <summary>IDENTITY(1,1) columns become INTEGER PRIMARY KEY AUTOINCREMENT.</summary>
-    Private Function TranslateCreateTable(s As String) As String
-        Dim open = s.IndexOf("("c)
-        If open < 0 Then Return s
-        Dim depth = 0
-        Dim close = -1
-        For i = open To s.Length - 1
-            If s(i) = "("c Then depth += 1
-            If s(i) = ")"c Then
-                depth -= 1
-                If depth = 0 Then close = i : Exit For
-            End If
-        Next
-        If close < 0 Then Return s
-        Dim items = SplitTopLevel(s.Substring(open + 1, close - open - 1), ","c)
-        Dim rxIdent As New Regex("^\s*(?<col>\[[^\]]+\]|""[^""]+""|\w+)\s+(?<type>\[\w+\]|\w+)(\s*\([^)]*\))?\s+IDENTITY\s*(\(\s*\d+\s*,\s*\d+\s*\))?(?<rest>.*)$", RO)
-        Dim identIdx = -1
-        Dim identCol = ""
-        For k = 0 To items.Count - 1
-            Dim m = rxIdent.Match(items(k))
-            If m.Success Then identIdx = k : identCol = Unquote(m.Groups("col").Value) : Exit For
-        Next
-        If identIdx < 0 Then Return s
-        Dim m2 = rxIdent.Match(items(identIdx))
-        Dim rest = m2.Groups("rest").Value
-        Dim makePk = False
-        If Regex.IsMatch(rest, "\bPRIMARY\s+KEY\b", RO) Then
-            makePk = True
-        Else
-            Dim pkIdx = -1
-            Dim otherPk = False
-            For k = 0 To items.Count - 1
-                Dim pm = Regex.Match(items(k), "^\s*(CONSTRAINT\s+\S+\s+)?PRIMARY\s+KEY\s*\((?<cols>[^)]*)\)", RO)
-                If pm.Success Then
-                    Dim cols = pm.Groups("cols").Value.Split(","c).Select(Function(x) Unquote(Regex.Replace(x.Trim(), "\s+(ASC|DESC)$", "", RO))).ToList()
-                    If cols.Count = 1 AndAlso cols(0).Equals(identCol, StringComparison.OrdinalIgnoreCase) Then pkIdx = k Else otherPk = True
-                ElseIf k <> identIdx AndAlso Regex.IsMatch(items(k), "\bPRIMARY\s+KEY\b", RO) AndAlso Not Regex.IsMatch(items(k), "^\s*CONSTRAINT\b.*\bFOREIGN\b", RO) Then
-                    otherPk = True
-                End If
-            Next
-            If pkIdx >= 0 Then
-                items.RemoveAt(pkIdx)
-                makePk = True
-            ElseIf Not otherPk Then
-                makePk = True
-            End If
-        End If
-        rest = Regex.Replace(rest, "(\bCONSTRAINT\s+\S+\s+)?\bPRIMARY\s+KEY\b", "", RO)
-        rest = Regex.Replace(rest, "\bNOT\s+NULL\b|\bNULL\b", "", RO)
-        Dim col = m2.Groups("col").Value
-        items(items.IndexOf(items.First(Function(x) rxIdent.IsMatch(x)))) =
-            vbLf & "    " & col & If(makePk, " INTEGER PRIMARY KEY AUTOINCREMENT", " INTEGER") & " " & rest.Trim()
-        Return s.Substring(0, open + 1) & String.Join(",", items) & s.Substring(close)
     End Function
 
     Public Function Unquote(name As String) As String

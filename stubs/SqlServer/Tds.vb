@@ -51,7 +51,7 @@ Friend Class TdsStream
     End Function
 
     ''' <summary>Reads one whole message (all packets up to EOM). Returns Nothing when the peer closed.</summary>
-    Public Function ReadMessage(ByRef msgType As Byte, ByRef status As Byte) As Byte()
+    Public Function ReadMessage(ByRef msgType As Byte) As Byte()
         Dim ms As New MemoryStream()
         Dim first = True
         Do
@@ -61,21 +61,15 @@ Friend Class TdsStream
             If len < 8 Then Return Nothing
             Dim body(len - 9) As Byte
             If len > 8 AndAlso Not ReadExact(body, len - 8) Then Return Nothing
-            If first Then
-                msgType = hdr(0)
-                status = hdr(1)
-                first = False
-            End If
+            If first Then msgType = hdr(0) : first = False
             ms.Write(body, 0, body.Length)
             If (hdr(1) And 1) <> 0 Then Exit Do
         Loop
-        If Environment.GetEnvironmentVariable("TDSSTUB_DEBUG") = "1" Then Console.Error.WriteLine("recv " & msgType & ": " & Convert.ToHexString(ms.ToArray()))
         Return ms.ToArray()
     End Function
 
     ''' <summary>Sends a message split into packets of the negotiated size.</summary>
     Public Sub SendMessage(msgType As Byte, data As Byte())
-        If Environment.GetEnvironmentVariable("TDSSTUB_DEBUG") = "1" Then Console.Error.WriteLine("send " & msgType & ": " & Convert.ToHexString(data))
         Dim maxBody = Math.Max(512, PacketSize) - 8
         Dim pos = 0
         Dim id As Byte = 1
@@ -151,7 +145,7 @@ Friend Class TokenWriter
         B(&HE3) : U16(len) : B(kind) : BVarchar(newValue) : BVarchar(oldValue)
     End Sub
 
-    ''' <summary>ENVCHANGE with B_VARBYTE values (collation, transactions).</summary>
+    ''' <summary>ENVCHANGE with B_VARBYTE values (collation).</summary>
     Public Sub EnvChangeBytes(kind As Byte, newValue As Byte(), oldValue As Byte())
         Dim len = 1 + 1 + newValue.Length + 1 + oldValue.Length
         B(&HE3) : U16(len) : B(kind)
@@ -169,12 +163,12 @@ Friend Class TokenWriter
         Bytes({11, 0, &H8, &H34})           ' 11.0.2100
     End Sub
 
-    Public Sub ErrorToken(number As Integer, state As Byte, cls As Byte, message As String, Optional isInfo As Boolean = False)
+    Public Sub ErrorToken(number As Integer, state As Byte, cls As Byte, message As String)
         If message Is Nothing Then message = ""
         If message.Length > 4000 Then message = message.Substring(0, 4000)
         Dim server = "SQLSTUB"
         Dim len = 4 + 1 + 1 + 2 + message.Length * 2 + 1 + server.Length * 2 + 1 + 0 + 4
-        B(If(isInfo, CByte(&HAB), CByte(&HAA))) : U16(len)
+        B(&HAA) : U16(len)
         I32(number) : B(state) : B(cls)
         UsVarchar(message) : BVarchar(server) : BVarchar("") : I32(1)
     End Sub
@@ -384,24 +378,11 @@ Friend Class PayloadReader
         Return ms.ToArray()
     End Function
 
-    Private Shared ReadOnly Base1900 As New Date(1900, 1, 1)
-
     ''' <summary>Reads TYPE_INFO and the value of one RPC parameter; returns the value as a SQLite-ready object.</summary>
     Public Function TypedValue() As Object
         Dim t = B()
         Select Case t
             Case &H1F : Return DBNull.Value                                  ' NULLTYPE
-            Case &H30 : Return CLng(B())                                     ' INT1
-            Case &H32 : Return CLng(B())                                     ' BIT
-            Case &H34 : Return CLng(I16())                                   ' INT2
-            Case &H38 : Return CLng(I32())                                   ' INT4
-            Case &H7F : Return I64()                                         ' INT8
-            Case &H3B : Dim f = BitConverter.ToSingle(Data, Pos) : Pos += 4 : Return CDbl(f)
-            Case &H3E : Dim f = BitConverter.ToDouble(Data, Pos) : Pos += 8 : Return f
-            Case &H3D : Return DateText(ReadDateTime8())
-            Case &H3A : Return DateText(ReadDateTime4())
-            Case &H3C : Return ReadMoney(8)
-            Case &H7A : Return ReadMoney(4)
             Case &H26, &H68                                                  ' INTN, BITN
                 B()
                 Dim n = B()
@@ -412,23 +393,17 @@ Friend Class PayloadReader
                     Case 4 : Return CLng(I32())
                     Case Else : Return I64()
                 End Select
-            Case &H6D                                                        ' FLTN
+            Case &H6D                                                        ' FLTN (8 bytes)
                 B()
-                Dim n = B()
-                If n = 0 Then Return DBNull.Value
-                If n = 4 Then Dim f = BitConverter.ToSingle(Data, Pos) : Pos += 4 : Return CDbl(f)
+                If B() = 0 Then Return DBNull.Value
                 Dim d = BitConverter.ToDouble(Data, Pos) : Pos += 8 : Return d
-            Case &H6E                                                        ' MONEYN
+            Case &H6F                                                        ' DATETIMN (8 bytes)
                 B()
-                Dim n = B()
-                If n = 0 Then Return DBNull.Value
-                Return ReadMoney(n)
-            Case &H6F                                                        ' DATETIMN
-                B()
-                Dim n = B()
-                If n = 0 Then Return DBNull.Value
-                Return DateText(If(n = 4, ReadDateTime4(), ReadDateTime8()))
-            Case &H6A, &H6C, &H37, &H3F                                      ' DECIMALN, NUMERICN
+                If B() = 0 Then Return DBNull.Value
+                Dim days = I32()
+                Dim ticks = U32()
+                Return DateText(New Date(1900, 1, 1).AddDays(days).AddMilliseconds(Math.Round(ticks / 0.3)))
+            Case &H6A, &H6C                                                  ' DECIMALN, NUMERICN
                 B()
                 B()
                 Dim scale = B()
@@ -439,38 +414,7 @@ Friend Class PayloadReader
                 Dim big = New BigInteger(mag.Concat({CByte(0)}).ToArray())
                 Dim v = CDbl(big) / Math.Pow(10, scale)
                 Return If(sign = 0, -v, v)
-            Case &H24                                                        ' GUIDN
-                B()
-                Dim n = B()
-                If n = 0 Then Return DBNull.Value
-                Return New Guid(Take(16)).ToString("D").ToUpperInvariant()
-            Case &H28                                                        ' DATE
-                Dim n = B()
-                If n = 0 Then Return DBNull.Value
-                Dim days = Data(Pos) Or (CInt(Data(Pos + 1)) << 8) Or (CInt(Data(Pos + 2)) << 16)
-                Pos += 3
-                Return DateText(New Date(1, 1, 1).AddDays(days))
-            Case &H29, &H2A, &H2B                                            ' TIME, DATETIME2, DATETIMEOFFSET
-                Dim scale = B()
-                Dim n = B()
-                If n = 0 Then Return DBNull.Value
-                Dim tlen = If(scale <= 2, 3, If(scale <= 4, 4, 5))
-                Dim units As Long = 0
-                For i = tlen - 1 To 0 Step -1
-                    units = (units << 8) Or Data(Pos + i)
-                Next
-                Pos += tlen
-                Dim time = TimeSpan.FromTicks(units * CLng(Math.Pow(10, 7 - scale)))
-                If t = &H29 Then Return time.ToString("hh\:mm\:ss\.fff")
-                Dim days = Data(Pos) Or (CInt(Data(Pos + 1)) << 8) Or (CInt(Data(Pos + 2)) << 16)
-                Pos += 3
-                Dim d = New Date(1, 1, 1).AddDays(days).Add(time)
-                If t = &H2B Then
-                    Dim offset = I16()
-                    d = d.AddMinutes(offset)
-                End If
-                Return DateText(d)
-            Case &HE7, &HEF, &HA7, &HAF                                      ' NVARCHAR, NCHAR, VARCHAR, CHAR
+            Case &HE7, &HEF, &HA7                                            ' NVARCHAR, NCHAR, VARCHAR
                 Dim maxLen = U16()
                 Take(5)
                 Dim raw As Byte()
@@ -481,55 +425,11 @@ Friend Class PayloadReader
                     raw = If(n = &HFFFF, Nothing, Take(n))
                 End If
                 If raw Is Nothing Then Return DBNull.Value
-                If t = &HE7 OrElse t = &HEF Then Return Encoding.Unicode.GetString(raw)
-                Return Ansi.GetString(raw)
-            Case &HA5, &HAD                                                  ' VARBINARY, BINARY
-                Dim maxLen = U16()
-                Dim raw As Byte()
-                If maxLen = &HFFFF Then
-                    raw = Plp()
-                Else
-                    Dim n = U16()
-                    raw = If(n = &HFFFF, Nothing, Take(n))
-                End If
-                If raw Is Nothing Then Return DBNull.Value
-                Return raw
-            Case &H63, &H23, &H22                                            ' NTEXT, TEXT, IMAGE
-                I32()
-                If t <> &H22 Then Take(5)
-                Dim n = I32()
-                If n = -1 Then Return DBNull.Value
-                Dim raw = Take(n)
-                If t = &H63 Then Return Encoding.Unicode.GetString(raw)
-                If t = &H23 Then Return Ansi.GetString(raw)
-                Return raw
+                If t = &HA7 Then Return Ansi.GetString(raw)
+                Return Encoding.Unicode.GetString(raw)
             Case Else
                 Throw New NotSupportedException("Parameter data type 0x" & t.ToString("X2") & " is not supported by this server.")
         End Select
-    End Function
-
-    Private Function ReadMoney(n As Integer) As Object
-        Dim units As Long
-        If n = 4 Then
-            units = I32()
-        Else
-            Dim hi = I32()
-            Dim lo = U32()
-            units = (CLng(hi) << 32) Or lo
-        End If
-        Return CDbl(units / 10000D)
-    End Function
-
-    Private Function ReadDateTime8() As Date
-        Dim days = I32()
-        Dim ticks = U32()
-        Return Base1900.AddDays(days).AddMilliseconds(Math.Round(ticks / 0.3))
-    End Function
-
-    Private Function ReadDateTime4() As Date
-        Dim days = U16()
-        Dim minutes = U16()
-        Return Base1900.AddDays(days).AddMinutes(minutes)
     End Function
 
     Public Shared ReadOnly Ansi As Encoding = GetAnsi()
