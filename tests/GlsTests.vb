@@ -45,6 +45,7 @@ Public Class GlsTests
             Assert.Equal(30.0, kopf("GESAMTGEWICHT"))
             Assert.Equal(2S, kopf("ANZ_PACKSTUECK"))
             Assert.False(f.pnlAddBarcodes.Visible)
+            Assert.Equal("GLS", Db.Scalar("SELECT Mandant FROM VWKOMMCOLLI_ABSCHLUSS_PAKET WHERE GUID = @p0", CURRENT_SENDUNG))
         End Using
     End Sub
 
