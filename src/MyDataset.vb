@@ -366,19 +366,8 @@ Partial Public Class MyDataset
         Public Sub New()
             MyBase.New("VWHUP_REPORT1")
             AddColumn(Me, "GUID", GetType(Integer))
-            AddColumn(Me, "SDG_LHM_ID", GetType(Integer))
             AddColumn(Me, "NVE", GetType(String))
             AddColumn(Me, "POSINHALT", GetType(String))
-            AddColumn(Me, "LHM", GetType(String))
-            AddColumn(Me, "LHM_GEWICHT", GetType(Double))
-            AddColumn(Me, "NAME1", GetType(String))
-            AddColumn(Me, "NAME2", GetType(String))
-            AddColumn(Me, "NAME3", GetType(String))
-            AddColumn(Me, "STRASSE", GetType(String))
-            AddColumn(Me, "PLZ", GetType(String))
-            AddColumn(Me, "ORT", GetType(String))
-            AddColumn(Me, "LAND", GetType(String))
-            AddColumn(Me, "BEMERKUNG", GetType(String))
         End Sub
     End Class
 
@@ -390,7 +379,6 @@ Partial Public Class MyDataset
             MyBase.New("VWKOMMCOLLI_UEBERSICHT")
             AddSelection(Me, "SELECTED")
             AddColumn(Me, "GUID", GetType(Integer))
-            AddColumn(Me, "MANDANT_ID", GetType(Integer))
             AddColumn(Me, "UEBERTRAGEN", GetType(Boolean))
             AddColumn(Me, "ABHOLDATUM", GetType(Date))
             AddColumn(Me, "BORDERONR", GetType(Integer))
@@ -399,10 +387,7 @@ Partial Public Class MyDataset
             AddColumn(Me, "EMP_ZUSATZ", GetType(String))
             AddColumn(Me, "EMP_PLZ_STR", GetType(String))
             AddColumn(Me, "EMP_ORT", GetType(String))
-            AddColumn(Me, "EMP_STRASSE", GetType(String))
-            AddColumn(Me, "EMP_LAND", GetType(String))
             AddColumn(Me, "FERTIG", GetType(Boolean))
-            AddColumn(Me, "ERSTELLTWANN", GetType(Date))
         End Sub
     End Class
 End Class

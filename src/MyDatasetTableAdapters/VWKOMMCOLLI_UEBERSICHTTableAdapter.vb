@@ -15,7 +15,7 @@ Namespace MyDatasetTableAdapters
 
         ''' <summary>All consignments, newest first. SELECTED stays a client-side column (False).</summary>
         Public Overridable Function Fill(ByVal dataTable As MyDataset.VWKOMMCOLLI_UEBERSICHTDataTable) As Integer
-            Return Me.FillTable(dataTable, Me.NewCommand("SELECT GUID, MANDANT_ID, UEBERTRAGEN, ABHOLDATUM, BORDERONR, SDG_GEWICHT, EMP, EMP_ZUSATZ, EMP_PLZ_STR, EMP_ORT, EMP_STRASSE, EMP_LAND, FERTIG, ERSTELLTWANN FROM VWKOMMCOLLI_UEBERSICHT ORDER BY GUID DESC"))
+            Return Me.FillTable(dataTable, Me.NewCommand("SELECT GUID, UEBERTRAGEN, ABHOLDATUM, BORDERONR, SDG_GEWICHT, EMP, EMP_ZUSATZ, EMP_PLZ_STR, EMP_ORT, FERTIG FROM VWKOMMCOLLI_UEBERSICHT ORDER BY GUID DESC"))
         End Function
     End Class
 
