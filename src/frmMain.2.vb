@@ -580,6 +580,8 @@ Partial Public Class frmMain
             Me.TBKOMMCOLLI_TEXTSCHLUESSELTableAdapter.Connection.ConnectionString = cs
             Me.TBKOMMCOLLI_HINWEISTableAdapter.Connection.ConnectionString = cs
             tslblConString.Text = cs
+            ' An empty weight is no value (not a failed parse that keeps the program from closing).
+            AddHandler GESAMTGEWICHTTextBox.DataBindings("Text").Parse, Sub(b, ev) If String.Empty.Equals(ev.Value) Then ev.Value = DBNull.Value
             ToolStripStatusLabelVersion.Text = "Version " & My.Application.Info.Version.ToString
 
             Me.TBWH_MANDANTTableAdapter.Fill(Me.MyDataset.TBWH_MANDANT)
@@ -642,6 +644,7 @@ Partial Public Class frmMain
                     aktLHM_SDG_ID = Scalar("INSERT INTO TBKOMMCOLLI_SDG_LHM (SENDUNGNR, LHM_ID, ERSTELLTWER) VALUES (@p0, @p1, @p2); SELECT SCOPE_IDENTITY()", CURRENT_SENDUNG, aktLHM_ID, UserName)
                     btnPalfertig.Text = "Palette (" & aktLHM_SDG_ID.ToString & ", " & cmbLHM.Text & ") fertig"
                     aktMandant = "HUP"
+                    CURRENT_IST_PAKET = False
                     CURR_IP_PRINTER = mandant("PRINTER_NAME").ToString
                     SDG_READY = False
                     Me.TBKOMMCOLLI_HINWEISTableAdapter.Fill(Me.MyDataset.TBKOMMCOLLI_HINWEIS, CURRENT_SENDUNG)
@@ -668,6 +671,7 @@ Partial Public Class frmMain
                     Me.TBKOMMCOLLI_PAKET_KOPFTableAdapter.Update(Me.MyDataset.TBKOMMCOLLI_PAKET_KOPF)
                     AnzPaket = anzahl
                     aktMandant = mandant("KURZNAME").ToString.ToUpper
+                    CURRENT_IST_PAKET = True
                     CURR_IP_PRINTER = mandant("PRINTER_NAME").ToString
                     Me.TBKOMMCOLLI_TERMINARTTableAdapter.Fill(Me.MyDataset.TBKOMMCOLLI_TERMINART, mandant("GUID"))
                     cmbTerminart.SelectedIndex = cmbTerminart.FindStringExact(My.Settings.Default_Terminart)
@@ -743,15 +747,16 @@ Partial Public Class frmMain
 
     ''' <summary>
     ''' Adds a scanned delivery note to the current load carrier: the order must exist in the
-    ''' ERP, whose delivery address becomes the consignment's address and whose net weight the
-    ''' position's weight. False when nothing was added.
+    ''' ERP, whose delivery address becomes the consignment's address while it has none, and whose
+    ''' net weight the position's weight. False when the position was added, True when the scan
+    ''' was refused (txtScanHUP_KeyUp shows the print options on False).
     ''' </summary>
     Public Function AddBarcodeHuP(barcode As String) As Boolean
         Try
             Dim edvNo, lsNo As Long
             If Not SplitBarcode(barcode, edvNo, lsNo) Then
                 ShowError("Ungültiger Barcode '" & barcode.Trim & "'" & vbNewLine & BarcodeHint)
-                Return False
+                Return True
             End If
             _EDV_no = edvNo.ToString
             _LS_no = lsNo.ToString
@@ -759,23 +764,23 @@ Partial Public Class frmMain
             vkkopf.Connection.ConnectionString = My.Settings.ConfigConnStringTorlevik
             If vkkopf.cmdCheckBestellNrExists(edvNo).GetValueOrDefault = 0 Then
                 ShowError("Auftrag " & _EDV_no & " wurde nicht gefunden")
-                Return False
+                Return True
             End If
             CURR_LIEFADR = vkkopf.cmdBestellNrGetLieferFirma(edvNo)
             CURR_Str = vkkopf.cmdGetLieferStrasse(edvNo)
             CURR_PLZ = vkkopf.cmdGetLieferPLZ(edvNo)
             CURR_Ort = vkkopf.cmdBestellNrGetLieferOrt(edvNo)
-            Scalar("UPDATE TBKOMMCOLLI_SENDUNGEN SET NAME1 = @p0, NAME2 = @p1, STRASSE = @p2, PLZ = @p3, ORT = @p4, GEAENDERTWER = @p5 WHERE GUID = @p6",
+            Scalar("UPDATE TBKOMMCOLLI_SENDUNGEN SET NAME1 = @p0, NAME2 = @p1, STRASSE = @p2, PLZ = @p3, ORT = @p4, GEAENDERTWER = @p5 WHERE GUID = @p6 AND (NAME1 IS NULL OR NAME1 = '')",
                    CURR_LIEFADR, vkkopf.cmdBestellNrLieferFirma2(edvNo), CURR_Str, CURR_PLZ, CURR_Ort, UserName, CURRENT_SENDUNG)
             Dim gewicht As Object = vkkopf.cmdBestellNrGetGewichtNetto(edvNo)
             Dim kg As Double = If(gewicht Is Nothing OrElse IsDBNull(gewicht), 0, CDbl(gewicht))
             Me.TBKOMMCOLLI_SDGPOSITIONENTableAdapter.Insert(CURRENT_SENDUNG, aktLHM_SDG_ID, 1, "", kg, kg, _LS_no, Nothing, False, Nothing, Nothing, UserName, Now, Nothing, Nothing)
             Refresh_POS(CURRENT_SENDUNG)
             deactivate_Error()
-            Return True
+            Return False
         Catch ex As Exception
             ShowError("Fehler beim Scannen: " & vbNewLine & ex.Message)
-            Return False
+            Return True
         End Try
     End Function
 

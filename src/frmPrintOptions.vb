@@ -14,6 +14,9 @@ Public Class frmPrintOptions
 
     Private Sub frmPrintOptions_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         lblSendung.Text = "Sendung: " & CURRENT_SENDUNG
+        ' Labels and the delivery list belong to a HuP consignment, not to a GLS package.
+        btnEtiketten.Enabled = Not CURRENT_IST_PAKET
+        btnLieferliste.Enabled = Not CURRENT_IST_PAKET
     End Sub
 
     ''' <summary>

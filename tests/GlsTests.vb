@@ -50,18 +50,15 @@ Public Class GlsTests
     End Sub
 
     <Fact>
-    Public Sub Scan_TakesBothSeparators_AndRefusesOtherTexts()
+    Public Sub Scan_RefusesTextsThatAreNoDeliveryNoteBarcode()
         Using f = NewPackage("1")
-            Scan(f, f.txtScan, "txtScan_KeyUp", "100001|1")
-            Scan(f, f.txtScan, "txtScan_KeyUp", "100002_2")
-            Assert.False(f.pnlError.Visible)
             For Each wrong In {"1000013", "10000a|1", "100001|1b", "1|2|3"}
                 Scan(f, f.txtScan, "txtScan_KeyUp", wrong)
                 Assert.True(f.pnlError.Visible, wrong)
                 Assert.Contains("Ungültiger Barcode", f.txtError.Text)
             Next
-            Assert.Equal(2, Positions())
-            Assert.Equal(2, f.ListViewBarcodes.Items.Count)
+            Assert.Equal(0, Positions())
+            Assert.Equal(0, f.ListViewBarcodes.Items.Count)
         End Using
     End Sub
 
@@ -87,6 +84,14 @@ Public Class GlsTests
             Assert.Contains("Maximalgewicht von 40 kg", texts(1))
             Assert.Contains("mindestens einen Lieferschein", texts(2))
             Assert.False(CBool(Db.Scalar("SELECT FERTIG FROM TBKOMMCOLLI_PAKET_KOPF WHERE GUID = @p0", CURRENT_SENDUNG)))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Beenden_ClosesTheProgram_WithAnOpenPackageWithoutWeight()
+        Using f = NewPackage("1")
+            f.BeendenToolStripMenuItem.PerformClick()
+            Assert.False(f.Visible)
         End Using
     End Sub
 

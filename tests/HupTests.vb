@@ -29,6 +29,7 @@ Public Class HupTests
             Assert.True(f.pnlHuP.Visible)
             Assert.Equal("127.0.0.1", CURR_IP_PRINTER)
             Scan(f, f.txtScanHUP, "txtScanHUP_KeyUp", "100001|500001")
+            Assert.True(f.btnPrintOptions.Visible)
             Scan(f, f.txtScanHUP, "txtScanHUP_KeyUp", "100002_500002")
             Dim firstCarrier = CInt(Field(f, "aktLHM_SDG_ID"))
             f.cmbLHM.SelectedIndex = 2
@@ -48,20 +49,19 @@ Public Class HupTests
             Assert.Equal(12.5, positions.Rows(0)("GEWICHT"))
             Assert.Equal("500007", positions.Rows(2)("REFERENZ"))
             Dim address = Db.Table("SELECT NAME1, STRASSE, PLZ, ORT FROM TBKOMMCOLLI_SENDUNGEN WHERE GUID = @p0", CURRENT_SENDUNG).Rows(0)
-            Assert.Equal({"Nordlicht KG", "Kaistraße 3", "20457", "Hamburg"}, address.ItemArray.Select(Function(v) v.ToString).ToArray())
+            Assert.Equal({"Muster GmbH", "Industriestraße 12", "01067", "Dresden"}, address.ItemArray.Select(Function(v) v.ToString).ToArray())
         End Using
     End Sub
 
     <Fact>
-    Public Sub AddBarcodeHuP_RefusesBadBarcodesAndUnknownOrders()
+    Public Sub Scan_RefusesBadBarcodesAndUnknownOrders()
         Using f = NewConsignment()
-            Assert.False(f.AddBarcodeHuP("100001-500001"))
+            Scan(f, f.txtScanHUP, "txtScanHUP_KeyUp", "100001-500001")
             Assert.Contains("Ungültiger Barcode", f.txtError.Text)
-            Assert.False(f.AddBarcodeHuP("999999|1"))
+            Scan(f, f.txtScanHUP, "txtScanHUP_KeyUp", "999999|1")
             Assert.Contains("999999", f.txtError.Text)
             Assert.Equal(0, Count("TBKOMMCOLLI_SDGPOSITIONEN", "SENDUNGNR"))
-            Assert.True(f.AddBarcodeHuP("100001|500001"))
-            Assert.False(f.pnlError.Visible)
+            Assert.False(f.btnPrintOptions.Visible)
         End Using
     End Sub
 
@@ -78,7 +78,7 @@ Public Class HupTests
     <Fact>
     Public Sub GridEdits_OfWeightAndContent_ReachTheDatabase()
         Using f = NewConsignment()
-            Assert.True(f.AddBarcodeHuP("100001|500001"))
+            Scan(f, f.txtScanHUP, "txtScanHUP_KeyUp", "100001|500001")
             EditCell(f, "GEWICHT", "17,25")
             EditCell(f, "POSINHALT", "Schaumstoff, 3 Kartons")
             Dim position = Db.Table("SELECT GEWICHT, POSINHALT, SDG_LHM_ID FROM TBKOMMCOLLI_SDGPOSITIONEN WHERE SENDUNGNR = @p0", CURRENT_SENDUNG).Rows(0)
@@ -115,9 +115,11 @@ Public Class HupTests
     End Sub
 
     <Fact>
-    Public Sub AddressChange_ShowsTheAddressAndStoresTheEdit()
+    Public Sub AddressChange_ShowsTheAddressAndStoresTheEdit_WhichLaterScansKeep()
         Using f = NewConsignment()
-            Assert.True(f.AddBarcodeHuP("100002|500002"))
+            ' An order without delivery address leaves the address to the next scan.
+            Scan(f, f.txtScanHUP, "txtScanHUP_KeyUp", "100004|500005")
+            Scan(f, f.txtScanHUP, "txtScanHUP_KeyUp", "100002|500002")
             Using a As New frmAdressChange
                 a.Show()
                 Assert.Equal("Beispiel AG", a.txtName1.Text)
@@ -126,8 +128,37 @@ Public Class HupTests
                 a.txtOrt.Text = "Garching"
                 Run(a, "btnsave_Click")
             End Using
+            Scan(f, f.txtScanHUP, "txtScanHUP_KeyUp", "100002|500002")
             Dim address = Db.Table("SELECT NAME1, NAME2, ORT FROM TBKOMMCOLLI_SENDUNGEN WHERE GUID = @p0", CURRENT_SENDUNG).Rows(0)
             Assert.Equal({"Beispiel AG Werk 2", "Lager 3", "Garching"}, address.ItemArray.Select(Function(v) v.ToString).ToArray())
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub DeletePosition_RemovesTheFocusedPositionOnly()
+        Using f = NewConsignment(), dialogs As New DialogWatcher(DialogResult.OK)
+            Scan(f, f.txtScanHUP, "txtScanHUP_KeyUp", "100001|500001")
+            Scan(f, f.txtScanHUP, "txtScanHUP_KeyUp", "100002|500002")
+            Dim grid = f.GridControlPos
+            grid.CurrentCell = grid.Rows(1).Cells.Cast(Of DataGridViewCell).First(Function(c) c.Visible)
+            Run(f, "btndeletePos_Click")
+            Assert.Equal("500001", Db.Scalar("SELECT REFERENZ FROM TBKOMMCOLLI_SDGPOSITIONEN WHERE SENDUNGNR = @p0", CURRENT_SENDUNG))
+            Assert.Equal(1, Count("TBKOMMCOLLI_SDGPOSITIONEN", "SENDUNGNR"))
+            Assert.Equal(1, grid.Rows.Count)
+            Assert.Equal("", dialogs.AllText)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub PalletDone_MarksTheCurrentCarrierAndItsPositionsOnly()
+        Using f = NewConsignment(), dialogs As New DialogWatcher(DialogResult.OK)
+            Scan(f, f.txtScanHUP, "txtScanHUP_KeyUp", "100001|500001")
+            Dim other = CInt(Db.Scalar("INSERT INTO TBKOMMCOLLI_SDG_LHM (SENDUNGNR, LHM_ID, ERSTELLTWER) VALUES (@p0, 1, 'test'); SELECT SCOPE_IDENTITY()", CURRENT_SENDUNG))
+            Db.Scalar("INSERT INTO TBKOMMCOLLI_SDGPOSITIONEN (SENDUNGNR, SDG_LHM_ID, PACKSTUECKANZAHL, ERSTELLTWER) VALUES (@p0, @p1, 1, 'test')", CURRENT_SENDUNG, other)
+            Run(f, "btnPalfertig_Click")
+            Dim carriers = Db.Table("SELECT L.GUID, L.FERTIG, P.FERTIG FROM TBKOMMCOLLI_SDG_LHM AS L INNER JOIN TBKOMMCOLLI_SDGPOSITIONEN AS P ON P.SDG_LHM_ID = L.GUID WHERE L.SENDUNGNR = @p0 ORDER BY L.GUID", CURRENT_SENDUNG)
+            Assert.Equal(New Object() {CInt(Field(f, "aktLHM_SDG_ID")), True, True, other, False, False}, carriers.Rows.Cast(Of DataRow).SelectMany(Function(r) New Object() {CInt(r(0)), CBool(r(1)), CBool(r(2))}).ToArray())
+            Assert.Equal("", dialogs.AllText)
         End Using
     End Sub
 
@@ -135,7 +166,7 @@ Public Class HupTests
     Public Sub Finish_MarksConsignmentAndCarriersDone_AndOpensThePrintOptions()
         Using f = NewConsignment(), dialogs As New DialogWatcher(DialogResult.Yes)
             dialogs.CloseForms.Add("frmPrintOptions")
-            Assert.True(f.AddBarcodeHuP("100001|500001"))
+            Scan(f, f.txtScanHUP, "txtScanHUP_KeyUp", "100001|500001")
             Run(f, "btnnewPallet_Click")
             Run(f, "Button1_Click")
             Assert.True(CBool(Db.Scalar("SELECT FERTIG FROM TBKOMMCOLLI_SENDUNGEN WHERE GUID = @p0", CURRENT_SENDUNG)))
@@ -148,7 +179,7 @@ Public Class HupTests
     <Fact>
     Public Sub Cancel_RemovesEveryRowOfTheConsignment()
         Using f = NewConsignment()
-            Assert.True(f.AddBarcodeHuP("100001|500001"))
+            Scan(f, f.txtScanHUP, "txtScanHUP_KeyUp", "100001|500001")
             f.cmbTextschlüssel.SelectedIndex = 0
             Run(f, "btnAddTextschlüssel_Click")
             Run(f, "tsbtnabbruch_Click")

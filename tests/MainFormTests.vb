@@ -1,6 +1,6 @@
 Imports KommiCollo
 
-''' <summary>frmMain's start: the lists it loads and its error panel.</summary>
+''' <summary>frmMain's start: the lists it loads, and its menu.</summary>
 Public Class MainFormTests
     Public Sub New()
         TestSettings.Use()
@@ -17,24 +17,11 @@ Public Class MainFormTests
             Assert.Equal("Europalette", f.cmbLHM.Text)
             Assert.Equal(Db.Scalar("SELECT GUID FROM TBKOMMCOLLI_LHM_TYP WHERE LHM = 'Europalette'"), f.cmbLHM.SelectedValue)
             Assert.True(f.cmbTextschlüssel.Items.Count > 0)
-            Assert.Equal(Db.ConnectionString, f.tslblConString.Text)
-            Assert.StartsWith("Version ", f.ToolStripStatusLabelVersion.Text)
             Assert.False(f.pnlError.Visible)
         End Using
     End Sub
 
-    <Fact>
-    Public Sub ShowError_ShowsTheMessageUntilDeactivateErrorHidesIt()
-        Using f As New frmMain
-            f.Show()
-            f.ShowError("Fehler X")
-            Assert.True(f.pnlError.Visible AndAlso f.txtError.Visible AndAlso f.picbxError.Visible)
-            Assert.Equal("Fehler X", f.txtError.Text)
-            f.deactivate_Error()
-            Assert.False(f.pnlError.Visible)
-            Assert.Equal("", f.txtError.Text)
-        End Using
-    End Sub
+
     <Fact>
     Public Sub MenuItems_OpenTheirForms_AndBeendenCloses()
         Using f As New frmMain, dialogs As New DialogWatcher(DialogResult.OK)

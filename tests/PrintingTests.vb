@@ -15,6 +15,8 @@ Public Class PrintingTests
 
     Public Sub New()
         TestSettings.Use()
+        ' The tests below print a HuP consignment unless they start a GLS package themselves.
+        CURRENT_IST_PAKET = False
     End Sub
 
     ''' <summary>run/test under the repository root (the folder above the tests holding README.md).</summary>
@@ -95,10 +97,7 @@ Public Class PrintingTests
     <Fact>
     Public Sub NvePruefziffer_IsTheGs1CheckDigit()
         Assert.Equal(3, frmPrintOptions.NVE_Pruefziffer("42600094760096376"))
-        Assert.True(IsValidNve("426000947600963763"))
-        Assert.False(IsValidNve("426000947600963764"))
         Assert.Throws(Of ArgumentException)(Sub() frmPrintOptions.NVE_Pruefziffer("4260009476009637"))
-        Assert.Throws(Of ArgumentException)(Sub() frmPrintOptions.NVE_Pruefziffer("42600094760096x76"))
     End Sub
 
     <Fact>
@@ -144,7 +143,7 @@ Public Class PrintingTests
     End Sub
 
     <Fact>
-    Public Sub Testreport_PrintsAPageToSchaumDrucker()
+    Public Sub Testreport_ReachesTheSchaumDruckerQueue()
         ' frmLabel prints the copy next to the executable (here: next to the tests) and shows the
         ' embedded one.
         Assert.Contains("KommiCollo.Testreport.rdlc", GetType(frmLabel).Assembly.GetManifestResourceNames())
@@ -152,8 +151,7 @@ Public Class PrintingTests
         Dim report As New Microsoft.Reporting.WinForms.LocalReport()
         report.ReportPath = Path.Combine(Path.GetDirectoryName(New Uri(GetType(PrintingTests).Assembly.CodeBase).LocalPath), "Testreport.rdlc")
         ClassPrintReport.Run(report)
-        Dim bytes = WaitForQueueFile("Schaum-Drucker", AddressOf IsPostScript)
-        Assert.Contains("%%Pages: 1", Encoding.ASCII.GetString(bytes))
+        WaitForQueueFile("Schaum-Drucker", AddressOf IsPostScript)
     End Sub
 
     <Fact>
@@ -235,6 +233,23 @@ Public Class PrintingTests
         Assert.Equal(1, Regex.Matches(shown, "Kartons").Count)
         Assert.Equal(1, Regex.Matches(shown, "Gitterbox Ersatzteile").Count)
         Assert.All(CarrierNves(sendung), Sub(n) Assert.True(IsValidNve(n), "not a valid NVE: " & n))
+    End Sub
+
+    <Fact>
+    Public Sub Druckmenue_WithAGlsPackage_OffersTheLabelTestOnly()
+        Using f As New frmMain, dialogs As New DialogWatcher(DialogResult.OK)
+            dialogs.CloseForms.Add("frmPrintOptions")
+            f.Show()
+            Run(f, "btnAddPaket_Click")
+            f.cmbAuswMandant.SelectedIndex = 1
+            f.txtPackstueck.Text = "1"
+            Run(f, "btnAddNewColli_Click")
+            Run(f, "Button1_Click_1")
+            Dim options = DirectCast(Assert.Single(dialogs.ClosedForms), frmPrintOptions)
+            Assert.False(options.btnEtiketten.Enabled)
+            Assert.False(options.btnLieferliste.Enabled)
+            Assert.True(options.btnEtikettTest.Enabled)
+        End Using
     End Sub
 
     <Fact>

@@ -16,6 +16,8 @@ Public NotInheritable Class DialogWatcher
     Public ReadOnly CloseForms As New List(Of String)
     ''' <summary>Type names of the forms the watcher closed.</summary>
     Public ReadOnly Closed As New List(Of String)
+    ''' <summary>The forms the watcher closed, to read what they showed.</summary>
+    Public ReadOnly ClosedForms As New List(Of Form)
     Private ReadOnly _answers As New Queue(Of DialogResult)
     Private ReadOnly _default As DialogResult
     Private ReadOnly _seen As New HashSet(Of Form)
@@ -44,6 +46,7 @@ Public NotInheritable Class DialogWatcher
                     Dim modalForm = f
                     f.BeginInvoke(New MethodInvoker(Sub()
                                                         Closed.Add(modalForm.GetType().Name)
+                                                        ClosedForms.Add(modalForm)
                                                         modalForm.Close()
                                                     End Sub))
                 ElseIf f.GetType().Name.Contains("MessageBox") AndAlso f.IsHandleCreated AndAlso f.Visible AndAlso Not _seen.Contains(f) Then
