@@ -22,16 +22,17 @@ Public Class ClassDatabase
 
     Public Shared Function Return_Datatable(Select_anweisung As String, Optional ByVal userInput As Boolean = False)
         Try
-            Dim select_con As New SqlClient.SqlConnection
-            select_con.ConnectionString = SQLSERVERConnectionString
-            select_con.Open()
-            Dim select_com As SqlClient.SqlCommand = select_con.CreateCommand
-            select_com.CommandText = Select_anweisung
-            Dim ds As New SqlClient.SqlDataAdapter(select_com)
-            Dim dt As New DataTable
-            ds.Fill(dt)
-            select_con.Close()
-            Return dt
+            Using select_con As New SqlClient.SqlConnection
+                select_con.ConnectionString = SQLSERVERConnectionString
+                select_con.Open()
+                Dim select_com As SqlClient.SqlCommand = select_con.CreateCommand
+                select_com.CommandText = Select_anweisung
+                Dim ds As New SqlClient.SqlDataAdapter(select_com)
+                Dim dt As New DataTable
+                ds.Fill(dt)
+                select_con.Close()
+                Return dt
+            End Using
         Catch ex As Exception
             If userInput Then
                 MsgBox("Error in Return Datatable - Error-Message:" + vbCrLf + _
@@ -43,16 +44,17 @@ Public Class ClassDatabase
     End Function
     Public Shared Function Return_Datatable_CS(Select_anweisung As String, ConString As String, Optional ByVal userInput As Boolean = False)
         Try
-            Dim select_con As New SqlClient.SqlConnection
-            select_con.ConnectionString = ConString
-            select_con.Open()
-            Dim select_com As SqlClient.SqlCommand = select_con.CreateCommand
-            select_com.CommandText = Select_anweisung
-            Dim ds As New SqlClient.SqlDataAdapter(select_com)
-            Dim dt As New DataTable
-            ds.Fill(dt)
-            select_con.Close()
-            Return dt
+            Using select_con As New SqlClient.SqlConnection
+                select_con.ConnectionString = ConString
+                select_con.Open()
+                Dim select_com As SqlClient.SqlCommand = select_con.CreateCommand
+                select_com.CommandText = Select_anweisung
+                Dim ds As New SqlClient.SqlDataAdapter(select_com)
+                Dim dt As New DataTable
+                ds.Fill(dt)
+                select_con.Close()
+                Return dt
+            End Using
         Catch ex As Exception
             If userInput Then
                 MsgBox("Error in Return_Datatable_CS - Error-Message:" + vbCrLf + _
@@ -65,15 +67,16 @@ Public Class ClassDatabase
 
     Public Shared Function Execute_non_Query(ExecuteCMD As String, Optional ByVal userInput As Boolean = False)
         Try
-            Dim execute_con As New SqlClient.SqlConnection
-            execute_con.ConnectionString = SQLSERVERConnectionString
-            execute_con.Open()
-            Dim execute_com As SqlClient.SqlCommand = execute_con.CreateCommand
-            execute_com.CommandText = ExecuteCMD
-            execute_com.ExecuteNonQuery()
-            execute_com.Dispose()
-            execute_con.Close()
-            Return True
+            Using execute_con As New SqlClient.SqlConnection
+                execute_con.ConnectionString = SQLSERVERConnectionString
+                execute_con.Open()
+                Dim execute_com As SqlClient.SqlCommand = execute_con.CreateCommand
+                execute_com.CommandText = ExecuteCMD
+                execute_com.ExecuteNonQuery()
+                execute_com.Dispose()
+                execute_con.Close()
+                Return True
+            End Using
         Catch ex As Exception
             If userInput Then
                 MsgBox("Error in Execute non query - Error-Message:" + vbCrLf + ex.Message + vbCrLf + "SQL-Command:" +
@@ -85,15 +88,16 @@ Public Class ClassDatabase
     End Function
     Public Shared Function Execute_Scalar(cmdscalar As String, Optional ByVal Userinput As Boolean = False)
         Try
-            Dim sqlcon As New SqlClient.SqlConnection
-            sqlcon.ConnectionString = SQLSERVERConnectionString
-            sqlcon.Open()
-            Dim Scalar As SqlClient.SqlCommand = sqlcon.CreateCommand
-            Scalar.CommandText = cmdscalar
-            Execute_Scalar = Scalar.ExecuteScalar()
-            Scalar.Dispose()
-            sqlcon.Close()
-            Return Execute_Scalar
+            Using sqlcon As New SqlClient.SqlConnection
+                sqlcon.ConnectionString = SQLSERVERConnectionString
+                sqlcon.Open()
+                Dim Scalar As SqlClient.SqlCommand = sqlcon.CreateCommand
+                Scalar.CommandText = cmdscalar
+                Execute_Scalar = Scalar.ExecuteScalar()
+                Scalar.Dispose()
+                sqlcon.Close()
+                Return Execute_Scalar
+            End Using
         Catch ex As Exception
             If Userinput Then
                 MsgBox("Fehler bei Execute_Scalar: " & ex.Message & vbNewLine & vbNewLine & cmdscalar, MsgBoxStyle.Critical)
@@ -105,15 +109,16 @@ Public Class ClassDatabase
 
     Public Shared Function Execute_Scalar_CS(cmdscalar As String, cs As String, Optional ByVal Userinput As Boolean = False)
         Try
-            Dim sqlcon As New SqlClient.SqlConnection
-            sqlcon.ConnectionString = cs
-            sqlcon.Open()
-            Dim Scalar As SqlClient.SqlCommand = sqlcon.CreateCommand
-            Scalar.CommandText = cmdscalar
-            Execute_Scalar_CS = Scalar.ExecuteScalar()
-            Scalar.Dispose()
-            sqlcon.Close()
-            Return Execute_Scalar_CS
+            Using sqlcon As New SqlClient.SqlConnection
+                sqlcon.ConnectionString = cs
+                sqlcon.Open()
+                Dim Scalar As SqlClient.SqlCommand = sqlcon.CreateCommand
+                Scalar.CommandText = cmdscalar
+                Execute_Scalar_CS = Scalar.ExecuteScalar()
+                Scalar.Dispose()
+                sqlcon.Close()
+                Return Execute_Scalar_CS
+            End Using
         Catch ex As Exception
             If Userinput Then
                 MsgBox("Fehler bei Execute_Scalar_CS: " & ex.Message & vbNewLine & vbNewLine & cmdscalar, MsgBoxStyle.Critical)

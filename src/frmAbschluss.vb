@@ -79,28 +79,29 @@ Public Class frmAbschluss
             End While
 
 
-            Dim sw As New StreamWriter(Dateiname, False, System.Text.Encoding.Default)
             Dim AnzPaket As Integer = 0
+            Using sw As New StreamWriter(Dateiname, False, System.Text.Encoding.Default)
 
-            For Each dr As DataRow In Me.MyDataset.VWKOMMCOLLI_ABSCHLUSS_PAKET.Rows
+                For Each dr As DataRow In Me.MyDataset.VWKOMMCOLLI_ABSCHLUSS_PAKET.Rows
 
 
-                If dr("Auswahl") Then
+                    If dr("Auswahl") Then
 
-                    Dim Paket As String = dr("PAKET_ID").ToString
+                        Dim Paket As String = dr("PAKET_ID").ToString
 
-                    If Verarbeite_Paket(sw, dr("GUID"), Paket, dr("TERMIN_KZ").ToString, dr("ANZ_PACKSTUECK").ToString, dr("GESAMTGEWICHT").ToString) = True Then
-                        AnzPaket = AnzPaket + 1
-                        ' The file name is recorded only for packages whose lines were written.
-                        ' Rejected packages stay open.
-                        VWAbschlussTableAdapter.cmdAbschluss(Dateiname, dr("GUID"))
+                        If Verarbeite_Paket(sw, dr("GUID"), Paket, dr("TERMIN_KZ").ToString, dr("ANZ_PACKSTUECK").ToString, dr("GESAMTGEWICHT").ToString) = True Then
+                            AnzPaket = AnzPaket + 1
+                            ' The file name is recorded only for packages whose lines were written.
+                            ' Rejected packages stay open.
+                            VWAbschlussTableAdapter.cmdAbschluss(Dateiname, dr("GUID"))
+                        End If
                     End If
-                End If
 
-            Next
+                Next
 
-            sw.Flush()
-            sw.Close()
+                sw.Flush()
+                sw.Close()
+            End Using
 
             MsgBox("Es wurden " & AnzPaket.ToString & " Pakete erfolgreich abgeschlossen")
         Catch ex As Exception
@@ -165,12 +166,14 @@ Public Class frmAbschluss
 
             If Not GewichtGESAMT.Contains(",") Then
                 GewichtGESAMT = GewichtGESAMT & ",0"
-            ElseIf GewichtGESAMT.Contains(",00") Then
+            ElseIf GewichtGESAMT.EndsWith(",00") Then
                 GewichtGESAMT = GewichtGESAMT.Replace(",00", ",0")
             End If
 
             ' Piece IDs are the package ID plus ".1" to ".n". The unsuffixed ID is also written
-            ' further down.
+            ' further down. The lines go to the file only once every piece has one, so a failed
+            ' lookup leaves no line of the package behind.
+            Dim Zeilen As New System.Text.StringBuilder
             For i As Integer = 1 To AnzPaket
                 PAKET_ID = sid & "." & i.ToString
                 Dim kommDetails As DataTable = Me.MyDataset.TBKOMMCOLLI_PAKET_POS
@@ -242,8 +245,9 @@ Public Class frmAbschluss
 
                 stringBuilder.Append(LS)
                 stringBuilder.Append(";")
-                sw.WriteLine(stringBuilder.ToString)
+                Zeilen.AppendLine(stringBuilder.ToString)
             Next
+            sw.Write(Zeilen.ToString)
 
 
             Return True

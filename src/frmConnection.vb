@@ -8,7 +8,8 @@ Public Class frmConnection
         Try
             ' Only this Digital Data string is opened; the Torlevik string built after the Yes
             ' answer is saved without being tested.
-            Dim cs As String = "Server=" & txtServer.Text & ";Database=" & cmbDatenbank.Text & ";User Id=" & txtUser.Text & ";Password=" & txtPasswort.Text & ";"
+            Dim builder As New SqlConnectionStringBuilder With {.DataSource = txtServer.Text, .InitialCatalog = cmbDatenbank.Text, .UserID = txtUser.Text, .Password = txtPasswort.Text}
+            Dim cs As String = builder.ConnectionString
             Dim connection As New SqlClient.SqlConnection(cs)
 
             Me.Cursor = Cursors.WaitCursor
@@ -25,7 +26,8 @@ Public Class frmConnection
                 My.Settings.ConfigConnectionString = cs
 
                 ' Same server, user and password; only the database name differs.
-                cs = "Server=" & txtServer.Text & ";Database=" & cmbTorlevikDB.Text & ";User Id=" & txtUser.Text & ";Password=" & txtPasswort.Text & ";"
+                builder.InitialCatalog = cmbTorlevikDB.Text
+                cs = builder.ConnectionString
 
                 My.Settings.ConfigConnStringTorlevik = cs
                 ' The read-only boxes bound to these settings re-read them (Mono's binding does not
@@ -60,28 +62,29 @@ Public Class frmConnection
             connStr.UserID = txtUser.Text
             connStr.Password = txtPasswort.Text
             Dim cs As String = connStr.ConnectionString
-            Dim connection As New SqlConnection(cs)
-            connection.Open()
+            Using connection As New SqlConnection(cs)
+                connection.Open()
 
-            ' Step 2. Retrieve a list of databases.
-            Dim databasesCmd As New SqlCommand("sp_databases", connection)
-            databasesCmd.CommandType = CommandType.StoredProcedure
+                ' Step 2. Retrieve a list of databases.
+                Dim databasesCmd As New SqlCommand("sp_databases", connection)
+                databasesCmd.CommandType = CommandType.StoredProcedure
 
-            ' Step 3. Execute the command and return the reader.
-            Dim dbReader As SqlDataReader = databasesCmd.ExecuteReader()
+                ' Step 3. Execute the command and return the reader.
+                Dim dbReader As SqlDataReader = databasesCmd.ExecuteReader()
 
-            ' Step 4. Check to see if anything was returned. If so, read the data.
-            If dbReader.HasRows Then
-                Me.cmbDatenbank.Items.Clear()
-                Do While dbReader.Read
-                    Me.cmbDatenbank.Items.Add(dbReader("Database_Name"))
-                Loop
-                Me.cmbDatenbank.DroppedDown = True
+                ' Step 4. Check to see if anything was returned. If so, read the data.
+                If dbReader.HasRows Then
+                    Me.cmbDatenbank.Items.Clear()
+                    Do While dbReader.Read
+                        Me.cmbDatenbank.Items.Add(dbReader("Database_Name"))
+                    Loop
+                    Me.cmbDatenbank.DroppedDown = True
 
-            End If
+                End If
 
-            ' Step 5. Close the connection.
-            connection.Close()
+                ' Step 5. Close the connection.
+                connection.Close()
+            End Using
         Catch ex As Exception
             MsgBox("Fehler bei Datenbank-Connect:" & vbNewLine & ex.Message, vbCritical)
         End Try
@@ -102,28 +105,29 @@ Public Class frmConnection
             connStr.UserID = txtUser.Text
             connStr.Password = txtPasswort.Text
             Dim cs As String = connStr.ConnectionString
-            Dim connection As New SqlConnection(cs)
-            connection.Open()
+            Using connection As New SqlConnection(cs)
+                connection.Open()
 
-            ' Step 2. Retrieve a list of databases.
-            Dim databasesCmd As New SqlCommand("sp_databases", connection)
-            databasesCmd.CommandType = CommandType.StoredProcedure
+                ' Step 2. Retrieve a list of databases.
+                Dim databasesCmd As New SqlCommand("sp_databases", connection)
+                databasesCmd.CommandType = CommandType.StoredProcedure
 
-            ' Step 3. Execute the command and return the reader.
-            Dim dbReader As SqlDataReader = databasesCmd.ExecuteReader()
+                ' Step 3. Execute the command and return the reader.
+                Dim dbReader As SqlDataReader = databasesCmd.ExecuteReader()
 
-            ' Step 4. Check to see if anything was returned. If so, read the data.
-            If dbReader.HasRows Then
-                Me.cmbTorlevikDB.Items.Clear()
-                Do While dbReader.Read
-                    Me.cmbTorlevikDB.Items.Add(dbReader("Database_Name"))
-                Loop
-                Me.cmbTorlevikDB.DroppedDown = True
+                ' Step 4. Check to see if anything was returned. If so, read the data.
+                If dbReader.HasRows Then
+                    Me.cmbTorlevikDB.Items.Clear()
+                    Do While dbReader.Read
+                        Me.cmbTorlevikDB.Items.Add(dbReader("Database_Name"))
+                    Loop
+                    Me.cmbTorlevikDB.DroppedDown = True
 
-            End If
+                End If
 
-            ' Step 5. Close the connection.
-            connection.Close()
+                ' Step 5. Close the connection.
+                connection.Close()
+            End Using
         Catch ex As Exception
             MsgBox("Fehler bei Datenbank-Connect:" & vbNewLine & ex.Message, vbCritical)
         End Try

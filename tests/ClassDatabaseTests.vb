@@ -21,6 +21,15 @@ Public Class ClassDatabaseTests
     End Sub
 
     <Fact>
+    Public Sub Settings_BuildNoDatabaseLoginIntoTheProgram()
+        For Each setting In GetType(Global.KommiCollo.My.MySettings).GetProperties()
+            For Each builtIn As Configuration.DefaultSettingValueAttribute In setting.GetCustomAttributes(GetType(Configuration.DefaultSettingValueAttribute), False)
+                Assert.DoesNotContain("Password", builtIn.Value)
+            Next
+        Next
+    End Sub
+
+    <Fact>
     Public Sub Statements_RunAgainstTheConfiguredDatabase()
         Assert.True(CBool(ClassDatabase.Init()))
         Dim name = "Test " & System.Guid.NewGuid().ToString("N").Substring(0, 8)

@@ -226,9 +226,9 @@ Public Class MasterDataTests
             Using dialogs As New DialogWatcher(DialogResult.Yes), frm = OpenConnection(Nothing)
                 frm.cmbDatenbank.Text = "SCHAUM_IID"
                 frm.cmbTorlevikDB.Text = "CP2DD"
-                Dim login = ";User Id=" & frm.txtUser.Text & ";Password=" & frm.txtPasswort.Text & ";"
-                Dim expectedMain = "Server=" & frm.txtServer.Text & ";Database=SCHAUM_IID" & login
-                Dim expectedErp = "Server=" & frm.txtServer.Text & ";Database=CP2DD" & login
+                Dim login = ";User ID=" & frm.txtUser.Text & ";Password=" & frm.txtPasswort.Text
+                Dim expectedMain = "Data Source=" & frm.txtServer.Text & ";Initial Catalog=SCHAUM_IID" & login
+                Dim expectedErp = "Data Source=" & frm.txtServer.Text & ";Initial Catalog=CP2DD" & login
                 frm.BtnConnect.PerformClick()
 
                 Assert.Contains("Die Verbindung wurde erfolgreich aufgebaut!", dialogs.AllText)

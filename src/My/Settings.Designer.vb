@@ -43,8 +43,7 @@ Private Shared Sub AutoSaveSettings(sender As Global.System.Object, e As Global.
 
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),
          Global.System.Configuration.UserScopedSettingAttribute(),
-         Global.System.Configuration.DefaultSettingValueAttribute("Data Source=172.24.12.41\schaum;Initial Catalog=SCHAUM_IID;Persist Security Info=True;" &
-            "User ID=sa;Password=<password>")>
+         Global.System.Configuration.DefaultSettingValueAttribute("")>
         Public Property ConfigConnectionString() As String
             Get
                 Return CType(Me("ConfigConnectionString"), String)
@@ -54,7 +53,7 @@ Private Shared Sub AutoSaveSettings(sender As Global.System.Object, e As Global.
             End Set
         End Property
 
-        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(), Global.System.Configuration.ApplicationScopedSettingAttribute(), Global.System.Configuration.SpecialSettingAttribute(Global.System.Configuration.SpecialSetting.ConnectionString), Global.System.Configuration.DefaultSettingValueAttribute("Data Source=172.24.12.41\schaum;Initial Catalog=SCHAUM_IID;Persist Security Info=True;User ID=sa;Password=<password>")> _
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(), Global.System.Configuration.ApplicationScopedSettingAttribute(), Global.System.Configuration.SpecialSettingAttribute(Global.System.Configuration.SpecialSetting.ConnectionString), Global.System.Configuration.DefaultSettingValueAttribute("Data Source=172.24.12.41\schaum;Initial Catalog=SCHAUM_IID;Persist Security Info=True")> _
         Public ReadOnly Property SCHAUM_IIDConnectionString() As String
             Get
                 Return CType(Me("SCHAUM_IIDConnectionString"), String)
@@ -87,8 +86,7 @@ Private Shared Sub AutoSaveSettings(sender As Global.System.Object, e As Global.
 
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),
          Global.System.Configuration.UserScopedSettingAttribute(),
-         Global.System.Configuration.DefaultSettingValueAttribute("Data Source=192.168.13.101;Initial Catalog=CP2DD" &
-            ";User ID=sa;Password=<password>")>
+         Global.System.Configuration.DefaultSettingValueAttribute("")>
         Public Property ConfigConnStringTorlevik() As String
             Get
                 Return CType(Me("ConfigConnStringTorlevik"), String)
@@ -101,7 +99,7 @@ Private Shared Sub AutoSaveSettings(sender As Global.System.Object, e As Global.
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),
          Global.System.Configuration.ApplicationScopedSettingAttribute(),
          Global.System.Configuration.SpecialSettingAttribute(Global.System.Configuration.SpecialSetting.ConnectionString),
-         Global.System.Configuration.DefaultSettingValueAttribute("Data Source=192.168.13.101;Initial Catalog=CP2DD;User ID=sa;Password=<password>")>
+         Global.System.Configuration.DefaultSettingValueAttribute("Data Source=192.168.13.101;Initial Catalog=CP2DD")>
         Public ReadOnly Property CP2DDConnectionString() As String
             Get
                 Return CType(Me("CP2DDConnectionString"), String)
@@ -118,7 +116,7 @@ Private Shared Sub AutoSaveSettings(sender As Global.System.Object, e As Global.
 
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),
          Global.System.Configuration.ApplicationScopedSettingAttribute(),
-         Global.System.Configuration.DefaultSettingValueAttribute("Data Source=192.168.13.101;Initial Catalog=SCHAUM_IID;Persist Security Info=True;User ID=sa;Password=<password>")>
+         Global.System.Configuration.DefaultSettingValueAttribute("Data Source=192.168.13.101;Initial Catalog=SCHAUM_IID;Persist Security Info=True")>
         Public ReadOnly Property Abschluss_ConnectionString() As String
             Get
                 Return CType(Me("Abschluss_ConnectionString"), String)
@@ -127,7 +125,7 @@ Private Shared Sub AutoSaveSettings(sender As Global.System.Object, e As Global.
 
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),
          Global.System.Configuration.ApplicationScopedSettingAttribute(),
-         Global.System.Configuration.DefaultSettingValueAttribute("Data Source=192.168.13.101;Initial Catalog=CP2DD;Persist Security Info=True;User ID=sa;Password=<password>")>
+         Global.System.Configuration.DefaultSettingValueAttribute("Data Source=192.168.13.101;Initial Catalog=CP2DD;Persist Security Info=True")>
         Public ReadOnly Property Abschluss_ConnStringTorlevik() As String
             Get
                 Return CType(Me("Abschluss_ConnStringTorlevik"), String)
