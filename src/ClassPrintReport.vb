@@ -56,6 +56,7 @@ Public Class ClassPrintReport : Implements IDisposable
 
         ' Draw the report content.  
         ev.Graphics.DrawImage(pageImage, adjustedRect)
+        pageImage.Dispose()
 
         ' Prepare for the next page. Make sure we haven't hit the end.  
         m_currentPageIndex += 1

@@ -49,13 +49,13 @@ Public Class frmLabel
             Bauteil_ZPL.AppendLine("^FO540,50^GB1,1050,3^FS")
             Bauteil_ZPL.AppendLine("^FO50,600^GB490,1,3^FS")
             Bauteil_ZPL.AppendLine("^FO510,610^FDVersender:^FS")
-            Bauteil_ZPL.AppendLine("^FO510,780^FDErika Musterfrau^FS")
+            Bauteil_ZPL.AppendLine("^FO510,780^FD" & absName & "^FS")
 
-            Bauteil_ZPL.AppendLine("^FO460,780^FDBeispielgasse 4^FS")
-            Bauteil_ZPL.AppendLine("^FO420,780^FDDE - 12348 Musterhausen^FS")
+            Bauteil_ZPL.AppendLine("^FO460,780^FD" & absStrasse & "^FS")
+            Bauteil_ZPL.AppendLine("^FO420,780^FDDE - " & absPLZ & " " & absOrt & "^FS")
             Bauteil_ZPL.AppendLine("^FO405,600^GB1,500,3^FS")
-            Bauteil_ZPL.AppendLine("^AT^^FO360,610^FDAnzahl Packstücke:^FS")
-            Bauteil_ZPL.AppendLine("^AT^^FO360,950^FD99^FS")
+            Bauteil_ZPL.AppendLine("^AT^FO360,610^FDAnzahl Packstücke:^FS")
+            Bauteil_ZPL.AppendLine("^AT^FO360,950^FD99^FS")
 
             ' box
             Bauteil_ZPL.AppendLine("^FO330,600^GB1,500,3^FS")
@@ -105,8 +105,8 @@ Public Class frmLabel
         sb.AppendLine("^AR^FO460,780^FDBeispielgasse 4^FS")
         sb.AppendLine("^AR^FO420,780^FDDE - 12348 Musterhausen^FS")
         sb.AppendLine("^FO405,600^GB1,500,3^FS")
-        sb.AppendLine("^AT^^FO360,610^FDAnzahl Packstücke:^FS")
-        sb.AppendLine("^AT^^FO360,950^FD99^FS")
+        sb.AppendLine("^AT^FO360,610^FDAnzahl Packstücke:^FS")
+        sb.AppendLine("^AT^FO360,950^FD99^FS")
 
         ' box
         sb.AppendLine("^FO330,600^GB1,500,3^FS")
@@ -119,20 +119,21 @@ Public Class frmLabel
         sb.AppendLine("^XZ") ' Zpl Ende
 
         Try
-            ' Any failure to connect or write ends in the empty Catch, so the caller gets no sign
-            ' that nothing printed.
-            Dim client As New System.Net.Sockets.TcpClient
-            client.Connect(server, port)
+            ' A failure to connect or write is shown; the socket is closed either way.
+            Using client As New System.Net.Sockets.TcpClient
+                client.Connect(server, port)
 
-            'socket stream
-            Dim writer As New System.IO.StreamWriter(client.GetStream)
-            ' StreamWriter writes UTF-8 by default, matching ^CI28.
-            writer.Write(sb)
-            writer.Flush()
-            writer.Close()
-            client.Close()
+                'socket stream
+                Using writer As New System.IO.StreamWriter(client.GetStream)
+                    ' StreamWriter writes UTF-8 by default, matching ^CI28.
+                    writer.Write(sb)
+                    writer.Flush()
+                    writer.Close()
+                End Using
+                client.Close()
+            End Using
         Catch exception As Exception
-            'Could be just about anything, but you decide how to handle it.
+            MsgBox("Fehler in PrintViaIP: " & exception.Message, vbCritical)
         End Try
     End Sub
 

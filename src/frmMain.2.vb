@@ -118,7 +118,7 @@ Partial Public Class frmMain
                 If Gewicht > 40 Then
                     MsgBox("Achtung: Das Gewicht des Packstücks überschreitet das Maximalgewicht von 40 kg!" & vbNewLine & "Bitte korrigieren Sie das Gewicht!", MsgBoxStyle.Critical, "Fehler")
                     Return
-                ElseIf Gewicht = 0 Then
+                ElseIf Gewicht <= 0 Then
                     MsgBox("Achtung: Bitte geben Sie ein Gewicht ein!", MsgBoxStyle.Critical, "Fehler")
                     GESAMTGEWICHTTextBox.Focus()
                     GESAMTGEWICHTTextBox.SelectAll()
@@ -446,9 +446,9 @@ Partial Public Class frmMain
                 If ClassDatabase.Execute_non_Query(SQL, False) = True Then
                     Dim SQLInsert As String = String.Format("INSERT INTO TBKOMMCOLLI_SDG_LHM (SENDUNGNR,LHM_ID,ERSTELLTWER) VALUES ({0},{1},'{2}')", CURRENT_SENDUNG, cmbLHM.SelectedValue, Replace(UserName, "'", "''"))
                     If ClassDatabase.Execute_non_Query(SQLInsert, True) = True Then
-                        ' The new pallet id is taken as the highest GUID in the whole table at
-                        ' this moment. The label and carrier list update only when it is above 0.
-                        aktLHM_SDG_ID = ClassDatabase.Execute_Scalar("SELECT MAX(GUID) FROM TBKOMMCOLLI_SDG_LHM", True)
+                        ' The new pallet id is taken as the highest GUID of this consignment's
+                        ' carriers. The label and carrier list update only when it is above 0.
+                        aktLHM_SDG_ID = Scalar("SELECT MAX(GUID) FROM TBKOMMCOLLI_SDG_LHM WHERE SENDUNGNR = @p0", CURRENT_SENDUNG)
                         If aktLHM_SDG_ID > 0 Then
                             btnPalfertig.Text = "Palette (" & aktLHM_SDG_ID.ToString & ", " & cmbLHM.Text & ") fertig"
                             Refresh_LHM(CURRENT_SENDUNG)

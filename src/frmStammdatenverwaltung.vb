@@ -103,13 +103,11 @@ Public Class frmStammdatenverwaltung
             ' sent and no message appears.
             If MyDataset.TBKOMMCOLLI_MANDANT.GetChanges IsNot Nothing Then
 
-                ' Written through the bound text box, so WriteValue and the second EndEdit are
-                ' needed to push the user name into the current row before Update. An unchanged
-                ' current row (e.g. the one shown after a delete) is left as it is.
-                If TBKOMMCOLLI_MANDANTBindingSource.Position > -1 AndAlso TBKOMMCOLLI_MANDANTBindingSource.Current.Row.RowState <> DataRowState.Unchanged Then
-                    GEANDERTWERTextBox.Text = Environment.UserName
-                    GEANDERTWERTextBox.DataBindings("Text").WriteValue()
-                End If
+                ' Every added or edited client, shown or not, gets the user name; unchanged rows
+                ' (e.g. the one shown after a delete) are left as they are.
+                For Each changedRow As DataRow In MyDataset.TBKOMMCOLLI_MANDANT.Rows
+                    If changedRow.RowState = DataRowState.Added OrElse changedRow.RowState = DataRowState.Modified Then changedRow("GEANDERTWER") = Environment.UserName
+                Next
                 Me.TBKOMMCOLLI_MANDANTBindingSource.EndEdit()
                 Me.TBKOMMCOLLI_MANDANTTableAdapter.Update(Me.MyDataset.TBKOMMCOLLI_MANDANT)
                 ' The bound boxes show the values read back, e.g. a new client's ID.
@@ -152,6 +150,8 @@ Public Class frmStammdatenverwaltung
     ''' Each client change reloads that client's appointment types.
     ''' </summary>
     Private Sub TBKOMMCOLLI_MANDANTBindingSource_PositionChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TBKOMMCOLLI_MANDANTBindingSource.PositionChanged
+        ' The reload empties the table, so pending appointment type edits are saved first.
+        tsbtnTerminartenSave_Click(sender, e)
         Call Refresh_Terminarten()
     End Sub
 

@@ -111,17 +111,28 @@ Public Class MasterDataTests
     Public Sub Save_WritesAnEditedClientAndDeletesARemovedOne()
         Dim kurz = NewKurzname()
         Dim guid = InsertClient(kurz)
+        Db.Scalar("INSERT INTO TBKOMMCOLLI_TERMINART (MANDANT_ID, TERMIN_BEZEICHNUNG, TERMIN_KZ, ERFASSTWER) VALUES (@p0, 'Standard', 'STD', 'test')", guid)
         Try
             Using dialogs As New DialogWatcher(DialogResult.OK), frm = OpenMasterData()
                 SelectClient(frm, guid)
                 TypeInto(frm.NAMETextBox, "Umbenannt " & kurz)
+                ' The user goes on to the client's appointment types, which commits the name.
+                frm.TBKOMMCOLLI_TERMINARTDataGridView.Focus()
+                Application.DoEvents()
+                frm.TBKOMMCOLLI_TERMINARTDataGridView.Rows(0).Cells(2).Value = "Abendzustellung"
+                ' Another client is shown before the save: its appointment types replace the edited
+                ' ones, which are saved first, and it is not stamped as changed.
+                Dim otherChanged = Db.Scalar("SELECT GEAENDERTWANN FROM TBKOMMCOLLI_MANDANT WHERE GUID = 1")
+                SelectClient(frm, 1)
+                Assert.Equal("Abendzustellung", Db.Scalar("SELECT TERMIN_BEZEICHNUNG FROM TBKOMMCOLLI_TERMINART WHERE MANDANT_ID = @p0", guid))
                 frm.TBKOMMCOLLI_MANDANTBindingNavigatorSaveItem.PerformClick()
                 Dim client = Db.Table("SELECT NAME, GEANDERTWER, GEAENDERTWANN FROM TBKOMMCOLLI_MANDANT WHERE GUID = @p0", guid)
                 Assert.Equal("Umbenannt " & kurz, client.Rows(0)("NAME"))
                 Assert.Equal(Environment.UserName, client.Rows(0)("GEANDERTWER"))
                 Assert.False(IsDBNull(client.Rows(0)("GEAENDERTWANN")))
+                Assert.Equal(otherChanged, Db.Scalar("SELECT GEAENDERTWANN FROM TBKOMMCOLLI_MANDANT WHERE GUID = 1"))
 
-                Assert.Equal(guid, CType(frm.TBKOMMCOLLI_MANDANTBindingSource.Current, DataRowView)("GUID"))
+                SelectClient(frm, guid)
                 frm.BindingNavigatorDeleteItem.PerformClick()
                 Dim shown = CType(frm.TBKOMMCOLLI_MANDANTBindingSource.Current, DataRowView)("GUID")
                 Dim shownChanged = Db.Scalar("SELECT GEAENDERTWANN FROM TBKOMMCOLLI_MANDANT WHERE GUID = @p0", shown)
@@ -129,7 +140,7 @@ Public Class MasterDataTests
                 Assert.Equal(0, CInt(Db.Scalar("SELECT COUNT(*) FROM TBKOMMCOLLI_MANDANT WHERE GUID = @p0", guid)))
                 ' The client shown after the delete is not stamped as changed.
                 Assert.Equal(shownChanged, Db.Scalar("SELECT GEAENDERTWANN FROM TBKOMMCOLLI_MANDANT WHERE GUID = @p0", shown))
-                Assert.Equal({"Änderungen wurden erfolgreich gespeichert!", "Änderungen wurden erfolgreich gespeichert!"}, dialogs.Texts.ToArray())
+                Assert.Equal(Enumerable.Repeat("Änderungen wurden erfolgreich gespeichert!", 3), dialogs.Texts)
             End Using
         Finally
             DeleteClient(kurz)

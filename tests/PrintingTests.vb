@@ -115,6 +115,7 @@ Public Class PrintingTests
             Assert.Contains("^AU^FO230,610^FDMax Mustermann^FS", zpl)
             Assert.Contains("^AU^FO150,610^FDMusterstraße 2^FS", zpl)
             Assert.Contains("^FDDE-12346 Beispielstadt^FS", zpl)
+            Assert.Contains("^AT^FO360,610^FDAnzahl Packstücke:^FS", zpl)
             Assert.Equal("", dialogs.AllText)
         End Using
     End Sub
@@ -132,6 +133,10 @@ Public Class PrintingTests
             Assert.Contains("^AT^FO290,610^FDEmpfänger:^FS", zpl)
             Assert.Contains("^AU^FO230,610^FDJörg Größer^FS", zpl)
             Assert.Contains("^AU^FO80,610^FDDE-80331 München^FS", zpl)
+            Assert.Contains("^FO510,780^FDMuster Versand^FS", zpl)
+            Assert.Contains("^FO460,780^FDBeispielweg 1^FS", zpl)
+            Assert.Contains("^FO420,780^FDDE - 12345 Musterstadt^FS", zpl)
+            Assert.Contains("^AT^FO360,610^FDAnzahl Packstücke:^FS", zpl)
             Assert.Equal("", dialogs.AllText)
         End Using
     End Sub
@@ -198,6 +203,19 @@ Public Class PrintingTests
             Assert.Contains("Kein Etikettendrucker", dialogs.AllText)
         End Using
         Assert.All(CarrierNves(CURRENT_SENDUNG), Sub(n) Assert.Null(n))
+    End Sub
+
+    <Fact>
+    Public Sub PrintOptionsLabels_ShowsTheError_WhenTheLabelPrinterCannotBeReached()
+        CURRENT_SENDUNG = NewConsignment("Ohne Etikettendrucker " & DateTime.Now.Ticks)
+        ' Nothing listens on this loopback address's printing port.
+        CURR_IP_PRINTER = "127.0.0.2"
+        Using dialogs As New DialogWatcher(DialogResult.OK), form As New frmPrintOptions()
+            form.Show()
+            form.btnEtiketten.PerformClick()
+            form.Close()
+            Assert.Contains("Fehler in PrintViaIP", dialogs.AllText)
+        End Using
     End Sub
 
     <Fact>
