@@ -108,7 +108,6 @@ Public Class frmStammdatenverwaltung
                 For Each changedRow As DataRow In MyDataset.TBKOMMCOLLI_MANDANT.Rows
                     If changedRow.RowState = DataRowState.Added OrElse changedRow.RowState = DataRowState.Modified Then changedRow("GEANDERTWER") = Environment.UserName
                 Next
-                Me.TBKOMMCOLLI_MANDANTBindingSource.EndEdit()
                 Me.TBKOMMCOLLI_MANDANTTableAdapter.Update(Me.MyDataset.TBKOMMCOLLI_MANDANT)
                 ' The bound boxes show the values read back, e.g. a new client's ID.
                 For Each clientBinding As Binding In Me.TBKOMMCOLLI_MANDANTBindingSource.CurrencyManager.Bindings

@@ -89,6 +89,16 @@ Public Class PrintingTests
             Rows.Cast(Of DataRow)().Select(Function(r) If(IsDBNull(r(0)), Nothing, CStr(r(0)))).ToList()
     End Function
 
+    ''' <summary>Presses NVE-Etiketten drucken in the print options; returns the messages shown.</summary>
+    Private Shared Function PressNveEtiketten() As String
+        Using dialogs As New DialogWatcher(DialogResult.OK), form As New frmPrintOptions()
+            form.Show()
+            form.btnEtiketten.PerformClick()
+            form.Close()
+            Return dialogs.AllText
+        End Using
+    End Function
+
     Private Shared Function IsValidNve(nve As String) As Boolean
         Return nve IsNot Nothing AndAlso nve.Length = 18 AndAlso nve.All(Function(c) Char.IsDigit(c)) AndAlso
                frmPrintOptions.NVE_Pruefziffer(nve.Substring(0, 17)) = AscW(nve(17)) - AscW("0"c)
@@ -166,12 +176,7 @@ Public Class PrintingTests
         CURRENT_SENDUNG = sendung
         CURR_IP_PRINTER = "127.0.0.1"
         Dim before = LabelFiles()
-        Using dialogs As New DialogWatcher(DialogResult.OK), form As New frmPrintOptions()
-            form.Show()
-            form.btnEtiketten.PerformClick()
-            form.Close()
-            Assert.Equal("", dialogs.AllText)
-        End Using
+        Assert.Equal("", PressNveEtiketten())
 
         Dim nves = CarrierNves(sendung)
         Assert.Equal(2, nves.Count)
@@ -196,12 +201,7 @@ Public Class PrintingTests
     Public Sub PrintOptionsLabels_ShowsAMessage_WhenNoLabelPrinterIsChosen()
         CURRENT_SENDUNG = NewConsignment("Ohne Drucker " & DateTime.Now.Ticks)
         CURR_IP_PRINTER = Nothing
-        Using dialogs As New DialogWatcher(DialogResult.OK), form As New frmPrintOptions()
-            form.Show()
-            form.btnEtiketten.PerformClick()
-            form.Close()
-            Assert.Contains("Kein Etikettendrucker", dialogs.AllText)
-        End Using
+        Assert.Contains("Kein Etikettendrucker", PressNveEtiketten())
         Assert.All(CarrierNves(CURRENT_SENDUNG), Sub(n) Assert.Null(n))
     End Sub
 
@@ -210,12 +210,7 @@ Public Class PrintingTests
         CURRENT_SENDUNG = NewConsignment("Ohne Etikettendrucker " & DateTime.Now.Ticks)
         ' Nothing listens on this loopback address's printing port.
         CURR_IP_PRINTER = "127.0.0.2"
-        Using dialogs As New DialogWatcher(DialogResult.OK), form As New frmPrintOptions()
-            form.Show()
-            form.btnEtiketten.PerformClick()
-            form.Close()
-            Assert.Contains("Fehler in PrintViaIP", dialogs.AllText)
-        End Using
+        Assert.Contains("Fehler in PrintViaIP", PressNveEtiketten())
     End Sub
 
     <Fact>
@@ -224,12 +219,7 @@ Public Class PrintingTests
         Global.KommiCollo.My.MySettings.Default.ConfigConnectionString = "Data Source=127.0.0.1,1;Initial Catalog=SCHAUM_IID;User ID=sa;Password=x;Connect Timeout=2"
         CURR_IP_PRINTER = "127.0.0.1"
         Try
-            Using dialogs As New DialogWatcher(DialogResult.OK), form As New frmPrintOptions()
-                form.Show()
-                form.btnEtiketten.PerformClick()
-                form.Close()
-                Assert.Contains("Fehler beim Drucken der NVE-Etiketten", dialogs.AllText)
-            End Using
+            Assert.Contains("Fehler beim Drucken der NVE-Etiketten", PressNveEtiketten())
         Finally
             Global.KommiCollo.My.MySettings.Default.ConfigConnectionString = saved
         End Try
