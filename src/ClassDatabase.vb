@@ -27,9 +27,9 @@ Public Class ClassDatabase
                 select_con.Open()
                 Dim select_com As SqlClient.SqlCommand = select_con.CreateCommand
                 select_com.CommandText = Select_anweisung
-                Dim ds As New SqlClient.SqlDataAdapter(select_com)
+                Dim adapter As New SqlClient.SqlDataAdapter(select_com)
                 Dim dt As New DataTable
-                ds.Fill(dt)
+                adapter.Fill(dt)
                 select_con.Close()
                 Return dt
             End Using
@@ -49,9 +49,9 @@ Public Class ClassDatabase
                 select_con.Open()
                 Dim select_com As SqlClient.SqlCommand = select_con.CreateCommand
                 select_com.CommandText = Select_anweisung
-                Dim ds As New SqlClient.SqlDataAdapter(select_com)
+                Dim adapter As New SqlClient.SqlDataAdapter(select_com)
                 Dim dt As New DataTable
-                ds.Fill(dt)
+                adapter.Fill(dt)
                 select_con.Close()
                 Return dt
             End Using

@@ -203,7 +203,7 @@ Public Class frmAbschluss
                     FirmaName = TBKOMMCOLLI_PAKET_KOPFTableAdapter.cmdBestellNrFirma1(PAKET_GUID)
                     FirmaName2 = TBKOMMCOLLI_PAKET_KOPFTableAdapter.cmdBestellNrFirma2(PAKET_GUID)
                     FirmaName3 = TBKOMMCOLLI_PAKET_KOPFTableAdapter.cmdBestellNrFirma3(PAKET_GUID)
-                    Strasse = TBKOMMCOLLI_PAKET_KOPFTableAdapter.cmdBEstellNrStrasse(PAKET_GUID)
+                    Strasse = TBKOMMCOLLI_PAKET_KOPFTableAdapter.cmdBestellNrStrasse(PAKET_GUID)
                     Snl = TBKOMMCOLLI_PAKET_KOPFTableAdapter.cmdBestellNrPLZ(PAKET_GUID)
                     Ort = TBKOMMCOLLI_PAKET_KOPFTableAdapter.cmdBestellNrOrt(PAKET_GUID)
                     LKZ = TBKOMMCOLLI_PAKET_KOPFTableAdapter.cmdBestellNrLand(PAKET_GUID)
@@ -331,8 +331,8 @@ Public Class frmAbschluss
 
         Me.Validate()
 
-        Dim cofirm = MsgBox("Sind Sie sicher, dass sie die ausgewählten Einheiten löschen wollen?", MsgBoxStyle.YesNo, "Löschen bestätigen")
-        If cofirm = MsgBoxResult.Yes Then
+        Dim confirm = MsgBox("Sind Sie sicher, dass sie die ausgewählten Einheiten löschen wollen?", MsgBoxStyle.YesNo, "Löschen bestätigen")
+        If confirm = MsgBoxResult.Yes Then
 
             If cmbMandant.Text = "GLS" Then
 

@@ -36,7 +36,7 @@ Partial Class frmConnection
         Me.cmbTorlevikDB = New System.Windows.Forms.ComboBox()
         Me.Label6 = New System.Windows.Forms.Label()
         Me.Label7 = New System.Windows.Forms.Label()
-        Me.TextBox1 = New System.Windows.Forms.TextBox()
+        Me.txtActualConnectionTorlevik = New System.Windows.Forms.TextBox()
         Me.SuspendLayout()
         '
         'Label5
@@ -174,19 +174,19 @@ Partial Class frmConnection
         Me.Label7.TabIndex = 49
         Me.Label7.Text = "Aktueller ConnectionString Merkator:"
         '
-        'TextBox1
+        'txtActualConnectionTorlevik
         '
-        Me.TextBox1.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
+        Me.txtActualConnectionTorlevik.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.TextBox1.BackColor = System.Drawing.Color.WhiteSmoke
-        Me.TextBox1.DataBindings.Add(New System.Windows.Forms.Binding("Text", My.MySettings.Default, "ConfigConnStringTorlevik", True, System.Windows.Forms.DataSourceUpdateMode.OnPropertyChanged))
-        Me.TextBox1.Location = New System.Drawing.Point(14, 241)
-        Me.TextBox1.Margin = New System.Windows.Forms.Padding(3, 4, 3, 4)
-        Me.TextBox1.Name = "TextBox1"
-        Me.TextBox1.ReadOnly = True
-        Me.TextBox1.Size = New System.Drawing.Size(589, 25)
-        Me.TextBox1.TabIndex = 48
-        Me.TextBox1.Text = My.MySettings.Default.ConfigConnStringTorlevik
+        Me.txtActualConnectionTorlevik.BackColor = System.Drawing.Color.WhiteSmoke
+        Me.txtActualConnectionTorlevik.DataBindings.Add(New System.Windows.Forms.Binding("Text", My.MySettings.Default, "ConfigConnStringTorlevik", True, System.Windows.Forms.DataSourceUpdateMode.OnPropertyChanged))
+        Me.txtActualConnectionTorlevik.Location = New System.Drawing.Point(14, 241)
+        Me.txtActualConnectionTorlevik.Margin = New System.Windows.Forms.Padding(3, 4, 3, 4)
+        Me.txtActualConnectionTorlevik.Name = "txtActualConnectionTorlevik"
+        Me.txtActualConnectionTorlevik.ReadOnly = True
+        Me.txtActualConnectionTorlevik.Size = New System.Drawing.Size(589, 25)
+        Me.txtActualConnectionTorlevik.TabIndex = 48
+        Me.txtActualConnectionTorlevik.Text = My.MySettings.Default.ConfigConnStringTorlevik
         '
         'frmConnection
         '
@@ -194,7 +194,7 @@ Partial Class frmConnection
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.ClientSize = New System.Drawing.Size(619, 323)
         Me.Controls.Add(Me.Label7)
-        Me.Controls.Add(Me.TextBox1)
+        Me.Controls.Add(Me.txtActualConnectionTorlevik)
         Me.Controls.Add(Me.cmbTorlevikDB)
         Me.Controls.Add(Me.Label6)
         Me.Controls.Add(Me.Label5)
@@ -234,5 +234,5 @@ Partial Class frmConnection
     Friend WithEvents cmbTorlevikDB As System.Windows.Forms.ComboBox
     Friend WithEvents Label6 As System.Windows.Forms.Label
     Friend WithEvents Label7 As System.Windows.Forms.Label
-    Friend WithEvents TextBox1 As System.Windows.Forms.TextBox
+    Friend WithEvents txtActualConnectionTorlevik As System.Windows.Forms.TextBox
 End Class

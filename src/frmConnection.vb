@@ -33,7 +33,7 @@ Public Class frmConnection
                 ' The read-only boxes bound to these settings re-read them (Mono's binding does not
                 ' follow a setting's change) and show the new strings; Save keeps them for the user.
                 txtActualConnection.DataBindings("Text").ReadValue()
-                TextBox1.DataBindings("Text").ReadValue()
+                txtActualConnectionTorlevik.DataBindings("Text").ReadValue()
                 My.Settings.Save()
 
                 Me.Close()

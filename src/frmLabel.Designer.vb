@@ -28,9 +28,9 @@ Partial Class frmLabel
         Me.ToolStripLabel1 = New System.Windows.Forms.ToolStripLabel()
         Me.ToolStripTextBox1 = New System.Windows.Forms.ToolStripTextBox()
         Me.ToolStripSeparator1 = New System.Windows.Forms.ToolStripSeparator()
-        Me.ToolStripButton1 = New System.Windows.Forms.ToolStripButton()
-        Me.ToolStripButton2 = New System.Windows.Forms.ToolStripButton()
-        Me.ToolStripButton3 = New System.Windows.Forms.ToolStripButton()
+        Me.tsbtnTestreport = New System.Windows.Forms.ToolStripButton()
+        Me.tsbtnNveZpl = New System.Windows.Forms.ToolStripButton()
+        Me.tsbtnPrintViaIP = New System.Windows.Forms.ToolStripButton()
         Me.ToolStrip1.SuspendLayout()
         Me.SuspendLayout()
         '
@@ -47,7 +47,7 @@ Partial Class frmLabel
         '
         'ToolStrip1
         '
-        Me.ToolStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripLabel1, Me.ToolStripTextBox1, Me.ToolStripSeparator1, Me.ToolStripButton1, Me.ToolStripButton2, Me.ToolStripButton3})
+        Me.ToolStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripLabel1, Me.ToolStripTextBox1, Me.ToolStripSeparator1, Me.tsbtnTestreport, Me.tsbtnNveZpl, Me.tsbtnPrintViaIP})
         Me.ToolStrip1.Location = New System.Drawing.Point(0, 0)
         Me.ToolStrip1.Name = "ToolStrip1"
         Me.ToolStrip1.Size = New System.Drawing.Size(704, 25)
@@ -72,31 +72,31 @@ Partial Class frmLabel
         Me.ToolStripSeparator1.Name = "ToolStripSeparator1"
         Me.ToolStripSeparator1.Size = New System.Drawing.Size(6, 25)
         '
-        'ToolStripButton1
+        'tsbtnTestreport
         '
-        Me.ToolStripButton1.Image = CType(resources.GetObject("ToolStripButton1.Image"), System.Drawing.Image)
-        Me.ToolStripButton1.ImageTransparentColor = System.Drawing.Color.Magenta
-        Me.ToolStripButton1.Name = "ToolStripButton1"
-        Me.ToolStripButton1.Size = New System.Drawing.Size(71, 22)
-        Me.ToolStripButton1.Text = "Drucken"
+        Me.tsbtnTestreport.Image = CType(resources.GetObject("tsbtnTestreport.Image"), System.Drawing.Image)
+        Me.tsbtnTestreport.ImageTransparentColor = System.Drawing.Color.Magenta
+        Me.tsbtnTestreport.Name = "tsbtnTestreport"
+        Me.tsbtnTestreport.Size = New System.Drawing.Size(71, 22)
+        Me.tsbtnTestreport.Text = "Drucken"
         '
-        'ToolStripButton2
+        'tsbtnNveZpl
         '
-        Me.ToolStripButton2.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
-        Me.ToolStripButton2.Image = CType(resources.GetObject("ToolStripButton2.Image"), System.Drawing.Image)
-        Me.ToolStripButton2.ImageTransparentColor = System.Drawing.Color.Magenta
-        Me.ToolStripButton2.Name = "ToolStripButton2"
-        Me.ToolStripButton2.Size = New System.Drawing.Size(23, 22)
-        Me.ToolStripButton2.Text = "ToolStripButton2"
+        Me.tsbtnNveZpl.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
+        Me.tsbtnNveZpl.Image = CType(resources.GetObject("tsbtnNveZpl.Image"), System.Drawing.Image)
+        Me.tsbtnNveZpl.ImageTransparentColor = System.Drawing.Color.Magenta
+        Me.tsbtnNveZpl.Name = "tsbtnNveZpl"
+        Me.tsbtnNveZpl.Size = New System.Drawing.Size(23, 22)
+        Me.tsbtnNveZpl.Text = "ToolStripButton2"
         '
-        'ToolStripButton3
+        'tsbtnPrintViaIP
         '
-        Me.ToolStripButton3.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
-        Me.ToolStripButton3.Image = CType(resources.GetObject("ToolStripButton3.Image"), System.Drawing.Image)
-        Me.ToolStripButton3.ImageTransparentColor = System.Drawing.Color.Magenta
-        Me.ToolStripButton3.Name = "ToolStripButton3"
-        Me.ToolStripButton3.Size = New System.Drawing.Size(23, 22)
-        Me.ToolStripButton3.Text = "ToolStripButton3"
+        Me.tsbtnPrintViaIP.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
+        Me.tsbtnPrintViaIP.Image = CType(resources.GetObject("tsbtnPrintViaIP.Image"), System.Drawing.Image)
+        Me.tsbtnPrintViaIP.ImageTransparentColor = System.Drawing.Color.Magenta
+        Me.tsbtnPrintViaIP.Name = "tsbtnPrintViaIP"
+        Me.tsbtnPrintViaIP.Size = New System.Drawing.Size(23, 22)
+        Me.tsbtnPrintViaIP.Text = "ToolStripButton3"
         '
         'frmLabel
         '
@@ -118,7 +118,7 @@ Partial Class frmLabel
     Friend WithEvents ToolStripLabel1 As Windows.Forms.ToolStripLabel
     Friend WithEvents ToolStripTextBox1 As Windows.Forms.ToolStripTextBox
     Friend WithEvents ToolStripSeparator1 As Windows.Forms.ToolStripSeparator
-    Friend WithEvents ToolStripButton1 As Windows.Forms.ToolStripButton
-    Friend WithEvents ToolStripButton2 As Windows.Forms.ToolStripButton
-    Friend WithEvents ToolStripButton3 As Windows.Forms.ToolStripButton
+    Friend WithEvents tsbtnTestreport As Windows.Forms.ToolStripButton
+    Friend WithEvents tsbtnNveZpl As Windows.Forms.ToolStripButton
+    Friend WithEvents tsbtnPrintViaIP As Windows.Forms.ToolStripButton
 End Class

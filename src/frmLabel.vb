@@ -2,10 +2,10 @@ Imports System.IO
 Imports System.Net.Sockets
 Imports System.Text
 Public Class frmLabel
-    Private Sub frmLabel__Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub frmLabel_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ReportViewer1.RefreshReport()
     End Sub
-    Private Sub ToolStripButton1_Click(sender As Object, e As EventArgs) Handles ToolStripButton1.Click
+    Private Sub tsbtnTestreport_Click(sender As Object, e As EventArgs) Handles tsbtnTestreport.Click
         Dim aReport As New Microsoft.Reporting.WinForms.LocalReport
         ' Read from the program folder at print time, not from the embedded resource the viewer
         ' shows, so the file must ship next to the executable.
@@ -14,7 +14,7 @@ Public Class frmLabel
         ClassPrintReport.Run(aReport)
     End Sub
 
-    Private Sub ToolStripButton2_Click(sender As Object, e As EventArgs) Handles ToolStripButton2.Click
+    Private Sub tsbtnNveZpl_Click(sender As Object, e As EventArgs) Handles tsbtnNveZpl.Click
         Print_NVEZPL("Muster Versand", "Beispielweg 1", "12345", "Musterstadt", "Max Mustermann", "Musterstraße 2", "12346", "Beispielstadt", "426000947600963763")
     End Sub
     ''' <summary>
@@ -138,7 +138,7 @@ Public Class frmLabel
     End Sub
 
 
-    Private Sub ToolStripButton3_Click(sender As Object, e As EventArgs) Handles ToolStripButton3.Click
+    Private Sub tsbtnPrintViaIP_Click(sender As Object, e As EventArgs) Handles tsbtnPrintViaIP.Click
         PrintViaIP(My.Settings.LabelPrinter_IP, "Max Mustermann", "Musterstraße 2", "12346", "Beispielstadt", "426000947600963763")
     End Sub
 

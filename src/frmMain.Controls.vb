@@ -101,7 +101,7 @@ Partial Public Class frmMain
     Friend WithEvents btndeletePosLHM As System.Windows.Forms.Button
     Friend WithEvents btnPalfertig As Button
     Friend WithEvents btnnewPallet As Button
-    Friend WithEvents Button1 As Button
+    Friend WithEvents btnDruckmenü As Button
     Friend WithEvents Label8 As Label
     Friend WithEvents TBKOMMCOLLI_TEXTSCHLUESSELBindingSource As BindingSource
     Friend WithEvents TBKOMMCOLLI_TEXTSCHLUESSELTableAdapter As KommiCollo.MyDatasetTableAdapters.TBKOMMCOLLI_TEXTSCHLUESSELTableAdapter
@@ -113,7 +113,7 @@ Partial Public Class frmMain
     Friend WithEvents ListBoxFortras As ListBox
     Friend WithEvents TBKOMMCOLLI_HINWEISBindingSource As BindingSource
     Friend WithEvents TBKOMMCOLLI_HINWEISTableAdapter As KommiCollo.MyDatasetTableAdapters.TBKOMMCOLLI_HINWEISTableAdapter
-    Friend WithEvents Button2 As Button
+    Friend WithEvents btnDeleteTextschlüssel As Button
     Friend WithEvents btnPrintOptions As Button
     ''' <summary>
     ''' The DoWork handler of a BackgroundWorker runs on a thread-pool thread, so it must not touch

@@ -60,7 +60,7 @@ Partial Class frmMain
         Me.pnlError = New System.Windows.Forms.Panel()
         Me.TBKOMMCOLLI_TERMINARTTableAdapter = New KommiCollo.MyDatasetTableAdapters.TBKOMMCOLLI_TERMINARTTableAdapter()
         Me.Panel1 = New System.Windows.Forms.Panel()
-        Me.Button1 = New System.Windows.Forms.Button()
+        Me.btnDruckmenü = New System.Windows.Forms.Button()
         Me.txtPaketID = New System.Windows.Forms.TextBox()
         Me.btndeletePaket = New System.Windows.Forms.Button()
         Me.btnAbschlussPakete = New System.Windows.Forms.Button()
@@ -85,7 +85,7 @@ Partial Class frmMain
         Me.btnFreitext = New System.Windows.Forms.Button()
         Me.TabPage2 = New System.Windows.Forms.TabPage()
         Me.GroupBox1 = New System.Windows.Forms.GroupBox()
-        Me.Button2 = New System.Windows.Forms.Button()
+        Me.btnDeleteTextschlüssel = New System.Windows.Forms.Button()
         Me.ListBoxFortras = New System.Windows.Forms.ListBox()
         Me.TBKOMMCOLLI_HINWEISBindingSource = New System.Windows.Forms.BindingSource(Me.components)
         Me.btnAddTextschlüssel = New System.Windows.Forms.Button()
@@ -585,7 +585,7 @@ Partial Class frmMain
         '
         'Panel1
         '
-        Me.Panel1.Controls.Add(Me.Button1)
+        Me.Panel1.Controls.Add(Me.btnDruckmenü)
         Me.Panel1.Controls.Add(Me.txtPaketID)
         Me.Panel1.Controls.Add(Me.btndeletePaket)
         Me.Panel1.Controls.Add(Me.btnAbschlussPakete)
@@ -596,18 +596,18 @@ Partial Class frmMain
         Me.Panel1.Size = New System.Drawing.Size(135, 549)
         Me.Panel1.TabIndex = 7
         '
-        'Button1
+        'btnDruckmenü
         '
-        Me.Button1.Font = New System.Drawing.Font("Segoe UI", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.Button1.Image = My.Resources.Resources.printer_16xMD
-        Me.Button1.ImageAlign = System.Drawing.ContentAlignment.TopLeft
-        Me.Button1.Location = New System.Drawing.Point(12, 173)
-        Me.Button1.Name = "Button1"
-        Me.Button1.Size = New System.Drawing.Size(112, 51)
-        Me.Button1.TabIndex = 4
-        Me.Button1.Text = "Druckmenü"
-        Me.Button1.TextAlign = System.Drawing.ContentAlignment.BottomLeft
-        Me.Button1.UseVisualStyleBackColor = True
+        Me.btnDruckmenü.Font = New System.Drawing.Font("Segoe UI", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.btnDruckmenü.Image = My.Resources.Resources.printer_16xMD
+        Me.btnDruckmenü.ImageAlign = System.Drawing.ContentAlignment.TopLeft
+        Me.btnDruckmenü.Location = New System.Drawing.Point(12, 173)
+        Me.btnDruckmenü.Name = "btnDruckmenü"
+        Me.btnDruckmenü.Size = New System.Drawing.Size(112, 51)
+        Me.btnDruckmenü.TabIndex = 4
+        Me.btnDruckmenü.Text = "Druckmenü"
+        Me.btnDruckmenü.TextAlign = System.Drawing.ContentAlignment.BottomLeft
+        Me.btnDruckmenü.UseVisualStyleBackColor = True
         '
         'txtPaketID
         '
@@ -877,7 +877,7 @@ Partial Class frmMain
         '
         'GroupBox1
         '
-        Me.GroupBox1.Controls.Add(Me.Button2)
+        Me.GroupBox1.Controls.Add(Me.btnDeleteTextschlüssel)
         Me.GroupBox1.Controls.Add(Me.ListBoxFortras)
         Me.GroupBox1.Controls.Add(Me.btnAddTextschlüssel)
         Me.GroupBox1.Controls.Add(Me.Label8)
@@ -893,18 +893,18 @@ Partial Class frmMain
         Me.GroupBox1.TabStop = False
         Me.GroupBox1.Text = "Textinformationen:"
         '
-        'Button2
+        'btnDeleteTextschlüssel
         '
-        Me.Button2.Font = New System.Drawing.Font("Segoe UI", 9.75!, System.Drawing.FontStyle.Italic, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.Button2.Image = My.Resources.Resources.delete
-        Me.Button2.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
-        Me.Button2.Location = New System.Drawing.Point(779, 145)
-        Me.Button2.Name = "Button2"
-        Me.Button2.Size = New System.Drawing.Size(79, 23)
-        Me.Button2.TabIndex = 29
-        Me.Button2.Text = "löschen"
-        Me.Button2.TextAlign = System.Drawing.ContentAlignment.MiddleRight
-        Me.Button2.UseVisualStyleBackColor = True
+        Me.btnDeleteTextschlüssel.Font = New System.Drawing.Font("Segoe UI", 9.75!, System.Drawing.FontStyle.Italic, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.btnDeleteTextschlüssel.Image = My.Resources.Resources.delete
+        Me.btnDeleteTextschlüssel.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.btnDeleteTextschlüssel.Location = New System.Drawing.Point(779, 145)
+        Me.btnDeleteTextschlüssel.Name = "btnDeleteTextschlüssel"
+        Me.btnDeleteTextschlüssel.Size = New System.Drawing.Size(79, 23)
+        Me.btnDeleteTextschlüssel.TabIndex = 29
+        Me.btnDeleteTextschlüssel.Text = "löschen"
+        Me.btnDeleteTextschlüssel.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        Me.btnDeleteTextschlüssel.UseVisualStyleBackColor = True
         '
         'ListBoxFortras
         '

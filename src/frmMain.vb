@@ -341,7 +341,7 @@ Partial Public Class frmMain
 
     End Sub
 
-    Private Sub btndeletePos_Click(sender As Object, e As EventArgs) Handles btndeletePosLHM.Click
+    Private Sub btndeletePosLHM_Click(sender As Object, e As EventArgs) Handles btndeletePosLHM.Click
         Try
             Dim GUID As Object = grvwGridPos.GetFocusedRowCellValue(grvwGridPos.Columns("GUID"))
             Dim Sql As String = String.Format("DELETE FROM TBKOMMCOLLI_SDGPOSITIONEN WHERE GUID = {0}", GUID)
@@ -398,7 +398,7 @@ Partial Public Class frmMain
     ''' Finishes the whole consignment: all of its load carriers first, then the consignment row.
     ''' The screen is only reset when both updates succeed.
     ''' </summary>
-    Private Sub Button1_Click(sender As Object, e As EventArgs) Handles btnSendungFertig.Click
+    Private Sub btnSendungFertig_Click(sender As Object, e As EventArgs) Handles btnSendungFertig.Click
         Try
 
             Dim SQL As String = String.Format("UPDATE TBKOMMCOLLI_SDG_LHM SET FERTIG = 1, FERTIGWER = '{1}', GEAENDERTWER = '{1}' WHERE SENDUNGNR = {0}", CURRENT_SENDUNG, Replace(UserName, "'", "''"))
@@ -473,7 +473,7 @@ Partial Public Class frmMain
 
     End Sub
 
-    Private Sub Button1_Click_1(sender As Object, e As EventArgs) Handles Button1.Click
+    Private Sub btnDruckmenü_Click(sender As Object, e As EventArgs) Handles btnDruckmenü.Click
 
         ' CURR_IP_PRINTER is Nothing until a shipper type has been chosen.
         If IsNothing(CURR_IP_PRINTER) Then
@@ -553,7 +553,7 @@ Partial Public Class frmMain
     ''' Removes the consignment's most recent note, the one with the highest GUID. With no notes,
     ''' the subquery yields NULL and no row matches.
     ''' </summary>
-    Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click
+    Private Sub btnDeleteTextschlüssel_Click(sender As Object, e As EventArgs) Handles btnDeleteTextschlüssel.Click
         Dim SQL As String = String.Format("DELETE FROM TBKOMMCOLLI_HINWEIS WHERE GUID = (SELECT MAX(GUID) FROM TBKOMMCOLLI_HINWEIS WHERE SENDUNGNR = {0})", CURRENT_SENDUNG)
 
         If ClassDatabase.Execute_non_Query(SQL, False) = True Then

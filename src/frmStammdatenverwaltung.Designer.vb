@@ -83,7 +83,7 @@ Partial Class frmStammdatenverwaltung
         Me.BindingNavigatorSeparator2 = New System.Windows.Forms.ToolStripSeparator()
         Me.TBKOMMCOLLI_MANDANTBindingNavigatorSaveItem = New System.Windows.Forms.ToolStripButton()
         Me.tslblStandard = New System.Windows.Forms.ToolStripLabel()
-        Me.Button1 = New System.Windows.Forms.Button()
+        Me.btnSpeicherort = New System.Windows.Forms.Button()
         Me.GUIDTextBox = New System.Windows.Forms.TextBox()
         Me.NAMETextBox = New System.Windows.Forms.TextBox()
         Me.KURZNAMETextBox = New System.Windows.Forms.TextBox()
@@ -252,7 +252,7 @@ Partial Class frmStammdatenverwaltung
         Me.TabPage1.Controls.Add(Me.TabControl2)
         Me.TabPage1.Controls.Add(Me.btnStandard)
         Me.TabPage1.Controls.Add(Me.TBKOMMCOLLI_MANDANTBindingNavigator)
-        Me.TabPage1.Controls.Add(Me.Button1)
+        Me.TabPage1.Controls.Add(Me.btnSpeicherort)
         Me.TabPage1.Controls.Add(GUIDLabel)
         Me.TabPage1.Controls.Add(Me.GUIDTextBox)
         Me.TabPage1.Controls.Add(NAMELabel)
@@ -658,14 +658,14 @@ Partial Class frmStammdatenverwaltung
         Me.tslblStandard.Size = New System.Drawing.Size(223, 22)
         Me.tslblStandard.Text = "Standards - Mandant: (Nicht angegeben)"
         '
-        'Button1
+        'btnSpeicherort
         '
-        Me.Button1.Location = New System.Drawing.Point(625, 106)
-        Me.Button1.Name = "Button1"
-        Me.Button1.Size = New System.Drawing.Size(25, 23)
-        Me.Button1.TabIndex = 20
-        Me.Button1.Text = "..."
-        Me.Button1.UseVisualStyleBackColor = True
+        Me.btnSpeicherort.Location = New System.Drawing.Point(625, 106)
+        Me.btnSpeicherort.Name = "btnSpeicherort"
+        Me.btnSpeicherort.Size = New System.Drawing.Size(25, 23)
+        Me.btnSpeicherort.TabIndex = 20
+        Me.btnSpeicherort.Text = "..."
+        Me.btnSpeicherort.UseVisualStyleBackColor = True
         '
         'GUIDTextBox
         '
@@ -833,7 +833,7 @@ Partial Class frmStammdatenverwaltung
     Friend WithEvents BindingNavigatorMoveLastItem As System.Windows.Forms.ToolStripButton
     Friend WithEvents BindingNavigatorSeparator2 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents TBKOMMCOLLI_MANDANTBindingNavigatorSaveItem As System.Windows.Forms.ToolStripButton
-    Friend WithEvents Button1 As System.Windows.Forms.Button
+    Friend WithEvents btnSpeicherort As System.Windows.Forms.Button
     Friend WithEvents GUIDTextBox As System.Windows.Forms.TextBox
     Friend WithEvents NAMETextBox As System.Windows.Forms.TextBox
     Friend WithEvents KURZNAMETextBox As System.Windows.Forms.TextBox

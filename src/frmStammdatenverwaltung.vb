@@ -66,7 +66,7 @@ Public Class frmStammdatenverwaltung
         End Try
     End Sub
 
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+    Private Sub btnSpeicherort_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSpeicherort.Click
         Dim provideFolder As String
 
         ' Opens at the current folder, and a cancel leaves the path unchanged.

@@ -99,7 +99,7 @@ Public Class HupTests
             Assert.Equal(2, f.ListBoxFortras.Items.Count)
             Assert.Equal("", f.txtHinweistext.Text)
             Assert.Equal("vorher anrufen", Db.Scalar("SELECT TEXT FROM TBKOMMCOLLI_HINWEIS WHERE SENDUNGNR = @p0 ORDER BY GUID", CURRENT_SENDUNG))
-            Run(f, "Button2_Click")
+            Run(f, "btnDeleteTextschlüssel_Click")
             Assert.Equal(1, f.ListBoxFortras.Items.Count)
             Assert.Equal(1, Count("TBKOMMCOLLI_HINWEIS", "SENDUNGNR"))
         End Using
@@ -141,7 +141,7 @@ Public Class HupTests
             Scan(f, f.txtScanHUP, "txtScanHUP_KeyUp", "100002|500002")
             Dim grid = f.GridControlPos
             grid.CurrentCell = grid.Rows(1).Cells.Cast(Of DataGridViewCell).First(Function(c) c.Visible)
-            Run(f, "btndeletePos_Click")
+            Run(f, "btndeletePosLHM_Click")
             Assert.Equal("500001", Db.Scalar("SELECT REFERENZ FROM TBKOMMCOLLI_SDGPOSITIONEN WHERE SENDUNGNR = @p0", CURRENT_SENDUNG))
             Assert.Equal(1, Count("TBKOMMCOLLI_SDGPOSITIONEN", "SENDUNGNR"))
             Assert.Equal(1, grid.Rows.Count)
@@ -168,7 +168,7 @@ Public Class HupTests
             dialogs.CloseForms.Add("frmPrintOptions")
             Scan(f, f.txtScanHUP, "txtScanHUP_KeyUp", "100001|500001")
             Run(f, "btnnewPallet_Click")
-            Run(f, "Button1_Click")
+            Run(f, "btnSendungFertig_Click")
             Assert.True(CBool(Db.Scalar("SELECT FERTIG FROM TBKOMMCOLLI_SENDUNGEN WHERE GUID = @p0", CURRENT_SENDUNG)))
             Assert.Equal(0, CInt(Db.Scalar("SELECT COUNT(*) FROM TBKOMMCOLLI_SDG_LHM WHERE SENDUNGNR = @p0 AND FERTIG = 0", CURRENT_SENDUNG)))
             Assert.Equal({"frmPrintOptions"}, dialogs.Closed.ToArray())

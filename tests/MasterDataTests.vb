@@ -244,7 +244,7 @@ Public Class MasterDataTests
 
                 Assert.Contains("Die Verbindung wurde erfolgreich aufgebaut!", dialogs.AllText)
                 Assert.Equal(expectedMain, frm.txtActualConnection.Text)
-                Assert.Equal(expectedErp, frm.TextBox1.Text)
+                Assert.Equal(expectedErp, frm.txtActualConnectionTorlevik.Text)
                 ' A new settings object reads what was saved, as the program does on its next start.
                 Dim restarted As New Global.KommiCollo.My.MySettings
                 Assert.Equal(expectedMain, restarted.ConfigConnectionString)

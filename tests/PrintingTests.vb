@@ -115,7 +115,7 @@ Public Class PrintingTests
         Dim before = LabelFiles()
         Using dialogs As New DialogWatcher(DialogResult.OK), form As New frmLabel()
             form.Show()
-            form.ToolStripButton3.PerformClick()
+            form.tsbtnPrintViaIP.PerformClick()
             form.Close()
             Dim labels = WaitForNewLabels(before, 1)
             Assert.Equal(1, labels.Count)
@@ -252,7 +252,7 @@ Public Class PrintingTests
             f.cmbAuswMandant.SelectedIndex = 1
             f.txtPackstueck.Text = "1"
             Run(f, "btnAddNewColli_Click")
-            Run(f, "Button1_Click_1")
+            Run(f, "btnDruckmenü_Click")
             Dim options = DirectCast(Assert.Single(dialogs.ClosedForms), frmPrintOptions)
             Assert.False(options.btnEtiketten.Enabled)
             Assert.False(options.btnLieferliste.Enabled)

@@ -441,7 +441,7 @@ Namespace DSTorlevikTableAdapters
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0"),  _
          Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter")>  _
-        Public Overloads Overridable Function cmbBestellNrGetLand(ByVal BestellNr As Global.System.Nullable(Of Long)) As Object
+        Public Overloads Overridable Function cmdBestellNrGetLand(ByVal BestellNr As Global.System.Nullable(Of Long)) As Object
             Dim command As Global.System.Data.SqlClient.SqlCommand = Me.CommandCollection(1)
             If (BestellNr.HasValue = true) Then
                 command.Parameters(0).Value = CType(BestellNr.Value,Long)

@@ -994,7 +994,7 @@ Namespace MyDatasetTableAdapters
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "15.0.0.0"),  _
          Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter")>  _
-        Public Overloads Overridable Function cmdBEstellNrStrasse(ByVal KOPF_ID As Integer) As String
+        Public Overloads Overridable Function cmdBestellNrStrasse(ByVal KOPF_ID As Integer) As String
             Dim command As Global.System.Data.SqlClient.SqlCommand = Me.CommandCollection(15)
             command.Parameters(0).Value = CType(KOPF_ID,Integer)
             Dim previousConnectionState As Global.System.Data.ConnectionState = command.Connection.State
