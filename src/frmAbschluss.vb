@@ -45,8 +45,7 @@ Public Class frmAbschluss
             ' Items are added in table order, and that order fixes the index that Refresh_Grid
             ' switches on.
             For Each dr As DataRow In MyDataset.TBKOMMCOLLI_MANDANT
-                Dim rw = dr("KURZNAME")
-                cmbMandant.Items.Add(rw)
+                cmbMandant.Items.Add(dr("KURZNAME"))
             Next
 
             ' FindStringExact returns -1 for an unknown name, which leaves no client selected.
@@ -138,7 +137,6 @@ Public Class frmAbschluss
             ' below.
             Me.TBKOMMCOLLI_PAKET_POS_LSTableAdapter.Fill(Me.MyDataset.TBKOMMCOLLI_PAKET_POS_LS, PAKET_GUID) 'Lieferungsverden zu Sammelpaket einlesen
             Dim Dt As DataTable = MyDataset.TBKOMMCOLLI_PAKET_POS_LS
-            Dim LS As String
             Dim val As Integer = 0
             Dim Verweise As String = ""
             ' The first column of each row is joined with commas, e.g. "A,B,C". With no rows the
@@ -155,7 +153,6 @@ Public Class frmAbschluss
             Else
                 Verweise = ""
             End If
-            LS = Verweise
 
 
             ' The weight always gets a comma decimal with at least one digit. "30" becomes "30,0",
@@ -176,7 +173,6 @@ Public Class frmAbschluss
             Dim Zeilen As New System.Text.StringBuilder
             For i As Integer = 1 To AnzPaket
                 PAKET_ID = sid & "." & i.ToString
-                Dim kommDetails As DataTable = Me.MyDataset.TBKOMMCOLLI_PAKET_POS
                 Dim stringBuilder As New System.Text.StringBuilder
                 stringBuilder.Append(PAKET_ID.PadRight(25))
                 stringBuilder.Append(";")
@@ -243,7 +239,7 @@ Public Class frmAbschluss
                 stringBuilder.Append(Terminart.PadRight(3))
                 stringBuilder.Append(";")
 
-                stringBuilder.Append(LS)
+                stringBuilder.Append(Verweise)
                 stringBuilder.Append(";")
                 Zeilen.AppendLine(stringBuilder.ToString)
             Next
@@ -307,7 +303,6 @@ Public Class frmAbschluss
 
                 ' Mandant holds the name last passed to Load_Pakete, not necessarily the current
                 ' combo text.
-                Mandant_ID = 0
                 Mandant_ID = TBKOMMCOLLI_MANDANTTableAdapter.cmdGetGUIDbyKurzname(Mandant)
                 Dim Speicherort As String = TBKOMMCOLLI_MANDANTTableAdapter.cmdgetSpeicherort(Mandant_ID)
                 If Speicherort IsNot Nothing Then
@@ -407,9 +402,7 @@ Public Class frmAbschluss
     ''' No controls may be touched here. The outcome goes back only through e.Result.
     ''' </summary>
     Private Sub bw_Tagesabschluss_DoWork(sender As Object, e As System.ComponentModel.DoWorkEventArgs) Handles bw_Tagesabschluss.DoWork
-        Dim res As Boolean = True
-        res = ClassDatabase.Execute_non_Query("EXEC PRKOMMCOLLI_BORDERO_EXPORTIEREN", False)
-        e.Result = res
+        e.Result = ClassDatabase.Execute_non_Query("EXEC PRKOMMCOLLI_BORDERO_EXPORTIEREN", False)
     End Sub
 
     Private Sub bw_Tagesabschluss_RunWorkerCompleted(sender As Object, e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles bw_Tagesabschluss.RunWorkerCompleted

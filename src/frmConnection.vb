@@ -17,11 +17,9 @@ Public Class frmConnection
             connection.Close()
             Me.Cursor = Cursors.Default
 
-            ' MessageBox.Show returns a DialogResult; comparing it with MsgBoxResult.Yes works
-            ' because both enums give Yes the value 6.
-            Dim check As MsgBoxResult = MessageBox.Show("Die Verbindung wurde erfolgreich aufgebaut!" & vbNewLine & "Möchten Sie diese Verbindung nun in der Anwendung speichern?", "Erfolgsmeldung:", MessageBoxButtons.YesNo, MessageBoxIcon.Question)
+            Dim check As DialogResult = MessageBox.Show("Die Verbindung wurde erfolgreich aufgebaut!" & vbNewLine & "Möchten Sie diese Verbindung nun in der Anwendung speichern?", "Erfolgsmeldung:", MessageBoxButtons.YesNo, MessageBoxIcon.Question)
 
-            If check = MsgBoxResult.Yes Then
+            If check = DialogResult.Yes Then
 
                 My.Settings.ConfigConnectionString = cs
 

@@ -79,7 +79,6 @@ Public Class frmLabel
     End Function
 
     Public Sub PrintViaIP(ByVal IP As String, empname As String, empStrasse As String, empPLZ As String, empOrt As String, _NVE As String)
-        Dim server = IP
         ' 9100 is the raw printing port: the ZPL text goes straight to the printer with no
         ' spooler.
         Dim port = 9100
@@ -121,7 +120,7 @@ Public Class frmLabel
         Try
             ' A failure to connect or write is shown; the socket is closed either way.
             Using client As New System.Net.Sockets.TcpClient
-                client.Connect(server, port)
+                client.Connect(IP, port)
 
                 'socket stream
                 Using writer As New System.IO.StreamWriter(client.GetStream)

@@ -269,7 +269,6 @@ Partial Public Class frmMain
     Private Sub cmbLHM_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbLHM.SelectedIndexChanged
         If cmbLHM.SelectedIndex <> -1 Then
             txtScanHUP.Focus()
-            Dim test As Object = cmbLHM.SelectedValue
             ' If the selected value cannot be assigned, the exception is dropped and aktLHM_ID
             ' keeps its previous value.
             Try
@@ -406,7 +405,6 @@ Partial Public Class frmMain
                 SQL = String.Format("UPDATE TBKOMMCOLLI_SENDUNGEN SET FERTIG = 1, FERTIGWER = '{1}', GEAENDERTWER = '{1}' WHERE GUID = {0}", CURRENT_SENDUNG, Replace(UserName, "'", "''"))
                 If ClassDatabase.Execute_non_Query(SQL, False) = True Then
                     SDG_READY = True
-                    CURRENT_SENDUNG = CURRENT_SENDUNG
                     pnlHuP.Visible = False
                     tsbtnabbruch.Visible = False
                     btnAddPaket.Enabled = True

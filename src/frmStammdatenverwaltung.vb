@@ -16,13 +16,10 @@ Public Class frmStammdatenverwaltung
     ''' <remarks></remarks>
     Private Sub PopulateInstalledPrintersCombo()
         ' Add list of installed printers found to the combo box.
-        ' The pkInstalledPrinters string will be used to provide the display string.
         Dim i As Integer
-        Dim pkInstalledPrinters As String
 
         For i = 0 To Printing.PrinterSettings.InstalledPrinters.Count - 1
-            pkInstalledPrinters = Printing.PrinterSettings.InstalledPrinters.Item(i)
-            Me.PRINTER_NAMEComboBox.Items.Add(pkInstalledPrinters)
+            Me.PRINTER_NAMEComboBox.Items.Add(Printing.PrinterSettings.InstalledPrinters.Item(i))
         Next i
     End Sub
 
@@ -67,13 +64,10 @@ Public Class frmStammdatenverwaltung
     End Sub
 
     Private Sub btnSpeicherort_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSpeicherort.Click
-        Dim provideFolder As String
-
         ' Opens at the current folder, and a cancel leaves the path unchanged.
         folderBrowserDialog.SelectedPath = SPEICHERORTTextBox.Text
         If folderBrowserDialog.ShowDialog = Windows.Forms.DialogResult.OK Then
-            provideFolder = folderBrowserDialog.SelectedPath
-            SPEICHERORTTextBox.Text = provideFolder
+            SPEICHERORTTextBox.Text = folderBrowserDialog.SelectedPath
             ' The binding writes on validation only, so the chosen path goes to the row here.
             SPEICHERORTTextBox.DataBindings("Text").WriteValue()
         End If
