@@ -5,7 +5,7 @@ Imports System.Threading
 Imports KommiCollo
 
 ''' <summary>
-''' Printing (job 6): NVE labels to the label printer port (the stand-ins' listener on
+''' Printing: NVE labels to the label printer port (the stand-ins' listener on
 ''' 127.0.0.1:9100 writes each label to run/test/labels/*.zpl), raw labels and reports to the CUPS
 ''' file queues (run/test/printers/&lt;queue&gt;.prn), the NVE check digit and frmPrintOptions.
 ''' </summary>
