@@ -524,8 +524,6 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub btnPrintOptions_Click(sender As Object, e As EventArgs) Handles btnPrintOptions.Click
-        CURRENT_SENDUNG = CURRENT_SENDUNG
-
         frmPrintOptions.ShowDialog()
     End Sub
 
